@@ -1,0 +1,6 @@
+Imports AddinExpress.MSO
+
+Partial Public Class AddinModule
+    Inherits ADXAddinModule
+
+End Class

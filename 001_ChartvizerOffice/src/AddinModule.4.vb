@@ -1,0 +1,23 @@
+Imports AddinExpress.MSO
+Imports AddinExpress.XL
+Imports AddinExpress.WD
+
+Imports System.Runtime.CompilerServices
+Imports System.Runtime.InteropServices
+
+Partial Public Class AddinModule
+    Inherits AddinExpress.MSO.ADXAddinModule
+
+#Region "Add-in Express automatic code"
+
+#Region "Add-in Express menus and toolbars"
+
+  ''' <summary>
+  ''' Protected Friend gives wider access than the other fields: subclasses outside this assembly
+  ''' can reach this manager as well. Narrowing it to Friend would break any such subclass.
+  ''' </summary>
+  Protected Friend WithEvents AdxExcelTaskPanesManager1 As ADXExcelTaskPanesManager
+#End Region
+
+#End Region
+End Class

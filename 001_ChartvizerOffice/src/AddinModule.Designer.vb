@@ -1,0 +1,71 @@
+Partial Public Class AddinModule
+    Inherits AddinExpress.MSO.ADXAddinModule
+#Region " Designer's code "
+    Friend WithEvents AdxAddinAdditionalModuleItem1 As AddinExpress.MSO.ADXAddinAdditionalModuleItem
+    Friend WithEvents adxExcelEvents As AddinExpress.MSO.ADXExcelAppEvents
+    Friend WithEvents adxExcelSheet As AddinExpress.MSO.ADXExcelSheetModule
+    Friend WithEvents AdxRibbonTab1 As AddinExpress.MSO.ADXRibbonTab
+    Friend WithEvents AdxRibbonGroup1 As AddinExpress.MSO.ADXRibbonGroup
+    Friend WithEvents AdxRibbonGroup2 As AddinExpress.MSO.ADXRibbonGroup
+    Friend WithEvents AdxRibbonGroup3 As AddinExpress.MSO.ADXRibbonGroup
+    Friend WithEvents AdxRibbonGroup4 As AddinExpress.MSO.ADXRibbonGroup
+    Friend WithEvents AdxRibbonGroup6 As AddinExpress.MSO.ADXRibbonGroup
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents AdxRibbonGroup7 As AddinExpress.MSO.ADXRibbonGroup
+    Friend WithEvents AdxRibbonGroup8 As AddinExpress.MSO.ADXRibbonGroup
+    Friend WithEvents AdxRibbonGroup9 As AddinExpress.MSO.ADXRibbonGroup
+    Friend WithEvents AdxRibbonSplitButton2 As AddinExpress.MSO.ADXRibbonSplitButton
+    Friend WithEvents AdxRibbonMenu1 As AddinExpress.MSO.ADXRibbonMenu
+    Friend WithEvents AdxRibbonGroup10 As AddinExpress.MSO.ADXRibbonGroup
+    Friend WithEvents AdxRibbonButton8 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton9 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton10 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton11 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton12 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonBox2 As AddinExpress.MSO.ADXRibbonBox
+    Friend WithEvents AdxRibbonCheckBox4 As AddinExpress.MSO.ADXRibbonCheckBox
+    Friend WithEvents AdxRibbonCheckBox5 As AddinExpress.MSO.ADXRibbonCheckBox
+    Friend WithEvents AdxRibbonSplitButton7 As AddinExpress.MSO.ADXRibbonSplitButton
+    Friend WithEvents AdxRibbonMenu9 As AddinExpress.MSO.ADXRibbonMenu
+    Friend WithEvents AdxRibbonCheckBox6 As AddinExpress.MSO.ADXRibbonCheckBox
+    Friend WithEvents AdxRibbonSplitButton8 As AddinExpress.MSO.ADXRibbonSplitButton
+    Friend WithEvents AdxRibbonMenu10 As AddinExpress.MSO.ADXRibbonMenu
+    Friend WithEvents AdxRibbonSplitButton10 As AddinExpress.MSO.ADXRibbonSplitButton
+    Friend WithEvents AdxRibbonMenu12 As AddinExpress.MSO.ADXRibbonMenu
+    Friend WithEvents AdxRibbonButton17 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton18 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton19 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonSplitButton11 As AddinExpress.MSO.ADXRibbonSplitButton
+    Friend WithEvents AdxRibbonMenu13 As AddinExpress.MSO.ADXRibbonMenu
+    Friend WithEvents AdxRibbonButton20 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton21 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton22 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonSplitButton9 As AddinExpress.MSO.ADXRibbonSplitButton
+    Friend WithEvents AdxRibbonMenu11 As AddinExpress.MSO.ADXRibbonMenu
+    Friend WithEvents AdxRibbonCheckBox7 As AddinExpress.MSO.ADXRibbonCheckBox
+    Friend WithEvents AdxRibbonCheckBox8 As AddinExpress.MSO.ADXRibbonCheckBox
+    Friend WithEvents AdxRibbonCheckBox9 As AddinExpress.MSO.ADXRibbonCheckBox
+    Friend WithEvents AdxRibbonCheckBox10 As AddinExpress.MSO.ADXRibbonCheckBox
+    Friend WithEvents AdxRibbonSplitButton12 As AddinExpress.MSO.ADXRibbonSplitButton
+    Friend WithEvents AdxRibbonMenu14 As AddinExpress.MSO.ADXRibbonMenu
+    Friend WithEvents AdxRibbonButton23 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton24 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton25 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonBox5 As AddinExpress.MSO.ADXRibbonBox
+    Friend WithEvents AdxRibbonBox6 As AddinExpress.MSO.ADXRibbonBox
+    Friend WithEvents AdxRibbonSplitButton13 As AddinExpress.MSO.ADXRibbonSplitButton
+    Friend WithEvents AdxRibbonMenu15 As AddinExpress.MSO.ADXRibbonMenu
+    Friend WithEvents AdxRibbonSplitButton14 As AddinExpress.MSO.ADXRibbonSplitButton
+    Friend WithEvents AdxRibbonMenu16 As AddinExpress.MSO.ADXRibbonMenu
+    Friend WithEvents AdxRibbonButton26 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton27 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton28 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton29 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonEditBox2 As AddinExpress.MSO.ADXRibbonEditBox
+    Friend WithEvents AdxRibbonButton30 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton31 As AddinExpress.MSO.ADXRibbonButton
+    Friend WithEvents AdxRibbonButton32 As AddinExpress.MSO.ADXRibbonButton
+
+#End Region
+
+End Class
