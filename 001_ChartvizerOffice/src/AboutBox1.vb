@@ -22,7 +22,7 @@ Partial Public NotInheritable Class AboutBox1
 
     End Sub
 
-    Private Sub OKButton_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OKButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OKButton.Click
         Try
 
 
@@ -70,11 +70,11 @@ Partial Public NotInheritable Class AboutBox1
             Me.TextBoxDescription.Text = My.Application.Info.Description
             ' An empty licence key marks a demo; any non-empty key blanks this text, so licensed
             ' copies show nothing here.
-            If CvO.CvO_Rbx_LizensKey = "" Then
+            If CvO.CvO_Rbx_LizensKey = "" OrElse CvO.CvO_Rbx_LizensKey = "0" Then
                 strVersion = "Demoversion"
             End If
-            If CvO.CvO_Rbx_LizensKey <> "" Then
-                strVersion = ""
+            If CvO.CvO_Rbx_LizensKey <> "" AndAlso CvO.CvO_Rbx_LizensKey <> "0" Then
+                strVersion = "Vollversion"
             End If
 
             With Me.RadTextBoxControl1

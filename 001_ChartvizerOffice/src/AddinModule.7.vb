@@ -15,7 +15,6 @@ Imports Telerik.WinControls.Enumerations
 
 Partial Public Class AddinModule
     Inherits AddinExpress.MSO.ADXAddinModule
-    Dim _cvO_AutoSave As Boolean = False
 
 #Region " Add-in Express automatic code "
 
@@ -160,7 +159,7 @@ Partial Public Class AddinModule
             If System.Globalization.CultureInfo.CurrentCulture.Name <> "de-DE" Then
                 ' Only the UI culture of the current thread changes. CurrentCulture stays as it
                 ' was, so number and date formatting still follow the system setting.
-                System.Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en-EN")
+                System.Threading.Thread.CurrentThread.CurrentUICulture = New Globalization.CultureInfo("en-US")
             End If
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)

@@ -75,7 +75,7 @@ Public Class ChartPane
 
     End Sub
 
-    Private Sub radMenuItem5_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub Button19_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_OpenFile("CvO_File")
         Catch ex As Exception
@@ -91,7 +91,7 @@ Public Class ChartPane
 
     End Sub
 
-    Private Sub radMenuItem8_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub radMenuItem8_Click(sender As System.Object, e As System.EventArgs)
         Try
             ' Print and export modes are passed as literal strings, so a misspelling is not caught
             ' at compile time.
@@ -101,7 +101,7 @@ Public Class ChartPane
         End Try
     End Sub
 
-    Private Sub radMenuItem9_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub radMenuItem9_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_Printing("PreviewQuer")
         Catch ex As Exception
@@ -109,7 +109,7 @@ Public Class ChartPane
         End Try
     End Sub
 
-    Private Sub radMenuItem10_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub Button123_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_Export("mnuDruckPDF")
         Catch ex As Exception
@@ -117,7 +117,7 @@ Public Class ChartPane
         End Try
     End Sub
 
-    Private Sub radMenuItem15_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub Button219_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_Export("Postscript")
         Catch ex As Exception
@@ -129,7 +129,7 @@ Public Class ChartPane
 
     End Sub
 
-    Private Sub radMenuItem17_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub Button34_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_Digitzer_AddPicture()
         Catch ex As Exception
@@ -150,7 +150,7 @@ Public Class ChartPane
 
     End Sub
 
-    Private Sub radMenuItem20_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub btn_AdxRibbonDropDown_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_Show_PropertysChart("walls")
         Catch ex As Exception
@@ -158,7 +158,7 @@ Public Class ChartPane
         End Try
     End Sub
 
-    Private Sub radMenuItem21_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub Button121_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_Show_PropertysChart("panel")
         Catch ex As Exception
@@ -166,7 +166,7 @@ Public Class ChartPane
         End Try
     End Sub
 
-    Private Sub radMenuItem22_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub SchaubildauszoomenToolStripMenuItem1_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_Show_PropertysChart("zoom")
         Catch ex As Exception
@@ -174,7 +174,7 @@ Public Class ChartPane
         End Try
     End Sub
 
-    Private Sub radMenuItem23_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub radMenuItem23_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_Show_PropertysChart("header")
         Catch ex As Exception
@@ -182,7 +182,7 @@ Public Class ChartPane
         End Try
     End Sub
 
-    Private Sub radMenuItem24_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub radMenuItem24_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_Show_PropertysChart("footer")
         Catch ex As Exception
@@ -194,12 +194,13 @@ Public Class ChartPane
 
     End Sub
 
-    Private Sub radMenuItem26_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub radMenuItem26_Click(sender As System.Object, e As System.EventArgs)
         Try
             For i As Integer = 0 To TChart1.Tools.Count - 1
                 If TChart1.Tools.Item(i).Description.ToString = "Data Table" Then
                     TChart1.Tools.RemoveAt(i)
                     TChart1.Refresh()
+                    Exit Sub
                 End If
             Next i
             Dim dt As Tools.DataTableTool
@@ -212,12 +213,13 @@ Public Class ChartPane
         End Try
     End Sub
 
-    Private Sub radMenuItem27_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub radMenuItem27_Click(sender As System.Object, e As System.EventArgs)
         Try
             For i As Integer = 0 To TChart1.Tools.Count - 1
                 If TChart1.Tools.Item(i).Description.ToString = "Transpose Series" Then
                     TChart1.Tools.RemoveAt(i)
                     TChart1.Refresh()
+                    Exit Sub
                 End If
             Next i
             Dim dt As New Tools.SeriesTranspose(TChart1.Chart)
@@ -232,7 +234,7 @@ Public Class ChartPane
 
     End Sub
 
-    Private Sub radMenuItem29_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub Button26_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_OpenWeb("Doku")
         Catch ex As Exception
@@ -240,7 +242,7 @@ Public Class ChartPane
         End Try
     End Sub
 
-    Private Sub radMenuItem30_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub Button27_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_OpenWeb("Fragen")
         Catch ex As Exception
@@ -248,7 +250,7 @@ Public Class ChartPane
         End Try
     End Sub
 
-    Private Sub radMenuItem31_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub Button28_Click(sender As System.Object, e As System.EventArgs)
         Try
             CvO_OpenWeb("Video")
         Catch ex As Exception
@@ -256,7 +258,7 @@ Public Class ChartPane
         End Try
     End Sub
 
-    Private Sub radMenuItem11_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub btn_AdxRibbonDropDown_Click2(sender As System.Object, e As System.EventArgs)
         Try
             If TChart1.Dock <> DockStyle.Fill Then
                 TChart1.Dock = DockStyle.Fill
@@ -270,7 +272,7 @@ Public Class ChartPane
     ''' Acts only from the filled state, so repeated clicks do not resize again. The chart is docked
     ''' left and made square, so 300 pixels high gives 300 wide.
     ''' </summary>
-    Private Sub radMenuItem12_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub Button127_Click(sender As System.Object, e As System.EventArgs)
         Try
             If TChart1.Dock = DockStyle.Fill Then
                 TChart1.Dock = DockStyle.Left
@@ -286,7 +288,7 @@ Public Class ChartPane
     ''' Works as a toggle. If a Magnify Tool is present it is removed and the method returns;
     ''' otherwise a new one is added.
     ''' </summary>
-    Private Sub radMenuItem13_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub Button125_Click(sender As System.Object, e As System.EventArgs)
         Try
             For i As Integer = 0 To TChart1.Tools.Count - 1
                 If TChart1.Tools.Item(i).Description.ToString = "Magnify Tool" Then
@@ -315,7 +317,7 @@ Public Class ChartPane
     ''' Switching to 3D also shows both depth axes; switching back leaves their visibility as it
     ''' was.
     ''' </summary>
-    Private Sub radMenuItem14_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub Button130_Click(sender As System.Object, e As System.EventArgs)
         Try
             If TChart1.Aspect.View3D = False Then
                 TChart1.Aspect.View3D = True
@@ -361,9 +363,9 @@ Public Class ChartPane
             ' TChart1, so it runs first and activates the selector before TChart1_Click sees the
             ' click. Calling InitializeChart a second time would attach TChart1_Click again.
             AddHandler TChart1.MouseClick, AddressOf TChart1_Click
-            ' A key of "Test" marks the header and pane text as a test version. Any other key
-            ' leaves both empty, while the header stays visible.
-            If CvO.CvO_Rbx_LizensKey = "Test" Then
+            ' A licence type of "Test" marks the header and pane text as a test version. Any
+            ' other type leaves both empty, while the header stays visible.
+            If CvO.CvO_Rbx_LizensTyp = "Test" Then
                 TChart1.Header.Text = "Chartvizer Office Testversion"
                 TChart1.Header.Visible = True
                 Me.Text = "Chartvizer Office Testversion"
@@ -416,33 +418,33 @@ Public Class ChartPane
             AddHandler RadMenuItem2.Click, AddressOf radMenuItem2_Click
             AddHandler RadMenuItem3.Click, AddressOf radMenuItem3_Click
             AddHandler RadMenuItem4.Click, AddressOf radMenuItem4_Click
-            AddHandler RadMenuItem5.Click, AddressOf radMenuItem5_Click
+            AddHandler RadMenuItem5.Click, AddressOf Button19_Click
             AddHandler RadMenuItem6.Click, AddressOf radMenuItem6_Click
             AddHandler RadMenuItem7.Click, AddressOf radMenuItem7_Click
             AddHandler RadMenuItem8.Click, AddressOf radMenuItem8_Click
             AddHandler RadMenuItem9.Click, AddressOf radMenuItem9_Click
-            AddHandler RadMenuItem10.Click, AddressOf radMenuItem10_Click
-            AddHandler RadMenuItem11.Click, AddressOf radMenuItem11_Click
-            AddHandler RadMenuItem12.Click, AddressOf radMenuItem12_Click
-            AddHandler RadMenuItem13.Click, AddressOf radMenuItem13_Click
-            AddHandler RadMenuItem14.Click, AddressOf radMenuItem14_Click
-            AddHandler RadMenuItem15.Click, AddressOf radMenuItem15_Click
+            AddHandler RadMenuItem10.Click, AddressOf Button123_Click
+            AddHandler RadMenuItem11.Click, AddressOf btn_AdxRibbonDropDown_Click2
+            AddHandler RadMenuItem12.Click, AddressOf Button127_Click
+            AddHandler RadMenuItem13.Click, AddressOf Button125_Click
+            AddHandler RadMenuItem14.Click, AddressOf Button130_Click
+            AddHandler RadMenuItem15.Click, AddressOf Button219_Click
             AddHandler RadMenuItem16.Click, AddressOf radMenuItem16_Click
-            AddHandler RadMenuItem17.Click, AddressOf radMenuItem17_Click
+            AddHandler RadMenuItem17.Click, AddressOf Button34_Click
             AddHandler RadMenuItem18.Click, AddressOf radMenuItem18_Click
             AddHandler RadMenuItem19.Click, AddressOf radMenuItem19_Click
-            AddHandler RadMenuItem20.Click, AddressOf radMenuItem20_Click
-            AddHandler RadMenuItem21.Click, AddressOf radMenuItem21_Click
-            AddHandler RadMenuItem22.Click, AddressOf radMenuItem22_Click
+            AddHandler RadMenuItem20.Click, AddressOf btn_AdxRibbonDropDown_Click
+            AddHandler RadMenuItem21.Click, AddressOf Button121_Click
+            AddHandler RadMenuItem22.Click, AddressOf SchaubildauszoomenToolStripMenuItem1_Click
             AddHandler RadMenuItem23.Click, AddressOf radMenuItem23_Click
             AddHandler RadMenuItem24.Click, AddressOf radMenuItem24_Click
             AddHandler RadMenuItem25.Click, AddressOf radMenuItem25_Click
             AddHandler RadMenuItem26.Click, AddressOf radMenuItem26_Click
             AddHandler RadMenuItem27.Click, AddressOf radMenuItem27_Click
             AddHandler RadMenuItem28.Click, AddressOf radMenuItem28_Click
-            AddHandler RadMenuItem29.Click, AddressOf radMenuItem29_Click
-            AddHandler RadMenuItem30.Click, AddressOf radMenuItem30_Click
-            AddHandler RadMenuItem31.Click, AddressOf radMenuItem31_Click
+            AddHandler RadMenuItem29.Click, AddressOf Button26_Click
+            AddHandler RadMenuItem30.Click, AddressOf Button27_Click
+            AddHandler RadMenuItem31.Click, AddressOf Button28_Click
 
         Catch ex As Exception
             CvO_ErrorLog(ex)
@@ -498,6 +500,8 @@ Public Class ChartPane
 
                 ' ListBox2 indices must follow this order: Left 0, Top 1, Right 2, Bottom 3, Depth
                 ' 4, DepthTop 5.
+                ' The list is filled only when its group is opened; an empty one is filled first.
+                If PropertyPane.ListBox2.Items.Count = 0 Then CvO_CountAxis()
                 If sender.Equals(TChart1.Axes.Bottom) Then
                     PropertyPane.ListBox2.SelectedIndex = 3
                 End If
@@ -554,6 +558,12 @@ Public Class ChartPane
                     .Active = True
                 End With
             ElseIf e.Button = MouseButtons.Right Then
+                ' The legend menu acts on the entry selected in PropertyPane.ListBox31, and the
+                ' chart's own legend is its first entry, "Standard Legende".
+                Dim PropPane As PropertyPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem4.TaskPaneInstance, PropertyPane)
+                If PropPane.ListBox31.Items.Count = 0 Then CvO_Count_Legendes()
+                PropPane.ListBox31.SelectedIndex = 0
+                CvO_ShowLegendSelected(PropPane.ListBox31.SelectedItem, PropPane.ListBox31.SelectedItem.ToString)
                 CvO_ShowPopUp("Legend", sender, 0, 0)
 
             End If
@@ -1101,4 +1111,170 @@ Public Class ChartPane
             CvO_ErrorLog(ex)
         End Try
     End Sub
+#Region "Context menu targets"
+
+    ' Click targets of the chart, axis and legend menus built by CvO_ShowPopUp (CvO.Handler.vb).
+    ' The chart menu's other entries run the radMenuItemN handlers above under their menu names.
+
+    Public Sub Button20_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_SaveFile("CvO_File")
+    End Sub
+
+    ''' <summary>
+    ''' Runs an axis function of module CvO on the axis the axis menu was opened for: both callers
+    ''' of CvO_ShowPopUp("Axen") pass the entry selected in PropertyPane.ListBox2, which
+    ''' CvO_GetActiveAxis2 reads back. Some of those functions match the axis by their Axis
+    ''' argument and some by Title, so the axis name is passed as both.
+    ''' </summary>
+    Public Sub CvO_AxisJob(ByVal Job As Func(Of Object, String, Boolean))
+        Try
+            Dim AxisName As String = CvO_GetActiveAxis2()
+            If AxisName IsNot Nothing Then
+                Job(AxisName, AxisName)
+                TChart1.Refresh()
+            End If
+        Catch ex As Exception
+            CvO_ErrorLog(ex)
+        End Try
+    End Sub
+
+    Public Sub schbildeinstellungen(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ShowAxisSelectedPropertys()
+    End Sub
+
+    Public Sub vertikaleAchsenEinstellungen(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AddNewAxis("Vertikal")
+    End Sub
+
+    Public Sub horizontaleAchsenEinstellungen(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AddNewAxis("Horizontal")
+    End Sub
+
+    ' Axis menu "Löschen": only custom axes (index above 5) can be deleted.
+    Public Sub IfChart_Then_ResizeChart(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(Function(a, t) CvO_DeleteAxis(CvO_GetActiveAxis()))
+    End Sub
+
+    ' Axis menu "Sichtbar": shows or hides the axis.
+    Public Sub Show_Axis(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(Function(a, t)
+                        For i As Integer = 0 To TChart1.Axes.Count - 1
+                            If TChart1.Axes(i).TitleOrName = t Then TChart1.Axes(i).Visible = Not TChart1.Axes(i).Visible
+                        Next
+                        Return True
+                    End Function)
+    End Sub
+
+    ' Axis menu "Position": start (Ende False) or end of the axis in percent of the chart.
+    Public Sub CvO_AxisPosition(ByVal Ende As Boolean)
+        CvO_AxisJob(Function(a, t)
+                        Dim Wert As String = InputBox(If(Ende, "Ende", "Anfang") & " der Achse in % (0 - 100):", "Chartvizer: " & t)
+                        If Not IsNumeric(Wert) Then Return False
+                        For i As Integer = 0 To TChart1.Axes.Count - 1
+                            If TChart1.Axes(i).TitleOrName = t Then
+                                If Ende Then TChart1.Axes(i).EndPosition = CDbl(Wert) Else TChart1.Axes(i).StartPosition = CDbl(Wert)
+                            End If
+                        Next
+                        Return True
+                    End Function)
+    End Sub
+
+    ' Axis menu "Titel > Bezeichnung": asks for the axis title. Cancel keeps the old one.
+    Public Sub Change_AxisTitle(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(Function(a, t)
+                        Dim Titel As String = InputBox("Geben Sie den Titel an:", "Chartvizer: " & t, t)
+                        Return Titel <> "" AndAlso CvO_ChangeAxisTitle(a, Titel)
+                    End Function)
+    End Sub
+
+    Public Sub Change_WorksheetCell(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(AddressOf CvO_SetAxisLabelAlternate)
+    End Sub
+
+    Public Sub change_ifchartr(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(AddressOf CvO_SetAxisLabelExponentiell)
+    End Sub
+
+    Public Sub Label_Differ2_ON(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(AddressOf CvO_SetAxisLabelAlignment)
+    End Sub
+
+    Public Sub Draw_Axis_Xvalue(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(AddressOf CvO_LogAxis)
+    End Sub
+
+    Public Sub Change_Direction(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(AddressOf CvO_InvertAxis)
+    End Sub
+
+    ' Axis menu "Skala > Automatisch": a key other than Maximum, Minimum or Custom toggles Automatic.
+    Public Sub ChartAreaChange(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(Function(a, t) CvO_ChangeAxisScale("Automatic", a, t))
+    End Sub
+
+    Public Sub Switch_Max_ScaleOn(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(Function(a, t) CvO_ChangeAxisScale("Maximum", a, t))
+    End Sub
+
+    Public Sub Switch_Min_ScaleOn(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(Function(a, t) CvO_ChangeAxisScale("Minimum", a, t))
+    End Sub
+
+    Public Sub Change_Max_Scale_Offset(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(AddressOf CvO_SetAxisMaxOffSet)
+    End Sub
+
+    Public Sub Change_Max_Scale_Round(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(AddressOf CvO_SetAxisMaxRound)
+    End Sub
+
+    Public Sub Change_Min_Scale_Offset(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(AddressOf CvO_SetAxisMinOffSet)
+    End Sub
+
+    Public Sub Change_Min_Scale_Round(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(AddressOf CvO_SetAxisMinRound)
+    End Sub
+
+    Public Sub Draw_Axis_Breaks(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(AddressOf Cvo_BreakAxis)
+    End Sub
+
+    Public Sub Toolbar_Format_ON(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AxisJob(AddressOf CvO_ScrollAxis)
+    End Sub
+
+    ' Legend menu: these act on the legend selected in PropertyPane.ListBox31 (TChart1_ClickLegend
+    ' selects the chart's standard legend before the menu opens).
+    Public Sub Show_Legends(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_Series_Legende_Visible()
+    End Sub
+
+    Public Sub Legend_To_Left(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_Series_Legend_Position("Left")
+    End Sub
+
+    Public Sub Legend_To_Right(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_Series_Legend_Position("Right")
+    End Sub
+
+    Public Sub Legend_To_Bottom(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_Series_Legend_Position("Bottom")
+    End Sub
+
+    Public Sub Legend_To_Top(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_Series_Legend_Position("Top")
+    End Sub
+
+    ' Legend menu "Extra Legende": an extra legend for the series selected in the Workplace list.
+    Public Sub extendedLegend(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_Series_Legend_AddExtra()
+    End Sub
+
+    ' Legend menu "Beschriftung > Titel": the legend lists the series titles.
+    Public Sub UseTitles(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_Series_Legend_Typ("Titel")
+    End Sub
+
+#End Region
 End Class

@@ -274,8 +274,8 @@ Partial Friend Module CvO
 
 
                 ' Example with caption "B", values "C" and "D", 1 and 10:
-                ' "$B$1:$B$10;$C$1:$C$10;$D$1:$D$10".
-                Return "$" & CaptionFeld & "$" & Column0 & ":" & "$" & CaptionFeld & "$" & ColumnN & ";" & "$" & ValueFeld1 & "$" & Column0 & ":" & "$" & ValueFeld1 & "$" & ColumnN & ";" & "$" & ValueFeld2 & "$" & Column0 & ":" & "$" & ValueFeld2 & "$" & ColumnN
+                ' "$B$1:$B$10,$C$1:$C$10,$D$1:$D$10" (Excel joins range areas with a comma).
+                Return "$" & CaptionFeld & "$" & Column0 & ":" & "$" & CaptionFeld & "$" & ColumnN & "," & "$" & ValueFeld1 & "$" & Column0 & ":" & "$" & ValueFeld1 & "$" & ColumnN & "," & "$" & ValueFeld2 & "$" & Column0 & ":" & "$" & ValueFeld2 & "$" & ColumnN
             End If
 
 
@@ -591,7 +591,7 @@ Partial Friend Module CvO
             sevZIP_SetRootDir(RootDir)
             Dim Password As String = "ZIP-PASSWORD-PLACEHOLDER"
             ' The archive goes to tmp\CvOLiz.zip with AES-256 encryption at compression level 6.
-            sevZip_SetEncryption(EncryptMode.emAES256)
+            sevZip_SetEncryption(EncryptMode.AES256)
             Dim FileNumber As Long = sevZIP_ZipFile(GoalFile, Sourcefile, Password, 1, 0)
             ' Deletes CvOLiz.txt under Liztmp by its fixed name, whatever File was; reached only
             ' if zipping did not throw.

@@ -390,15 +390,17 @@ Partial Module CvO
             If Lang = "DE" Then
                 '' default for CvO
                 CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
+                CurrentThread.CurrentUICulture = CurrentThread.CurrentCulture
 
             ElseIf Lang = "EN" Then
-                ' Only this thread's CurrentCulture changes, which governs how numbers and dates
-                ' are formatted and parsed. CurrentUICulture, which resource lookup uses, is not
-                ' set here.
+                ' This thread's CurrentCulture governs formatting and which strings the messages
+                ' take; CurrentUICulture governs resource lookup.
                 CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+                CurrentThread.CurrentUICulture = CurrentThread.CurrentCulture
             Else
                 '' also DE for unsupported Lang Codes
                 CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("de-DE")
+                CurrentThread.CurrentUICulture = CurrentThread.CurrentCulture
             End If
 
         Catch ex As Exception

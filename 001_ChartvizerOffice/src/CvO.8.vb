@@ -7,11 +7,8 @@ Imports System.Threading
 
 Partial Module CvO
 
-    Public CvO_DigiCounter As Integer
 
-    Friend CvO_ToolMode As String
 
-    Private SeriesSource_SeriesIndex As Integer
 
     'Erstellt eine Lizenzformular für Shareware Online
     Function CvO_ShowLicenseInstaller() As Boolean

@@ -121,7 +121,7 @@ EndRoutine:
    ' Define Axis
    Public Function CvO_Digitizer_DefineAchsen() As Boolean
       Try
-         Dim Rp As RibbonPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, RibbonPane)
+         Dim Rp As ChartPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane)
          Dim PP As PropertyPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem4.TaskPaneInstance, PropertyPane)
          Dim WS As WorkplacePane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem2.TaskPaneInstance, WorkplacePane)
 
@@ -340,17 +340,18 @@ EndRoutine:
                GoTo ExportPDF
          End Select
          GoTo EndRoutine
-
 ExportPDF:
          cP.SaveFileDialog1.Filter = "PDF (*.pdf)|*.pdf"
          cP.SaveFileDialog1.ShowDialog()
          cP.TChart1.Export.Image.PDF.Save(cP.SaveFileDialog1.FileName)
 
+         GoTo EndRoutine
 ExportEPS:
          cP.SaveFileDialog1.Filter = "Postscript (*.eps)|*.eps"
          cP.SaveFileDialog1.ShowDialog()
          cP.TChart1.Export.Image.EPS.Save(cP.SaveFileDialog1.FileName)
 
+         GoTo EndRoutine
 ExportText:
          cP.SaveFileDialog1.Filter = "Text (*.txt)|*.txt"
          cP.SaveFileDialog1.ShowDialog()
@@ -365,6 +366,7 @@ ExportText:
             .Save(cP.SaveFileDialog1.FileName)
          End With
 
+         GoTo EndRoutine
 ExportXML:
          cP.SaveFileDialog1.Filter = "XML (*.xml)|*.xml"
          cP.SaveFileDialog1.ShowDialog()
@@ -377,6 +379,7 @@ ExportXML:
             .Save(cP.SaveFileDialog1.FileName)
          End With
 
+         GoTo EndRoutine
 ExportHTML:
          cP.SaveFileDialog1.Filter = "HTML (*.html)|*.html"
          cP.SaveFileDialog1.ShowDialog()

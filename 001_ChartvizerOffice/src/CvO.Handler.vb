@@ -193,10 +193,12 @@ Partial Module CvO
                     AddHandler itmz9_0.Click, AddressOf task.Button125_Click
 
                     ' Print is nested inside View, not at the top level. It holds landscape,
-                    ' portrait, PDF and Postscript, and only PDF and Postscript carry handlers.
+                    ' portrait, PDF and Postscript.
                     itmz1.Items.Add(itmz9)
                     itmz9.Items.Add(ItmZ12)
+                    AddHandler ItmZ12.Click, AddressOf task.radMenuItem9_Click
                     itmz9.Items.Add(ItmZ13)
+                    AddHandler ItmZ13.Click, AddressOf task.radMenuItem8_Click
                     itmz9.Items.Add(itmz10)
                     AddHandler itmz10.Click, AddressOf task.Button123_Click
                     itmz9.Items.Add(itmz11_0)
@@ -213,7 +215,9 @@ Partial Module CvO
                     itmz4_1.Items.Add(itmz3)
                     AddHandler itmz3.Click, AddressOf task.SchaubildauszoomenToolStripMenuItem1_Click
                     itmz4_1.Items.Add(itmz7_0)
+                    AddHandler itmz7_0.Click, AddressOf task.radMenuItem23_Click
                     itmz4_1.Items.Add(itmz7_1)
+                    AddHandler itmz7_1.Click, AddressOf task.radMenuItem24_Click
 
                     ' Tools holds the Digitizer entry.
                     itmz5_1.Items.Add(itmz8_6)
@@ -221,9 +225,10 @@ Partial Module CvO
 
                     task.RadMainContext.Items.Add(itmz6_1)
                     itmz6_1.Items.Add(itmz6_0)
-                    AddHandler itmz8_6.Click, AddressOf task.Button34_Click
+                    AddHandler itmz6_0.Click, AddressOf task.radMenuItem26_Click
 
                     itmz6_1.Items.Add(itmz6_2)
+                    AddHandler itmz6_2.Click, AddressOf task.radMenuItem27_Click
 
                     ' Help holds documentation, forum, video and licence request, in that order.
                     task.RadMainContext.Items.Add(itmz8)
@@ -234,6 +239,7 @@ Partial Module CvO
                     itmz8.Items.Add(itmz8_2)
                     AddHandler itmz8_2.Click, AddressOf task.Button28_Click
                     itmz8.Items.Add(itmz8_3)
+                    AddHandler itmz8_3.Click, AddressOf CvO_MenuItem_Click
 
                     ' Opens the menu at the cursor position captured before the items were built.
                     task.RadMainContext.Show(x3, y3)
@@ -579,6 +585,7 @@ Partial Module CvO
                     AddHandler Dat15.Click, AddressOf wpTask.Button41_Click
 
                     Dat14.Items.Add(Dat16)
+                    AddHandler Dat16.Click, Sub(s, e) wpTask.CvO_ShowGraphenGroup(3)
 
                     Dat14.Items.Add(Dat17)
                     AddHandler Dat17.Click, AddressOf wpTask.Button43_Click
@@ -589,12 +596,12 @@ Partial Module CvO
                     Dat14.Items.Add(Dat19)
                     AddHandler Dat19.Click, AddressOf wpTask.Button45_Click
                     Dat14.Items.Add(Dat20)
-                    AddHandler Dat19.Click, AddressOf wpTask.Button46_Click
+                    AddHandler Dat20.Click, AddressOf wpTask.Button46_Click
                     Dat14.Items.Add(Dat21)
                     AddHandler Dat21.Click, AddressOf wpTask.Button49_Click
 
                     Dat14.Items.Add(Dat24)
-                    AddHandler Dat21.Click, AddressOf wpTask.Button97_Click
+                    AddHandler Dat24.Click, AddressOf wpTask.Button97_Click
 
                     ' The active-axis submenu holds vertical (left, right, both, custom),
                     ' horizontal (bottom, top, both, custom) and depth. The custom entry cb18_6 is
@@ -605,8 +612,7 @@ Partial Module CvO
                     cba6_1.Items.Add(cba6_2)
                     AddHandler cba6_2.Click, AddressOf wpTask.Button57_Click
                     cba6_1.Items.Add(cba6_3)
-                    ' The "both axes" entries of the vertical and horizontal submenus share
-                    ' Button56_Click, so both run the same action.
+                    ' The "both axes" entries: Button56_Click for vertical, a lambda for horizontal.
                     AddHandler cba6_3.Click, AddressOf wpTask.Button58_Click
                     cba6_1.Items.Add(cba6_4)
                     AddHandler cba6_4.Click, AddressOf wpTask.Button56_Click
@@ -621,7 +627,7 @@ Partial Module CvO
                     AddHandler cba7_2.Click, AddressOf wpTask.Button59_Click
 
                     cba7.Items.Add(cba7_3)
-                    AddHandler cba7_3.Click, AddressOf wpTask.Button56_Click
+                    AddHandler cba7_3.Click, Sub(s, e) wpTask.CvO_SetSeriesAxis(Nothing, Steema.TeeChart.Styles.HorizontalAxis.Both)
                     cba7.Items.Add(cba7_4)
                     AddHandler cba7_4.Click, AddressOf wpTask.Button68_Click
 
@@ -629,9 +635,11 @@ Partial Module CvO
                     ' cb18_2 is added later and so comes last.
                     cba6.Items.Add(cba8_0_0)
                     cba8_0_0.Items.Add(cba8_0_1)
-                    AddHandler cba7_4.Click, AddressOf wpTask.Button60_Click
+                    AddHandler cba8_0_1.Click, Sub(s, e) wpTask.CvO_SetSeriesDepth(True, False)
                     cba8_0_0.Items.Add(cba8_0_2)
+                    AddHandler cba8_0_2.Click, Sub(s, e) wpTask.CvO_SetSeriesDepth(False, True)
                     cba8_0_0.Items.Add(cba8_0_3)
+                    AddHandler cba8_0_3.Click, Sub(s, e) wpTask.CvO_SetSeriesDepth(True, True)
 
                     ' Functions holds Analyse first and Standard second, in the order added.
                     wpTask.RadMainContext.Items.Add(cba8)
@@ -653,7 +661,7 @@ Partial Module CvO
                     ' trend, standard deviation, variance.
                     cba8_1.Items.Add(cba10)
                     cba10.Items.Add(cba10_1)
-                    AddHandler cba9_5.Click, AddressOf wpTask.Button80_Click
+                    AddHandler cba10_1.Click, AddressOf wpTask.Button80_Click
 
                     cba10.Items.Add(cba10_3)
                     AddHandler cba10_3.Click, AddressOf wpTask.Button85_Click
@@ -687,6 +695,7 @@ Partial Module CvO
                     AddHandler cba11_3.Click, AddressOf wpTask.Button159_Click
 
                     cba11.Items.Add(cba11_4)
+                    AddHandler cba11_4.Click, AddressOf wpTask.Button78_Click
 
                     cba11.Items.Add(cba12)
                     AddHandler cba12.Click, AddressOf wpTask.Button82_Click
@@ -726,7 +735,7 @@ Partial Module CvO
                     ' legend entry runs extendedLegend, the same method the Legend mode uses.
                     wpTask.RadMainContext.Items.Add(cb21)
                     cb21.Items.Add(cb21_1)
-                    AddHandler cba7_4.Click, AddressOf wpTask.Button47_Click
+                    AddHandler cb21_1.Click, AddressOf wpTask.Button47_Click
 
                     cb21.Items.Add(cb23_0)
                     AddHandler cb23_0.Click, AddressOf wpTask.extendedLegend
@@ -895,15 +904,19 @@ Partial Module CvO
                     task.RadMainContext.Items.Add(_3chs)
                     AddHandler _3chs.Click, AddressOf task.schbildeinstellungen
                     _1chs.Items.Add(_4chs)
+                    AddHandler _4chs.Click, AddressOf task.Show_Axis
                     _1chs.Items.Add(_5chs)
                     _5chs.Items.Add(_6chs)
                     AddHandler _6chs.Click, AddressOf task.vertikaleAchsenEinstellungen
                     _5chs.Items.Add(_6ch1s)
                     AddHandler _6ch1s.Click, AddressOf task.horizontaleAchsenEinstellungen
                     _5chs.Items.Add(_6ch2s)
+                    AddHandler _6ch2s.Click, Sub(s, e) CvO_AddNewAxis("Tiefe")
                     _1chs.Items.Add(_6ch3s)
                     _6ch3s.Items.Add(_7chs1s)
+                    AddHandler _7chs1s.Click, Sub(s, e) task.CvO_AxisPosition(False)
                     _6ch3s.Items.Add(_7chs2s)
+                    AddHandler _7chs2s.Click, Sub(s, e) task.CvO_AxisPosition(True)
                     _1chs.Items.Add(sep1)
                     _1chs.Items.Add(_8chs)
                     AddHandler _8chs.Click, AddressOf task.IfChart_Then_ResizeChart
@@ -913,7 +926,7 @@ Partial Module CvO
                     task.RadMainContext.Items.Add(_10chs)
                     _10chs.Items.Add(_9chs)
                     _9chs.Items.Add(_13chs)
-                    AddHandler _13chs.Click, AddressOf task.Show_Legends
+                    AddHandler _13chs.Click, AddressOf task.Change_AxisTitle
                     _9chs.Items.Add(_12ch1)
                     ' CvO_Label_ON, and CvO_Change_Increment further down, are handlers in this
                     ' module rather than on the pane. A change to either one affects every menu
@@ -955,9 +968,9 @@ Partial Module CvO
                     _24chs.Items.Add(_25chs)
                     AddHandler _25chs.Click, AddressOf task.Switch_Min_ScaleOn
                     _24chs.Items.Add(_26chs)
-                    AddHandler _26chs.Click, AddressOf task.Change_Max_Scale_Offset
+                    AddHandler _26chs.Click, AddressOf task.Change_Min_Scale_Offset
                     _24chs.Items.Add(_27chs)
-                    AddHandler _27chs.Click, AddressOf task.Change_Max_Scale_Round
+                    AddHandler _27chs.Click, AddressOf task.Change_Min_Scale_Round
                     _18chs.Items.Add(sep1)
 
                     ' Tools holds axis breaks and scroll.
@@ -1102,7 +1115,13 @@ Partial Module CvO
                     AddHandler LegendenText1_2_3.Click, AddressOf task.Legend_To_Bottom
                     AddHandler LegendenText1_2_4.Click, AddressOf task.Legend_To_Top
                     AddHandler cba7.Click, AddressOf task.extendedLegend
-                    AddHandler LegendenText0.Click, AddressOf task.UseTitles
+                    AddHandler LegendenText1_2_5.Click, Sub(s, e) CvO_ShowLegendSelectedPropertys()
+                    AddHandler LegendenText2.Click, Sub(s, e) CvO_ShowLegendSelectedPropertys()
+                    AddHandler LegendenText2_1_1.Click, Sub(s, e) CvO_Series_Legend_Typ("Value")
+                    AddHandler LegendenText2_1_2.Click, Sub(s, e) CvO_Series_Legend_Typ("LastValue")
+                    AddHandler LegendenText2_1_3.Click, Sub(s, e) CvO_Series_Legend_Typ("Palette")
+                    AddHandler LegendenText4.Click, Sub(s, e) CvO_Series_Legend_Delete()
+                    AddHandler LegendenText3_1.Click, AddressOf task.UseTitles
 
                     ' Opens the legend menu at the captured cursor position.
                     task.RadMainContext.Show(x5, y5)
@@ -1218,5 +1237,33 @@ Partial Module CvO
         End Try
 
     End Function
+
+    ''' <summary>
+    ''' Chart menu entries that module CvO serves itself: "Lizenzanfrage" opens the licence form
+    ''' (as ribbon button 180 does); the other entry wired here, "Neu", starts an empty chart (as
+    ''' ribbon button 194 does).
+    ''' </summary>
+    Private Sub CvO_MenuItem_Click(ByVal sender As Object, ByVal e As EventArgs)
+        Try
+            If CType(sender, RadMenuItem).Text = "Lizenzanfrage" Then
+                Dim LizensForm As New CvO_LizensCheck
+                LizensForm.Show()
+            Else
+                CvO_NewChart()
+            End If
+        Catch ex As Exception
+            CvO_ErrorLog(ex)
+        End Try
+    End Sub
+
+    ' Axis menu "Titel > Anzeigen": shows or hides the title of the menu's axis.
+    Private Sub CvO_Label_ON(ByVal sender As Object, ByVal e As EventArgs)
+        TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane).CvO_AxisJob(AddressOf CvO_ViewAxisTitle)
+    End Sub
+
+    ' Axis menu "Typen > Inkrement": asks for the step between the labels of the menu's axis.
+    Private Sub CvO_Change_Increment(ByVal sender As Object, ByVal e As EventArgs)
+        TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane).CvO_AxisJob(AddressOf CvO_IncrementAxis)
+    End Sub
 
 End Module

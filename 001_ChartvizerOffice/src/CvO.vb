@@ -37,19 +37,6 @@ Module CvO
     Private _x_Axis_IsDateTime As Boolean
     Private _y_Axis_IsDateTime As Boolean
     Private _z_Axis_IsDateTime As Boolean
-    Private _seriesSource_CaptionFeld As String
-    Private _seriesSource_Column0 As Integer
-    Private _seriesSource_ColumnN As Integer
-    Private _seriesSource_GraphenTyp As String
-    Private _seriesSource_SeriesIndex As Integer
-    Private _seriesSource_SeriesTyp As String
-    Private _seriesSource_ValueFeld1 As String
-    Private _seriesSource_ValueFeld2 As String
-    Private _seriesSource_ValueFeld3 As String
-    Private _seriesSource_ValueFeld4 As String
-    Private _seriesSource_ValueFeld5 As String
-    Private _seriesSource_ZeileSpalte As Boolean
-    Private _cvO_SelectorPresent As Boolean = False
     Private m_AddSeries_DataTimeColumn As Integer
     Private m_AddSeries_DataTimeRow As Integer
     Private m_CvO_DigiCounter As Integer
@@ -146,7 +133,7 @@ Module CvO
     ''' Boolean returns and parameters in these declarations are marshalled as a 4-byte Win32 BOOL
     ''' by default.
     ''' </summary>
-    Public Declare Function sevZIP_Init Lib "sevZip40.dll" Alias "InitZip" (ByRef sInit As String) As Boolean
+    Public Declare Function sevZIP_Init Lib "sevZip40.dll" Alias "InitZip" (<MarshalAs(UnmanagedType.LPStr)> ByRef sInit As String) As Boolean
     Public Declare Function sevZip_IsPasswordProtected Lib "sevZip40.dll" Alias "IsPasswordProtected" (ByRef sZipFile As String) As Boolean
     Public Declare Function sevZip_IsZipFile Lib "sevZip40.dll" Alias "IsZipFile" (ByRef sZipFile As String) As Boolean
     Public Declare Function sevZip_OpenZip Lib "sevZip40.dll" Alias "OpenZip" (ByRef sZipFile As String) As Integer
@@ -173,7 +160,7 @@ Module CvO
     ''' <summary>
     ''' The export looked up is SaveFolderLocation, not SetRootDir.
     ''' </summary>
-    Public Declare Sub sevZIP_SetRootDir Lib "sevZip40.dll" Alias "SaveFolderLocation" (ByRef sRootPath As String)
+    Public Declare Sub sevZIP_SetRootDir Lib "sevZip40.dll" Alias "SaveFolderLocation" (<MarshalAs(UnmanagedType.LPStr)> ByRef sRootPath As String)
     Public Declare Function sevZIP_SetTempPath Lib "sevZip40.dll" Alias "SetTempPath" (ByRef sPath As String) As Boolean
     Public Declare Function sevZIP_UnZip Lib "sevZip40.dll" Alias "UnZip" (ByRef sZipFile As String, ByRef sDestPath As String, ByRef sPassword As String, ByVal nOverwriteState As Integer, ByVal hStatus As Integer) As Integer
     ''' <summary>
@@ -185,7 +172,7 @@ Module CvO
     Public Declare Function sevZIP_ZipAddFile Lib "sevZip40.dll" Alias "ZipAddFile" (ByRef sZipFile As String, ByRef sFilesToAdd As String, ByVal nOverwrite As Integer, ByVal hStatus As Integer) As Integer
     Public Declare Function sevZIP_ZipAddFileEx Lib "sevZip40.dll" Alias "ZipAddFileEx" (ByRef sZipFile As String, ByRef sFilesToAdd As String, ByRef sPassword As String, ByVal nOverwrite As Integer, ByVal hStatus As Integer) As Integer
     Public Declare Function sevZIP_ZipDeleteFile Lib "sevZip40.dll" Alias "ZipDeleteFile" (ByRef sZipFile As String, ByRef sFilesToDelete As String, ByVal hStatus As Integer) As Integer
-    Public Declare Function sevZIP_ZipFile Lib "sevZip40.dll" Alias "ZipFile" (ByRef sZipFile As String, ByRef sSourceFile As String, ByRef sPassword As String, ByVal nOverwrite As Integer, ByVal hStatus As Integer) As Integer
+    Public Declare Function sevZIP_ZipFile Lib "sevZip40.dll" Alias "ZipFile" (<MarshalAs(UnmanagedType.LPStr)> ByRef sZipFile As String, <MarshalAs(UnmanagedType.LPStr)> ByRef sSourceFile As String, <MarshalAs(UnmanagedType.LPStr)> ByRef sPassword As String, ByVal nOverwrite As Integer, ByVal hStatus As Integer) As Integer
     Public Declare Function sevZIP_ZipFileCount Lib "sevZip40.dll" Alias "ZipFileCount" (ByRef sZipFile As String) As Integer
     Public Declare Function sevZIP_ZipFileInfo Lib "sevZip40.dll" Alias "ZipFileInfo" (ByRef sZipFile As String, ByVal nIndex As Integer, ByVal hWnd As Integer) As Integer
     Public Declare Function sevZIP_ZipFileInfoEx Lib "sevZip40.dll" Alias "ZipFileInfoEx" (ByRef sZipFile As String, ByVal nIndex As Integer, <MarshalAs(UnmanagedType.AnsiBStr)> ByRef sBuffer As String) As Integer

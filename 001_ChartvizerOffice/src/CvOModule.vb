@@ -174,14 +174,11 @@ Partial Module CvO
     End Function
 
     'DataSource Aktualisieren
-    Dim SeriesSource_ZeileSpalte As Boolean
     ''' <summary>
     ''' SeriesSource_Column0 is added to the point index to form the row number. The three field
     ''' strings are prefixed to that number to build a cell address. For example, "B" with row 5
     ''' gives "B5".
     ''' </summary>
-    Public SeriesSource_Column0 As Integer
-    Dim SeriesSource_ValueFeld1, SeriesSource_ValueFeld2, SeriesSource_CaptionFeld As String
 
     Public Function CvO_SeriesDataSourceUpdate() As Boolean
         Try

@@ -17,7 +17,7 @@ Partial Public Class CvO_AddSeries
 #Region "Events"
 
 #Region "ChartListBox"
-    Private Sub ChartListBox1_DoubleClick(sender As Object, e As System.EventArgs)
+    Private Sub ChartListBox1_DoubleClick(sender As Object, e As System.EventArgs) Handles ChartListBox1.DoubleClick
         Try
             '## Show the Chart Editor
             ChartListBox1.ShowEditor()
@@ -37,14 +37,14 @@ Partial Public Class CvO_AddSeries
         End Try
     End Sub
 
-    Private Sub ChartListBox1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ChartListBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ChartListBox1.SelectedIndexChanged
     End Sub
 
     ''' <summary>
     ''' In Windows Forms a double click raises Click before DoubleClick. When both handlers are
     ''' attached, HideEditor runs first and ShowEditor then reopens the editor.
     ''' </summary>
-    Private Sub ChartListBox1_Click(sender As Object, e As EventArgs)
+    Private Sub ChartListBox1_Click(sender As Object, e As EventArgs) Handles ChartListBox1.Click
         Try
             '## Hide the Editor
             ChartListBox1.HideEditor()
@@ -56,7 +56,7 @@ Partial Public Class CvO_AddSeries
     End Sub
 
     'ChartListBox event triggered when ListBox is clicked to change the active state over the Series
-    Private Sub ChartListBox1_ChangeActive(sender As Object, e As Steema.TeeChart.NotifySeriesEventArgs)
+    Private Sub ChartListBox1_ChangeActive(sender As Object, e As Steema.TeeChart.NotifySeriesEventArgs) Handles ChartListBox1.ChangeActive
         ' The chart pane's TChart1 is refreshed so a series switched on or off in the list shows
         ' the change at once.
         Try
@@ -74,7 +74,7 @@ Partial Public Class CvO_AddSeries
         End Try
     End Sub
 
-    Private Sub ChartListBox1_EditSeries(sender As ChartListBox, s As Styles.Series)
+    Private Sub ChartListBox1_EditSeries(sender As ChartListBox, s As Styles.Series) Handles ChartListBox1.EditSeries
         Try
             '## Als Add-in Variable einbinden
             Dim CvO_PropertyPane As PropertyPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem4.TaskPaneInstance, PropertyPane)
@@ -94,7 +94,7 @@ Partial Public Class CvO_AddSeries
     End Sub
 #End Region
 
-    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox1.CheckedChanged
         Try
             ' Only checking the box triggers the caption check. Unchecking it calls nothing, so
             ' earlier caption data is left as it was.
@@ -112,7 +112,7 @@ Partial Public Class CvO_AddSeries
     ' ===================
     ' X - Werte Achse
     ' ===================
-    Private Sub ComboBox2_SelectionChangeCommitted(sender As Object, e As EventArgs)
+    Private Sub ComboBox2_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles ComboBox2.SelectionChangeCommitted
         Try
             '## Call From Module CvO_ImportSeries
             If CvO.ImportSeriesTyp = "Gantt" Then
@@ -132,7 +132,7 @@ Partial Public Class CvO_AddSeries
     ' ===================
     ' Y - Werte Achse
     ' ===================
-    Private Sub ComboBox3_SelectionChangeCommitted(sender As Object, e As EventArgs)
+    Private Sub ComboBox3_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles ComboBox3.SelectionChangeCommitted
         Try
             ' An empty label column is replaced with "auto" before the checks run, so a Y
             ' selection never leaves the caption blank.
@@ -170,7 +170,7 @@ Partial Public Class CvO_AddSeries
     ' ===================
     ' Y + Werte Achse
     ' ===================
-    Private Sub ComboBox4_SelectionChangeCommitted(sender As Object, e As EventArgs)
+    Private Sub ComboBox4_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles ComboBox4.SelectionChangeCommitted
         Try
             '## Call From Module CvO_ImportSeries
             Call CvO.CvO_AddSeriesChecks("SeriesValues", ComboBox4.Text, False)
@@ -244,7 +244,7 @@ Partial Public Class CvO_AddSeries
             End Select
 
             Select Case CvO.ImportSeriesTyp
-                Case "Contour"
+                Case "Contour", "Tower"
                     Me.RadButton3GraphenErstellen.Visible = True
             End Select
 
@@ -258,7 +258,7 @@ Partial Public Class CvO_AddSeries
     ' ===================
     ' Y - Werte Achse
     ' ===================
-    Private Sub ComboBox5_SelectionChangeCommitted(sender As Object, e As EventArgs)
+    Private Sub ComboBox5_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles ComboBox5.SelectionChangeCommitted
         Try
             '## Call From Module CvO_ImportSeries
             Call CvO.CvO_AddSeriesChecks("SeriesValues", ComboBox5.Text, False)
@@ -279,7 +279,7 @@ Partial Public Class CvO_AddSeries
     ' ===================
     ' Y + Werte Achse
     ' ===================
-    Private Sub ComboBox6_SelectionChangeCommitted(sender As Object, e As EventArgs)
+    Private Sub ComboBox6_SelectionChangeCommitted(sender As Object, e As EventArgs) Handles ComboBox6.SelectionChangeCommitted
         Try
             '## Call From Module CvO_ImportSeries
             Call CvO.CvO_AddSeriesChecks("SeriesValues", ComboBox6.Text, False)

@@ -37,7 +37,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub ComboBox7_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox7_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox7.SelectedIndexChanged
 
         Try
 
@@ -59,7 +59,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub CvO_AddSeries_FormClosed(sender As Object, e As FormClosedEventArgs)
+    Private Sub CvO_AddSeries_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
 
         Try
 
@@ -86,7 +86,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub CvO_AddSeries_Load(sender As Object, e As EventArgs)
+    Private Sub CvO_AddSeries_Load(sender As Object, e As EventArgs) Handles Me.Load
 
         Try
 
@@ -165,7 +165,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub DataGridView1_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs)
+    Private Sub DataGridView1_CellPainting(sender As Object, e As DataGridViewCellPaintingEventArgs) Handles DataGridView1.CellPainting
 
         ' Every cell repaint hides the preview chart, so the chart stays hidden while the grid is
         ' painting.
@@ -204,21 +204,21 @@ Partial Public Class CvO_AddSeries
 
 #Region "ChartListBox"
 
-    Private Sub ChartListBox1_DisplayMemberChanged(sender As Object, e As EventArgs)
+    Private Sub ChartListBox1_DisplayMemberChanged(sender As Object, e As EventArgs) Handles ChartListBox1.DisplayMemberChanged
 
 
     End Sub
 
-    Private Sub ChartListBox1_SelectedValueChanged(sender As Object, e As EventArgs)
+    Private Sub ChartListBox1_SelectedValueChanged(sender As Object, e As EventArgs) Handles ChartListBox1.SelectedValueChanged
 
     End Sub
 
-    Private Sub ChartListBox1_ValueMemberChanged(sender As Object, e As EventArgs)
+    Private Sub ChartListBox1_ValueMemberChanged(sender As Object, e As EventArgs) Handles ChartListBox1.ValueMemberChanged
 
 
     End Sub
 
-    Private Sub ChartListBox1_Leave(sender As Object, e As EventArgs)
+    Private Sub ChartListBox1_Leave(sender As Object, e As EventArgs) Handles ChartListBox1.Leave
 
         Try
             Dim PaneWorkplace As WorkplacePane
@@ -273,7 +273,7 @@ Partial Public Class CvO_AddSeries
 
 #Region "PageView"
 
-    Private Sub RadPageView1_SelectedPageChanged(sender As Object, e As EventArgs)
+    Private Sub RadPageView1_SelectedPageChanged(sender As Object, e As EventArgs) Handles RadPageView1.SelectedPageChanged
 
         Try
 
@@ -308,7 +308,7 @@ Partial Public Class CvO_AddSeries
     End Sub
 
 
-    Private Sub RadMenuButtonItem1_Click_1(sender As Object, e As EventArgs)
+    Private Sub RadMenuButtonItem1_Click_1(sender As Object, e As EventArgs) Handles RadMenuButtonItem1.Click
 
         Try
 
@@ -334,7 +334,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub RadMenuButtonItem2_Click(sender As Object, e As EventArgs)
+    Private Sub RadMenuButtonItem2_Click(sender As Object, e As EventArgs) Handles RadMenuButtonItem2.Click
 
         Try
 
@@ -361,7 +361,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub RadMenuButtonItem3_Click(sender As Object, e As EventArgs)
+    Private Sub RadMenuButtonItem3_Click(sender As Object, e As EventArgs) Handles RadMenuButtonItem3.Click
 
         Try
 
@@ -388,7 +388,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub RadDropDownButton2Variablen_Click(sender As Object, e As EventArgs)
+    Private Sub RadDropDownButton2Variablen_Click(sender As Object, e As EventArgs) Handles RadDropDownButton2Variablen.Click
 
         Try
 
@@ -418,7 +418,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub RadMenuButtonItem4_Click(sender As Object, e As EventArgs)
+    Private Sub RadMenuButtonItem4_Click(sender As Object, e As EventArgs) Handles RadMenuButtonItem4.Click
 
         Try
 
@@ -445,7 +445,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub RadMenuButtonItem5_Click(sender As Object, e As EventArgs)
+    Private Sub RadMenuButtonItem5_Click(sender As Object, e As EventArgs) Handles RadMenuButtonItem5.Click
 
         Try
 
@@ -472,7 +472,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub RadButton3Variablen_Click(sender As Object, e As EventArgs)
+    Private Sub RadButton3Variablen_Click(sender As Object, e As EventArgs) Handles RadButton3Variablen.Click
 
         Try
 
@@ -487,7 +487,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub RadButton1_Click(sender As Object, e As EventArgs)
+    Private Sub RadButton1_Click(sender As Object, e As EventArgs) Handles RadButton1.Click
 
         Try
 
@@ -501,7 +501,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub RadButton2_Click(sender As Object, e As EventArgs)
+    Private Sub RadButton2_Click(sender As Object, e As EventArgs) Handles RadButton2.Click
 
         Try
 
@@ -515,7 +515,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub RadButton3_Click(sender As Object, e As EventArgs)
+    Private Sub RadButton3_Click(sender As Object, e As EventArgs) Handles RadButton3.Click
 
         Try
 
@@ -530,7 +530,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub RadButton4_Click(sender As Object, e As EventArgs)
+    Private Sub RadButton4_Click(sender As Object, e As EventArgs) Handles RadButton4.Click
 
         Try
 
@@ -544,7 +544,7 @@ Partial Public Class CvO_AddSeries
 
     End Sub
 
-    Private Sub RadButton3GraphenErstellen_Click(sender As Object, e As EventArgs)
+    Private Sub RadButton3GraphenErstellen_Click(sender As Object, e As EventArgs) Handles RadButton3GraphenErstellen.Click
 
         Try
 
@@ -647,7 +647,7 @@ Partial Public Class CvO_AddSeries
 
 #End Region
 
-    Private Sub RadButton5_Click(sender As Object, e As EventArgs)
+    Private Sub RadButton5_Click(sender As Object, e As EventArgs) Handles RadButton5.Click
 
         Try
 
@@ -692,5 +692,68 @@ Partial Public Class CvO_AddSeries
 
 
     End Sub
+
+#Region "Graphentyp und Spalten"
+
+    ' A click on a preview of the gallery chooses the type of the series to create; Line is
+    ' called "Linie" as the column checks expect. The boxes 4 to 7 show as many further values
+    ' as the type needs.
+    Private Sub GalleryPanel5_OnChangeChart(sender As Object, e As EventArgs) Handles GalleryPanel5.OnChangeChart
+        Try
+            Dim Typ As String = GalleryPanel5.SelectedChart(0).GetType.Name
+            ImportSeriesTyp = If(Typ = "Line", "Linie", Typ)
+            CvO_AddSeriesShowValues()
+        Catch ex As Exception
+            CvO_ErrorLog(ex)
+        End Try
+    End Sub
+
+    Private Sub CvO_AddSeriesShowValues()
+        Dim Anzahl As Integer = CvO_AddSeriesValueCount(ImportSeriesTyp)
+        Dim Felder() As Control = {ComboBox4, Label10, ComboBox5, Label11, ComboBox6, Label12, ComboBox7, lbl1}
+        For i = 0 To Felder.Length - 1
+            Felder(i).Visible = i \ 2 < Anzahl
+        Next
+        CvO_AddSeriesReady()
+    End Sub
+
+    ' Series by rows (RadioButton1) or by columns (RadioButton2).
+    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton1.CheckedChanged
+        Try
+            CvO_AddSeriesFillColumns()
+        Catch ex As Exception
+            CvO_ErrorLog(ex)
+        End Try
+    End Sub
+
+    ' Fills the boxes with the numbers (0, 1, ...) of the columns of the imported data, or of its
+    ' rows when the series run along rows; ComboBox1 offers "auto" (no captions) as well.
+    Private Sub CvO_AddSeriesFillColumns()
+        Dim CPane As ChartPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane)
+        If CPane Is Nothing OrElse CPane.DataSet1.Tables.Count = 0 Then Exit Sub
+        Dim Tabelle As DataTable = CPane.DataSet1.Tables(0)
+        Dim Anzahl As Integer = If(RadioButton1.Checked, Tabelle.Rows.Count, Tabelle.Columns.Count)
+        For Each Box As ComboBox In New ComboBox() {ComboBox1, ComboBox2, ComboBox3, ComboBox4, ComboBox5, ComboBox6, ComboBox7}
+            Dim Wahl As String = Box.Text
+            Box.Items.Clear()
+            If Box Is ComboBox1 Then Box.Items.Add("auto")
+            For i = 0 To Anzahl - 1
+                Box.Items.Add(CStr(i))
+            Next
+            Box.Text = If(Box.Items.Contains(Wahl), Wahl, If(Box Is ComboBox1, "auto", ""))
+        Next
+        CvO_AddSeriesReady()
+    End Sub
+
+    ' The create button shows once a type is chosen and every visible value box holds a number.
+    Private Sub CvO_AddSeriesReady()
+        Dim Bereit As Boolean = ImportSeriesTyp <> "" AndAlso ComboBox3.Text <> ""
+        For Each Box As ComboBox In New ComboBox() {ComboBox4, ComboBox5, ComboBox6, ComboBox7}
+            If Box.Visible AndAlso Box.Text = "" Then Bereit = False
+        Next
+        RadButton3GraphenErstellen.Visible = Bereit
+    End Sub
+
+#End Region
 
 End Class

@@ -1,6 +1,31 @@
 Partial Class CvO_AddSeries
     Inherits System.Windows.Forms.Form
 
+    Public Sub New()
+        InitializeComponent()
+        ' Start: data by columns, the start gallery, no type chosen, the numbers of the data's columns
+        If Not RadioButton1.Checked Then RadioButton2.Checked = True
+        ChangeSeriesOffer("Back")
+        ImportSeriesTyp = ""
+        CvO_AddSeriesShowValues()
+        CvO_AddSeriesFillColumns()
+    End Sub
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
     'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
@@ -821,5 +846,47 @@ Partial Class CvO_AddSeries
         Me.ResumeLayout(False)
 
     End Sub
+
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents lbl1 As System.Windows.Forms.Label
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents RadButton1 As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadButton2 As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadButton3 As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadButton4 As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadButton5 As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadButton3Variablen As Telerik.WinControls.UI.RadButton
+    Friend WithEvents RadDropDownButton2Variablen As Telerik.WinControls.UI.RadDropDownButton
+    Friend WithEvents RadMenuButtonItem1 As Telerik.WinControls.UI.RadMenuButtonItem
+    Friend WithEvents RadMenuButtonItem2 As Telerik.WinControls.UI.RadMenuButtonItem
+    Friend WithEvents RadMenuButtonItem3 As Telerik.WinControls.UI.RadMenuButtonItem
+    Friend WithEvents RadMenuButtonItem4 As Telerik.WinControls.UI.RadMenuButtonItem
+    Friend WithEvents RadMenuButtonItem5 As Telerik.WinControls.UI.RadMenuButtonItem
+    Friend WithEvents RadPageViewPage1 As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents RadPageViewPage2 As Telerik.WinControls.UI.RadPageViewPage
+    Friend WithEvents RadMenuItem1 As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuItem2 As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadMenuItem3 As Telerik.WinControls.UI.RadMenuItem
+    Friend WithEvents RadContextMenuManager As Telerik.WinControls.UI.RadContextMenuManager
+    Friend WithEvents RadContextMenu As Telerik.WinControls.UI.RadContextMenu
+    Friend WithEvents RadContextMenu1 As Telerik.WinControls.UI.RadContextMenu
+    Friend WithEvents RadMainContext As Telerik.WinControls.UI.RadContextMenu
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents HelpProviderHG As System.Windows.Forms.HelpProvider
+    Friend WithEvents ChartPaneBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents ChartPaneBindingSource1 As System.Windows.Forms.BindingSource
 
 End Class

@@ -7,7 +7,6 @@ Partial Module CvO
 
 #Region " Rbx Datei "
 
-    Friend Property CvO_Rbx_WriteUpdate() As Boolean
 
 #Region "Update Lizens-File Update Updatecounter etc...."
     Public Function CvO_Rbx_Update_Keys() As Boolean
@@ -297,7 +296,7 @@ Partial Module CvO
 
         End Set
     End Property
-    Private Property CvO_Rbx_LizensTyp() As String
+    Friend Property CvO_Rbx_LizensTyp() As String
         Get
             Return _cvO_Rbx_LizensTyp
         End Get

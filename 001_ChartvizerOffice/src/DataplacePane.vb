@@ -8,8 +8,8 @@ Imports Microsoft.Office.Interop
 Public Class DataplacePane
     Private Sub DataplacePane_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Try
-            Dim db As DataPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem2.TaskPaneInstance, DataPane)
-            Dim scp As ScatterChartPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem3.TaskPaneInstance, ScatterChartPane)
+            Dim db As WorkplacePane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem2.TaskPaneInstance, WorkplacePane)
+            Dim scp As DataplacePane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem3.TaskPaneInstance, DataplacePane)
             Dim Cp As ChartPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane)
             ' With zero series the grid is left as it was. If item 1 holds no ChartPane, Cp is
             ' Nothing and the Catch ends the handler silently.
@@ -25,8 +25,8 @@ Public Class DataplacePane
     Private Sub DataplacePane_ADXAfterTaskPaneShow(ByVal sender As System.Object, ByVal e As AddinExpress.XL.ADXAfterTaskPaneShowEventArgs) Handles MyBase.ADXAfterTaskPaneShow
         Try
 
-            Dim db As DataPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem2.TaskPaneInstance, DataPane)
-            Dim scp As ScatterChartPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem3.TaskPaneInstance, ScatterChartPane)
+            Dim db As WorkplacePane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem2.TaskPaneInstance, WorkplacePane)
+            Dim scp As DataplacePane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem3.TaskPaneInstance, DataplacePane)
             Dim Cp As ChartPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane)
             ' Same rebuild as on activation, but errors here are shown to the user.
             If Cp.TChart1.Series.Count > 0 Then

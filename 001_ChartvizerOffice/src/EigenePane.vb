@@ -77,4 +77,67 @@ Public Class EigenePane
     End Sub
 
 
+#Region "Context menu targets"
+
+    ' Click targets of the file and project menus built by CvO_ShowPopUp("EigeneFiles" /
+    ' "EigeneFilesGroups"). A right click opens the group or selects the file first, so the menu
+    ' acts on OutBar1.SelectedGroup and its SelectedItem (Key: full path, Text: name without .cvo).
+
+    ' File menu "Öffnen": loads the chart file into the chart pane.
+    Public Sub program_modus(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            CvO.CvO_ProjectOpenFile(OutBar1.SelectedGroup.SelectedItem.Key)
+        Catch errExc As Exception
+            CvO.CvO_ErrorLog(errExc)
+        End Try
+    End Sub
+
+    ' File menu "Senden": the chart file as an attachment of a new mail in the mail client.
+    Public Sub program_modus_senden(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            CvO.CvO_Mail_SendPerClient("SendOpenChart", OutBar1.SelectedGroup.SelectedItem.Key)
+        Catch errExc As Exception
+            CvO.CvO_ErrorLog(errExc)
+        End Try
+    End Sub
+
+    ' File menu "Löschen": renames the file to .cvo_del, which "Projekt wiederherstellen" undoes.
+    Public Sub delete_Selected_Item(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            With OutBar1.SelectedGroup.SelectedItem
+                CvO.CvO_RenamePreparedFiles("RenameFiles", .Key, .Text)
+            End With
+        Catch errExc As Exception
+            CvO.CvO_ErrorLog(errExc)
+        End Try
+    End Sub
+
+    ' Project menu "Neues Projekt": asks for a name and creates the project folder.
+    Public Sub NewProject_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            CvO.CvO_ChanceOutsbars("CreateNewProjectFolderEigeneOut", OutBar1.SelectedGroup.Key)
+        Catch errExc As Exception
+            CvO.CvO_ErrorLog(errExc)
+        End Try
+    End Sub
+
+    ' Project menu "Umbenennen": asks for the new name of the project folder.
+    Public Sub RenameProjekt_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            CvO.CvO_ChanceOutsbars("UpdateProjectEigenOut", OutBar1.SelectedGroup.Key)
+        Catch errExc As Exception
+            CvO.CvO_ErrorLog(errExc)
+        End Try
+    End Sub
+
+    ' Project menu "Projekt wiederherstellen": brings back the project's deleted files.
+    Public Sub ProjektReLoad(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            CvO.CvO_RestoreFiles("Files", OutBar1.SelectedGroup.Key)
+        Catch errExc As Exception
+            CvO.CvO_ErrorLog(errExc)
+        End Try
+    End Sub
+
+#End Region
 End Class

@@ -97,6 +97,8 @@ Public Class WorkplacePane
                 ' The in-place editor is closed before the menu opens. SelectedIndex is -1 when no
                 ' series is selected.
                 ChartListBox1.HideEditor()
+                ' The menu acts on the selected series, so the one under the mouse is selected.
+                If ChartListBox1.IndexFromPoint(e.Location) >= 0 Then ChartListBox1.SelectedIndex = ChartListBox1.IndexFromPoint(e.Location)
                 CvO_ShowPopUp("Series_List", ChartListBox1.SelectedIndex, 0, 0)
             End If
         Catch ex As Exception
@@ -196,4 +198,266 @@ Public Class WorkplacePane
             CvO_ErrorLog(ex)
         End Try
     End Sub
+#Region "Series menu targets"
+
+    ' Click targets of the series menu built by CvO_ShowPopUp("Series_List") (CvO.Handler.vb).
+    ' They act on the series selected in ChartListBox1, like the ribbon's series buttons.
+
+    Private ReadOnly Property CvO_Chart() As Steema.TeeChart.TChart
+        Get
+            Return TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane).TChart1
+        End Get
+    End Property
+
+    ' True when a series is selected; otherwise tells the user why nothing happens.
+    Private Function CvO_SeriesSelected() As Boolean
+        If ChartListBox1.Items.Count = 0 Then
+            CvO_ShowInfoBoxen("NoSeries")
+        ElseIf ChartListBox1.SelectedIndex < 0 Then
+            CvO_ShowInfoBoxen("NoSeriesSelected")
+        Else
+            Return True
+        End If
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' Opens the GraphenPane gallery of one series type group (2 Linien ... 9 Statistik), as ribbon
+    ''' buttons 2-6 and 89-91 do. A click on a preview there changes the selected series' type.
+    ''' </summary>
+    Public Sub CvO_ShowGraphenGroup(ByVal Group As Integer)
+        Try
+            Dim Graphen As GraphenPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem5.TaskPaneInstance, GraphenPane)
+            If Graphen.RegionState = AddinExpress.XL.ADXRegionState.Hidden Then Graphen.RegionState = AddinExpress.XL.ADXRegionState.Normal
+            If Not Graphen.Active Then Graphen.Activate()
+            ' Showing the pane hides the galleries until a chart exists; this one is wanted now.
+            Graphen.OutBar1.GroupItems(Group - 1).Visible = True
+            Graphen.OutBar1.Group = Group
+            Graphen.OutBar1.Refresh()
+        Catch ex As Exception
+            CvO_ErrorLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Puts the selected series on a vertical and/or horizontal axis (Nothing leaves that one as it
+    ''' is), as ribbon buttons 7, 85, 94-97 do, then shows the series in the property pane.
+    ''' </summary>
+    Public Sub CvO_SetSeriesAxis(ByVal Vert As Object, ByVal Horiz As Object)
+        Try
+            If CvO_SeriesSelected() Then
+                If Vert IsNot Nothing Then CvO_Chart.Series(ChartListBox1.SelectedIndex).VertAxis = Vert
+                If Horiz IsNot Nothing Then CvO_Chart.Series(ChartListBox1.SelectedIndex).HorizAxis = Horiz
+                Button111_Click(Me, EventArgs.Empty)
+            End If
+        Catch ex As Exception
+            CvO_ErrorLog(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Shows the depth axis (Depth), the top depth axis (DepthTop) or both for a selected series
+    ''' with Z values in a 3D chart, as ribbon buttons 100-102 do.
+    ''' </summary>
+    Public Sub CvO_SetSeriesDepth(ByVal Depth As Boolean, ByVal DepthTop As Boolean)
+        Try
+            If CvO_SeriesSelected() Then
+                If CvO_Chart.Series(ChartListBox1.SelectedIndex).HasZValues Then
+                    CvO_Chart.Aspect.View3D = True
+                    CvO_Chart.Axes.Depth.Visible = Depth
+                    CvO_Chart.Axes.DepthTop.Visible = DepthTop
+                End If
+                Button111_Click(Me, EventArgs.Empty)
+            End If
+        Catch ex As Exception
+            CvO_ErrorLog(ex)
+        End Try
+    End Sub
+
+    ' "Bezeichnung": rename the series in place.
+    Public Sub Button65_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            If CvO_SeriesSelected() Then ChartListBox1.ShowEditor()
+        Catch ex As Exception
+            CvO_ErrorLog(ex)
+        End Try
+    End Sub
+
+    ' "Details": the series in the property pane's grid.
+    Public Sub Button111_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        Try
+            If Not CvO_SeriesSelected() Then Exit Sub
+            Dim pp As PropertyPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem4.TaskPaneInstance, PropertyPane)
+            If pp.RegionState = AddinExpress.XL.ADXRegionState.Hidden Then pp.RegionState = AddinExpress.XL.ADXRegionState.Normal
+            pp.PropGrid1.SelectedObject = CvO_Chart.Series(ChartListBox1.SelectedIndex)
+            pp.OutBar1.GroupItems(0).Text = "Einstellungen: " & CvO_Chart.Series(ChartListBox1.SelectedIndex).Title
+            CvO_Show_PropertysDetail()
+        Catch ex As Exception
+            CvO_ErrorLog(ex)
+        End Try
+    End Sub
+
+    ' "Datenquelle > Anzeigen": opens the source workbook and selects the series' range, then
+    ' names the source.
+    Public Sub Button107_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_Check_SeriesSource(0)
+    End Sub
+
+    Public Sub Button105_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_Series_DataSources()
+    End Sub
+
+    ' "Datenquelle > Aktualisieren": reads the series' values again from its source range.
+    Public Sub Button108_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_Check_SeriesSource(0)
+        CvO_SeriesDataSourceUpdate()
+    End Sub
+
+    ' "Datenquelle > Extrahieren": the series' data to a new sheet.
+    Public Sub Button110_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_GetChartData(1)
+    End Sub
+
+    ' "Graphentyp" and its entries: the type galleries.
+    Public Sub Button39_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ShowGraphenGroup(2)
+    End Sub
+
+    Public Sub Button41_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ShowGraphenGroup(2)
+    End Sub
+
+    Public Sub Button43_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ShowGraphenGroup(4)
+    End Sub
+
+    Public Sub Button44_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ShowGraphenGroup(5)
+    End Sub
+
+    Public Sub Button45_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ShowGraphenGroup(6)
+    End Sub
+
+    Public Sub Button46_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ShowGraphenGroup(7)
+    End Sub
+
+    Public Sub Button49_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ShowGraphenGroup(8)
+    End Sub
+
+    Public Sub Button97_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ShowGraphenGroup(9)
+    End Sub
+
+    ' "Aktive Achse": vertical left, right, both, custom; horizontal bottom, top, custom.
+    Public Sub Button57_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_SetSeriesAxis(VerticalAxis.Left, Nothing)
+    End Sub
+
+    Public Sub Button58_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_SetSeriesAxis(VerticalAxis.Right, Nothing)
+    End Sub
+
+    Public Sub Button56_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_SetSeriesAxis(VerticalAxis.Both, Nothing)
+    End Sub
+
+    Public Sub Button53_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AssignCustomAxis("vertical")
+    End Sub
+
+    Public Sub Button60_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_SetSeriesAxis(Nothing, HorizontalAxis.Bottom)
+    End Sub
+
+    Public Sub Button59_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_SetSeriesAxis(Nothing, HorizontalAxis.Top)
+    End Sub
+
+    Public Sub Button68_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_AssignCustomAxis("horizontal")
+    End Sub
+
+    ' "Funktionen > Standard" (ribbon 129-133) and "Analyse" (ribbon 141-162).
+    Public Sub Button69_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplySeriesFunction("SeriesPointCount")
+    End Sub
+
+    Public Sub Button70_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplySeriesFunction("SeriesPointAverage")
+    End Sub
+
+    Public Sub Button72_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplySeriesFunction("SeriesPointMax")
+    End Sub
+
+    Public Sub Button71_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplySeriesFunction("SeriesPointMin")
+    End Sub
+
+    Public Sub Button77_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplySeriesFunction("SeriesPointMedian")
+    End Sub
+
+    Public Sub Button80_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplySeriesFunction("SeriesPointExpAverage")
+    End Sub
+
+    Public Sub Button85_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplyComplexSeriesFunction("SeriesPointCorrelation")
+    End Sub
+
+    Public Sub Button81_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplyComplexSeriesFunction("SeriesPointCumulation")
+    End Sub
+
+    Public Sub Button78_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplyComplexSeriesFunction("SeriesPointTrend")
+    End Sub
+
+    Public Sub Button79_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplyComplexSeriesFunction("SeriesPointExpTrend")
+    End Sub
+
+    Public Sub Button86_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplyComplexSeriesFunction("SeriesPointStdDeviation")
+    End Sub
+
+    Public Sub Button84_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplyComplexSeriesFunction("SeriesPointVarianz")
+    End Sub
+
+    Public Sub Button67_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplyComplexSeriesFunction("SeriesPointCrossPoint")
+    End Sub
+
+    Public Sub Button93_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplyComplexSeriesFunction("SeriesPointDownsample")
+    End Sub
+
+    Public Sub Button159_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplyComplexSeriesFunction("SeriesPointGlaetten")
+    End Sub
+
+    Public Sub Button82_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ApplyComplexSeriesFunction("SeriesPointHistogramm")
+    End Sub
+
+    ' "Legende > In Legende anzeigen" (ribbon CheckBox16) and "Extra Legende" (ribbon 189).
+    Public Sub Button47_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_ShowSeriesInLegend()
+    End Sub
+
+    Public Sub extendedLegend(ByVal sender As Object, ByVal e As System.EventArgs)
+        CvO_Series_Legend_AddExtra()
+    End Sub
+
+    ' "Löschen": removes the selected series.
+    Public Sub Button215_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+        If CvO_SeriesSelected() Then CvO_DeleteSeries(ChartListBox1.SelectedIndex)
+    End Sub
+
+#End Region
 End Class

@@ -1,5 +1,4 @@
 Imports ChartvizerOffice
-Namespace Global.ObnoTia
 Partial Public Class AddinModule
     Inherits AddinExpress.MSO.ADXAddinModule
     
@@ -649,4 +648,3 @@ Partial Public Class AddinModule
     End Sub
 
 End Class
-End Namespace

@@ -23,7 +23,6 @@ Imports System.Net
 
 Imports Steema.TeeChart
 Imports Steema.TeeChart.Tools
-Namespace Global.ObnoTia
     Partial Module CvO
         Public Function Cvo_Mail_Send(ByVal Typ As String, ByVal MailText As String)
             Try
@@ -148,7 +147,7 @@ Namespace Global.ObnoTia
         ''' </summary>
         Public Function CvO_Mail_SendPerClient(ByVal Typ As String, ByVal MailText As String)
             Try
-                Dim CvO_Dir As New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Dalvaria")
+                Dim CvO_Dir As New DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData) & "\Chartvizer")
                 Dim AppPath As String = CvO_Dir.FullName.ToString
 
                 Dim Attach As String
@@ -360,4 +359,3 @@ Namespace Global.ObnoTia
         End Function
 
     End Module
-End Namespace

@@ -1,0 +1,54 @@
+Imports System.Windows.Forms
+Imports Excel = Microsoft.Office.Interop.Excel
+
+''' <summary>
+''' Starts the add-in once for all tests the way the host does: an Excel stand-in application with
+''' one workbook, the module's own New, HostApplication, AddinInitialize and AddinStartupComplete.
+''' Modal dialogs that the add-in opens are answered by a timer that closes them.
+''' </summary>
+<SetUpFixture>
+Public Class AddinHost
+    Public Shared Xl As Excel.Application
+    Public Shared Module1 As ChartvizerOffice.AddinModule
+    Public Shared Closed As New List(Of String)
+    Public Shared Answer As DialogResult = DialogResult.No
+    Private Shared WithEvents Closer As Timer
+
+    <OneTimeSetUp>
+    Public Sub StartAddin()
+        Closer = New Timer With {.Interval = 300, .Enabled = True}
+        Xl = New Excel.Application()
+        Xl.Workbooks.Add()
+        AddHandler Xl.SelectionChanged, Sub(ws, r) Module1.adxExcelEvents.RaiseSheetSelectionChange(ws, r)
+        Module1 = New ChartvizerOffice.AddinModule()
+        Module1.HostApplication = Xl
+        Module1.RaiseAddinInitialize()
+        Module1.RaiseAddinStartupComplete()
+    End Sub
+
+    Private Shared Sub Closer_Tick(sender As Object, e As EventArgs) Handles Closer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Modal Then
+                Closed.Add(f.Text)
+                f.DialogResult = Answer
+            End If
+        Next
+    End Sub
+
+    Public Shared ReadOnly Property Chart As ChartvizerOffice.ChartPane
+        Get
+            Return CType(Module1.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartvizerOffice.ChartPane)
+        End Get
+    End Property
+
+    ''' <summary>Fills the active sheet from rows of values, starting at A1.</summary>
+    Public Shared Function Sheet(ParamArray rows()() As Object) As Excel.Worksheet
+        Dim ws As Excel.Worksheet = CType(Xl.ActiveWorkbook.Worksheets.Add(), Excel.Worksheet)
+        For r = 0 To rows.Length - 1
+            For c = 0 To rows(r).Length - 1
+                ws.SetValue(r + 1, c + 1, rows(r)(c))
+            Next
+        Next
+        Return ws
+    End Function
+End Class
