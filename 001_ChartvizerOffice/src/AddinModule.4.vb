@@ -17,6 +17,8 @@ Partial Public Class AddinModule
   ''' can reach this manager as well. Narrowing it to Friend would break any such subclass.
   ''' </summary>
   Protected Friend WithEvents AdxExcelTaskPanesManager1 As ADXExcelTaskPanesManager
+  Friend WithEvents AdxWordTaskPanesManager1 As AddinExpress.WD.ADXWordTaskPanesManager
+  Friend WithEvents AdxWordTaskPanesCollectionItem1 As AddinExpress.WD.ADXWordTaskPanesCollectionItem
 #End Region
 
 #End Region

@@ -60,6 +60,11 @@ Partial Public Class AddinModule
         Me.AdxExcelTaskPanesManager1.Items.Add(Me.AdxExcelTaskPanesCollectionItem7)
         Me.AdxExcelTaskPanesManager1.Items.Add(Me.AdxExcelTaskPanesCollectionItem9)
         Me.AdxExcelTaskPanesManager1.SetOwner(Me)
+        Me.AdxWordTaskPanesManager1 = New AddinExpress.WD.ADXWordTaskPanesManager(Me.components)
+        Me.AdxWordTaskPanesCollectionItem1 = New AddinExpress.WD.ADXWordTaskPanesCollectionItem(Me.components)
+        Me.AdxWordTaskPanesCollectionItem1.TaskPaneClassName = "ChartvizerOffice.ChartPaneWord"
+        Me.AdxWordTaskPanesManager1.Items.Add(Me.AdxWordTaskPanesCollectionItem1)
+        Me.AdxWordTaskPanesManager1.SetOwner(Me)
         Me.AdxExcelTaskPanesCollectionItem8.AllowedDropPositions = CType(14, AddinExpress.XL.ADXExcelAllowedDropPositions)
         Me.AdxExcelTaskPanesCollectionItem8.AlwaysShowHeader = True
         Me.AdxExcelTaskPanesCollectionItem8.DefaultRegionState = CType(3, AddinExpress.XL.ADXRegionState)

@@ -702,14 +702,20 @@ Partial Module CvO
                     ' The custom entry is added to Analyse after Advanced and graphic, so it is
                     ' listed last there.
                     cba8_1.Items.Add(cba12_1)
+                    ' Entries with no function in module CvO yet (nor a handled ribbon twin) stay hidden.
+                    cba12_1.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
 
                     cba8.Items.Add(cba13)
-                    cba13_1.Items.Add(cba13)
+                    cba13.Items.Add(cba13_1)
                     cba13_1.Items.Add(cba13_1_1)
+                    AddHandler cba13_1_1.Click, Sub(s, e) CvO_ApplyComplexSeriesFunction("SeriesPointRegression")
 
                     cba13_1.Items.Add(CbaV5)
                     cba13_1.Items.Add(CbaV6)
                     cba13_1.Items.Add(CbaV7)
+                    CbaV5.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
+                    CbaV6.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
+                    CbaV7.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
 
                     cba14.Items.Add(CbaE1)
                     CbaE1.Items.Add(CbaE1_1)
@@ -727,9 +733,13 @@ Partial Module CvO
                     CbaE2.Items.Add(CbaE2_7)
                     CbaE2.Items.Add(CbaE2_9)
 
+                    ' Both custom entries show the series in the property grid, where choosing a Custom
+                    ' axis opens the axis selector.
                     cba8_0_0.Items.Add(cb18_2)
+                    AddHandler cb18_2.Click, AddressOf wpTask.Button111_Click
 
                     cba6.Items.Add(cb18_6)
+                    AddHandler cb18_6.Click, AddressOf wpTask.Button111_Click
 
                     ' The legend submenu holds "view in legend" and the extra legend. The extra
                     ' legend entry runs extendedLegend, the same method the Legend mode uses.

@@ -115,7 +115,7 @@ Public Class EigenePane
     ' Project menu "Neues Projekt": asks for a name and creates the project folder.
     Public Sub NewProject_Menu_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            CvO.CvO_ChanceOutsbars("CreateNewProjectFolderEigeneOut", OutBar1.SelectedGroup.Key)
+            CvO.CvO_ChanceOutsbars("CreateNewProjectFolderEigeneOut", Nothing)
         Catch errExc As Exception
             CvO.CvO_ErrorLog(errExc)
         End Try

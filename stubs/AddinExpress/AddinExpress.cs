@@ -318,5 +318,34 @@ namespace AddinExpress.XL
 
 namespace AddinExpress.WD
 {
-    public class ADXWordTaskPane : AddinExpress.MSO.ADXTaskPaneForm { }
+    using AddinExpress.MSO;
+
+    public class ADXWordTaskPane : ADXTaskPaneForm { }
+
+    // Word's task-pane manager: like the Excel one, its items create the pane of TaskPaneClassName.
+    public class ADXWordTaskPanesManager : Component
+    {
+        public ADXWordTaskPanesManager(IContainer c) { c?.Add(this); }
+        public List<ADXWordTaskPanesCollectionItem> Items { get; } = new List<ADXWordTaskPanesCollectionItem>();
+        public ADXAddinModule Owner { get; private set; }
+        public void SetOwner(ADXAddinModule owner) { Owner = owner; }
+    }
+    public class ADXWordTaskPanesCollectionItem : Component
+    {
+        ADXWordTaskPane instance;
+        public ADXWordTaskPanesCollectionItem(IContainer c) { c?.Add(this); }
+        public string TaskPaneClassName { get; set; } = "";
+        public AddinExpress.XL.ADXExcelTaskPanePosition Position { get; set; } = AddinExpress.XL.ADXExcelTaskPanePosition.Right;
+        public bool Enabled { get; set; } = true;
+        public ADXWordTaskPane TaskPaneInstance
+        {
+            get
+            {
+                if ((instance == null || instance.IsDisposed) && Enabled)
+                    instance = (ADXWordTaskPane)Activator.CreateInstance(AppDomain.CurrentDomain.GetAssemblies()
+                        .Select(a => a.GetType(TaskPaneClassName)).First(t => t != null));
+                return instance;
+            }
+        }
+    }
 }

@@ -99,8 +99,9 @@ namespace ExcelHost
             Controls.Add(word ? new RichTextBox { Dock = DockStyle.Fill } : (Control)grid);
             if (word)
             {
-                foreach (var t in module.GetType().Assembly.GetTypes().Where(x => x.IsSubclassOf(typeof(ADXWordTaskPane)) && !x.IsAbstract))
-                    Try(t.Name, () => AddPane((ADXTaskPaneForm)Activator.CreateInstance(t), ADXExcelTaskPanePosition.Right));
+                foreach (var m in module.ComponentsOf<ADXWordTaskPanesManager>())
+                    foreach (var item in m.Items.Where(i => i.Enabled))
+                        Try(item.TaskPaneClassName, () => AddPane(item.TaskPaneInstance, item.Position));
             }
             else
             {
