@@ -8,6 +8,8 @@ make -s -C stubs/native || exit 1
 runner=$(ls "${NUGET_PACKAGES:-$HOME/.nuget/packages}"/nunit.consolerunner/3.22.0/tools/nunit3-console.exe)
 rm -rf out; mkdir -p out
 export MONO_IOMAP=all XDG_CONFIG_HOME="$PWD/out/config" CVO_OUTBOX="$PWD/out/outbox" SEVLOCK_DATA="$PWD/out/sevlock.dat" LD_LIBRARY_PATH="$PWD/stubs/native/bin${LD_LIBRARY_PATH:+:$LD_LIBRARY_PATH}"
+sh stubs/Servers/start.sh "$PWD/out/servers" || echo "server stand-ins not started here (ports in use?)"
+trap 'kill $(cat out/servers/servers.pid) 2>/dev/null' EXIT
 passed=0; failed=0; rc=0
 for dll in tests/ChartvizerOffice.Tests/bin/Debug/ChartvizerOffice.Tests.dll \
            tests/SteemaTeeChartDrawing.Tests/bin/Debug/SteemaTeeChartDrawing.Tests.dll; do

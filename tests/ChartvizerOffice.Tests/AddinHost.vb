@@ -29,7 +29,8 @@ Public Class AddinHost
     Private Shared Sub Closer_Tick(sender As Object, e As EventArgs) Handles Closer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.Modal Then
-                Closed.Add(f.Text)
+                Dim message = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+                Closed.Add(f.Text & If(message Is Nothing, "", ": " & CStr(message.GetValue(f))))
                 f.DialogResult = Answer
             End If
         Next
