@@ -23,6 +23,9 @@ Public Class AddinHost
         Module1 = New ChartvizerOffice.AddinModule()
         Module1.HostApplication = Xl
         Module1.RaiseAddinInitialize()
+        For Each item In Module1.AdxExcelTaskPanesManager1.Items.Where(Function(i) i.Enabled)
+            item.TaskPaneInstance.ShowPane()
+        Next
         Module1.RaiseAddinStartupComplete()
     End Sub
 

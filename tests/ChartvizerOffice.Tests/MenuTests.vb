@@ -1,0 +1,91 @@
+Imports System.Globalization
+Imports System.Threading
+Imports System.Windows.Forms
+Imports Steema.TeeChart
+Imports Telerik.WinControls
+Imports Telerik.WinControls.UI
+Imports ChartvizerOffice
+
+''' <summary>J17, J10, J12: the right-click menus that CvO_ShowPopUp builds and what their items do.</summary>
+Public Class MenuTests
+    Private Shared ReadOnly De As New CultureInfo("de-DE")
+
+    Private Shared Function Item(items As List(Of RadItem), ParamArray path() As String) As RadMenuItem
+        Dim found As RadMenuItem = Nothing
+        For Each caption In path
+            found = items.OfType(Of RadMenuItem)().First(Function(i) i.Text = caption)
+            items = found.Items
+        Next
+        Return found
+    End Function
+
+    Private Shared Function ChartWithSeries() As ChartPane
+        Dim pane = AddinHost.Chart
+        pane.TChart1.Series.RemoveAllSeries()
+        For n = 1 To 2
+            Dim s As New Styles.Line(pane.TChart1.Chart) With {.Title = "Reihe " & n}
+            s.Add(1.0, 2.0 * n) : s.Add(2.0, 3.0 * n) : s.Add(3.0, 5.0 * n)
+        Next
+        Return pane
+    End Function
+
+    Private Shared Sub RightClick(pane As Object, handler As String, sender As Object)
+        pane.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).
+            Invoke(pane, New Object() {sender, New MouseEventArgs(MouseButtons.Right, 1, 10, 10, 0)})
+    End Sub
+
+    <SetUp>
+    Public Sub German()
+        Thread.CurrentThread.CurrentCulture = De
+        Thread.CurrentThread.CurrentUICulture = De
+    End Sub
+
+    <TearDown>
+    Public Sub Invariant()
+        Thread.CurrentThread.CurrentCulture = CultureInfo.InvariantCulture
+        Thread.CurrentThread.CurrentUICulture = CultureInfo.InvariantCulture
+    End Sub
+
+    <Test>
+    Public Sub ChartMenuSwitches3DAndDataTable()
+        Dim pane = ChartWithSeries()
+        Dim view3D = pane.TChart1.Aspect.View3D
+        CvO.CvO_ShowPopUp("ChartAllgemein", Nothing)
+        Item(pane.RadMainContext.Items, ChartvizerOffice.My.Resources.CvO_Strings.ContextView, "3D").PerformClick()
+        Assert.That(pane.TChart1.Aspect.View3D, [Is].Not.EqualTo(view3D))
+
+        Dim tools = pane.TChart1.Tools.Count
+        CvO.CvO_ShowPopUp("ChartAllgemein", Nothing)
+        Item(pane.RadMainContext.Items, ChartvizerOffice.My.Resources.CvO_Strings.ContextData, ChartvizerOffice.My.Resources.CvO_Strings.ContextViewGrid).PerformClick()
+        Assert.That(pane.TChart1.Tools.OfType(Of Tools.DataTableTool)().Count(), [Is].EqualTo(1), "data table added")
+        CvO.CvO_ShowPopUp("ChartAllgemein", Nothing)
+        Item(pane.RadMainContext.Items, ChartvizerOffice.My.Resources.CvO_Strings.ContextData, ChartvizerOffice.My.Resources.CvO_Strings.ContextViewGrid).PerformClick()
+        Assert.That(pane.TChart1.Tools.Count, [Is].EqualTo(tools), "a second click removes it again")
+        pane.TChart1.Aspect.View3D = view3D
+    End Sub
+
+    <Test>
+    Public Sub LegendMenuSetsPositionAndStyle()
+        Dim pane = ChartWithSeries()
+        RightClick(pane, "TChart1_ClickLegend", pane.TChart1)
+        Item(pane.RadMainContext.Items, ChartvizerOffice.My.Resources.CvO_Strings.ContextAllgemein, "Position", ChartvizerOffice.My.Resources.CvO_Strings.ContextLeftAxis).PerformClick()
+        Assert.That(pane.TChart1.Legend.Alignment, [Is].EqualTo(LegendAlignments.Left))
+
+        RightClick(pane, "TChart1_ClickLegend", pane.TChart1)
+        Item(pane.RadMainContext.Items, ChartvizerOffice.My.Resources.CvO_Strings.ContextTyps, ChartvizerOffice.My.Resources.CvO_Strings.ContextValues).PerformClick()
+        Assert.That(pane.TChart1.Legend.LegendStyle, [Is].EqualTo(LegendStyles.Values))
+        pane.TChart1.Legend.Alignment = LegendAlignments.Bottom
+    End Sub
+
+    <Test>
+    Public Sub SeriesListMenuDeletesTheSelectedSeries()
+        Dim pane = ChartWithSeries()
+        Dim work = CType(AddinHost.Module1.AdxExcelTaskPanesCollectionItem2.TaskPaneInstance, WorkplacePane)
+        work.ChartListBox1.SelectedIndex = 1
+        CvO.CvO_ShowPopUp("Series_List", work.ChartListBox1)
+        Dim delete = work.RadMainContext.Items.OfType(Of RadMenuItem)().Last()
+        delete.PerformClick()
+        Assert.That(pane.TChart1.Series.Count, [Is].EqualTo(1))
+        Assert.That(pane.TChart1.Series(0).Title, [Is].EqualTo("Reihe 1"))
+    End Sub
+End Class
