@@ -3,11 +3,19 @@
 # Usage: start.sh DIR [Servers.exe options, e.g. --http 8080 --smtp 2525]
 # Maps the *.example hosts the add-in names to 127.0.0.1 in /etc/hosts (only if missing); files
 # to serve go into DIR/downloads; mail lands in DIR/mail, bug reports in DIR/bugs, log DIR/servers.log.
+# DIR/downloads gets version.txt (the online version: $CVO_ONLINE_VERSION, default 1.0.0.0 = the add-in's
+# assembly version, so no update is offered) and a small ChartvizerOffice.zip for the update download.
 # A self-signed certificate (DIR/tls.pfx) serves https and SMTP STARTTLS; it is put into Mono's
-# trusted roots of this user (~/.config/.mono/new-certs/Trust) so the add-in accepts it.
+# trusted roots of this user (${XDG_CONFIG_HOME:-~/.config}/.mono/new-certs/Trust, where Mono looks with the
+# same environment) so the add-in accepts it.
 set -e
 D=${1:?usage: start.sh DIR [options]}; shift
 mkdir -p "$D/downloads"; D=$(cd "$D" && pwd)
+echo "${CVO_ONLINE_VERSION:-1.0.0.0}" > "$D/downloads/version.txt"
+if [ ! -f "$D/downloads/ChartvizerOffice.zip" ] && command -v zip >/dev/null; then
+  echo "Chartvizer Office update (stand-in package)" > "$D/Liesmich.txt"
+  (cd "$D" && zip -q downloads/ChartvizerOffice.zip Liesmich.txt && rm Liesmich.txt)
+fi
 HERE=$(cd "$(dirname "$0")" && pwd)
 EXE=${SERVERS_EXE:-$HERE/bin/Debug/Servers.exe}
 for h in www.update-server.example www.update-host.example www.license-server.example smtp.vendor.example bugs.vendor.example; do
