@@ -1,6 +1,6 @@
 #!/usr/bin/env bash
 # Builds the solution and the native shims, then runs both NUnit test projects under Mono
-# (windows under Xvfb). Prints one closing line "N passed, N failed"; exits non-zero on any failure.
+# (windows under Xvfb with a window manager). Prints one closing line "N passed, N failed"; exits non-zero on any failure.
 set -uo pipefail
 cd "$(dirname "$0")/.."
 dotnet build ChartvizerOffice.slnx -nologo -v q -clp:ErrorsOnly || exit 1
@@ -15,7 +15,7 @@ for dll in tests/ChartvizerOffice.Tests/bin/Debug/ChartvizerOffice.Tests.dll \
            tests/SteemaTeeChartDrawing.Tests/bin/Debug/SteemaTeeChartDrawing.Tests.dll; do
   [ -f "$dll" ] || { echo "missing $dll"; rc=1; continue; }
   name=$(basename "$dll" .dll)
-  timeout 1200 xvfb-run -a mono "$runner" "$dll" --inprocess --noheader --labels=Before --result="$PWD/out/$name.xml" --work="$PWD/out" || rc=1
+  timeout 1200 xvfb-run -a bash -c 'jwm >/dev/null 2>&1 & exec mono "$@"' run "$runner" "$dll" --inprocess --noheader --labels=Before --result="$PWD/out/$name.xml" --work="$PWD/out" || rc=1
   p=$(grep -o 'passed="[0-9]*"' "out/$name.xml" | head -1 | tr -dc 0-9)
   f=$(grep -o 'failed="[0-9]*"' "out/$name.xml" | head -1 | tr -dc 0-9)
   passed=$((passed + ${p:-0})); failed=$((failed + ${f:-0}))

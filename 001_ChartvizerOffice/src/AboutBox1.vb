@@ -68,13 +68,13 @@ Partial Public NotInheritable Class AboutBox1
             Me.LabelCopyright.Text = My.Application.Info.Copyright
             Me.LabelCompanyName.Text = My.Application.Info.CompanyName
             Me.TextBoxDescription.Text = My.Application.Info.Description
-            ' An empty licence key marks a demo; any non-empty key blanks this text, so licensed
+            ' The licence type "Test" marks a demo; any other type blanks this text, so licensed
             ' copies show nothing here.
-            If CvO.CvO_Rbx_LizensKey = "" OrElse CvO.CvO_Rbx_LizensKey = "0" Then
+            If CvO.CvO_Rbx_LizensTyp = "Test" Then
                 strVersion = "Demoversion"
             End If
-            If CvO.CvO_Rbx_LizensKey <> "" AndAlso CvO.CvO_Rbx_LizensKey <> "0" Then
-                strVersion = "Vollversion"
+            If CvO.CvO_Rbx_LizensTyp <> "Test" Then
+                strVersion = ""
             End If
 
             With Me.RadTextBoxControl1

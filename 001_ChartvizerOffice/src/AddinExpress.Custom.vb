@@ -185,6 +185,7 @@ Partial Public Class AddinModule
 
     Private Sub AdxRibbonButton198_OnClick(ByVal sender As System.Object, ByVal control As AddinExpress.MSO.IRibbonControl, ByVal pressed As Boolean) Handles AdxRibbonButton198.OnClick
         Try
+            CvO_GenerateDatasetFromExcelRange()
             CvO.CvO_AddSeriesDialog()
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)
@@ -198,7 +199,7 @@ Partial Public Class AddinModule
 
     Private Sub AdxRibbonButton199_OnClick(ByVal sender As System.Object, ByVal control As AddinExpress.MSO.IRibbonControl, ByVal pressed As Boolean) Handles AdxRibbonButton199.OnClick
         Try
-            CvO.CvO_AddxlsInternalChart(CStr(sender))
+            CvO.CvO_AddxlsInternalChart(ExcelApp.Selection.Address)
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)
         End Try

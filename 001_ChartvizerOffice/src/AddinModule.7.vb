@@ -365,10 +365,7 @@ Partial Public Class AddinModule
             _myChartPane.TChart1.Series(_myWorkplaceEditor.ChartListBox1.SelectedIndex).VertAxis = Steema.TeeChart.Styles.VerticalAxis.Left
 
             _myPropertyEditor.Activate()
-            ' The group goes to 1 first and then to 4, so the last assignment is never a
-            ' same-value set. The pane always ends on group 4.
             _myPropertyEditor.OutBar1.Group = 1
-            _myPropertyEditor.OutBar1.Group = 4
         End If
     End Sub
 
@@ -392,10 +389,7 @@ Partial Public Class AddinModule
                 _myChartPane.TChart1.Series(_myWorkplaceEditor.ChartListBox1.SelectedIndex).VertAxis = Steema.TeeChart.Styles.VerticalAxis.Left
 
                 _myPropertyEditor.Activate()
-                ' As in the other axis buttons, the group passes through 1 on its way to 4, so it
-                ' never ends on an unchanged value. The final page is always group 4.
                 _myPropertyEditor.OutBar1.Group = 1
-                _myPropertyEditor.OutBar1.Group = 4
             End If
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)
@@ -418,7 +412,6 @@ Partial Public Class AddinModule
 
                 _myPropertyEditor.Activate()
                 _myPropertyEditor.OutBar1.Group = 1
-                _myPropertyEditor.OutBar1.Group = 4
             End If
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)
@@ -440,7 +433,6 @@ Partial Public Class AddinModule
 
                 _myPropertyEditor.Activate()
                 _myPropertyEditor.OutBar1.Group = 1
-                _myPropertyEditor.OutBar1.Group = 4
             End If
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)
@@ -463,7 +455,6 @@ Partial Public Class AddinModule
 
                 _myPropertyEditor.Activate()
                 _myPropertyEditor.OutBar1.Group = 1
-                _myPropertyEditor.OutBar1.Group = 4
             End If
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)
@@ -484,7 +475,6 @@ Partial Public Class AddinModule
 
                 _myPropertyEditor.Activate()
                 _myPropertyEditor.OutBar1.Group = 1
-                _myPropertyEditor.OutBar1.Group = 4
             End If
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)
@@ -505,7 +495,6 @@ Partial Public Class AddinModule
 
                 _myPropertyEditor.Activate()
                 _myPropertyEditor.OutBar1.Group = 1
-                _myPropertyEditor.OutBar1.Group = 4
             End If
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)
@@ -527,7 +516,6 @@ Partial Public Class AddinModule
 
                 _myPropertyEditor.Activate()
                 _myPropertyEditor.OutBar1.Group = 1
-                _myPropertyEditor.OutBar1.Group = 4
             End If
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)
@@ -549,7 +537,6 @@ Partial Public Class AddinModule
 
                 _myPropertyEditor.Activate()
                 _myPropertyEditor.OutBar1.Group = 1
-                _myPropertyEditor.OutBar1.Group = 4
             End If
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)
@@ -578,7 +565,6 @@ Partial Public Class AddinModule
                 End If
                 _myPropertyEditor.Activate()
                 _myPropertyEditor.OutBar1.Group = 1
-                _myPropertyEditor.OutBar1.Group = 4
             End If
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)
@@ -604,7 +590,6 @@ Partial Public Class AddinModule
                 End If
                 _myPropertyEditor.Activate()
                 _myPropertyEditor.OutBar1.Group = 1
-                _myPropertyEditor.OutBar1.Group = 4
             End If
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)

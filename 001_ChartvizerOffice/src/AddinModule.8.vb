@@ -55,11 +55,7 @@ Partial Public Class AddinModule
                 End If
 
                 PropertyPane.Activate()
-                ' The group is set to 1 before 4, so the last assignment always leaves group 4
-                ' open, even if 4 was already shown. Keep the order, because the final value
-                ' decides which group stays visible.
                 PropertyPane.OutBar1.Group = 1
-                PropertyPane.OutBar1.Group = 4
             End If
 
         Catch ex As Exception
@@ -141,9 +137,11 @@ Partial Public Class AddinModule
 
             Dim CurrentPane As ChartPane = TryCast(CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane)
 
-            ' CvO_CheckHostApp returns a host name string and is called up to twice. Both branches
-            ' are empty, so startup has no host-specific effect here.
+            ' CvO_CheckHostApp returns a host name string and is called up to twice. In Excel the
+            ' start wizard opens; its Load disposes it when "don't show again" is stored.
             If CvO_CheckHostApp() = "ohaExcel" Then
+                Dim StartWizard As New CvO_StartWizard
+                StartWizard.Visible = True
             ElseIf CvO_CheckHostApp() = "ohaWord" Then
             End If
 
@@ -345,7 +343,6 @@ Partial Public Class AddinModule
             PropertyPane.Activate()
 
             PropertyPane.OutBar1.Group = 1
-            PropertyPane.OutBar1.Group = 4
 
         Catch ex As Exception
 
@@ -373,7 +370,6 @@ Partial Public Class AddinModule
 
             PropertyPane.Activate()
             PropertyPane.OutBar1.Group = 1
-            PropertyPane.OutBar1.Group = 4
 
         Catch ex As Exception
 
@@ -449,6 +445,14 @@ Partial Public Class AddinModule
             CvO_ErrorLog(ex)
         End Try
     End Sub 'New Depth Axis
+
+    Private Sub AdxRibbonButton115_OnClick(sender As Object, control As AddinExpress.MSO.IRibbonControl, ByVal pressed As Boolean) Handles AdxRibbonButton115.OnClick
+        Try
+            CvO_AddNewAxis("Horizontal")
+        Catch ex As Exception
+            CvO_ErrorLog(ex)
+        End Try
+    End Sub 'New Horizontal Axis
 
 #End Region 'Tab Axis
 

@@ -375,7 +375,7 @@ Public Class ChartPane
                 Me.Text = ""
             End If
 
-            If CvO.CvO_GetMac().ToString = "00005E005300" Then
+            If CvO.CvO_GetMac() = "00005E005300" Then
             End If
 
 
@@ -721,14 +721,12 @@ Public Class ChartPane
                                                     If CvO_DigiCounterRuns = False Then
                                                         For i As Integer = 0 To TChart1.Tools.Count - 1
                                                             If TChart1.Tools(i).ToString = "Cursor" Then
-                                                                ' The first two characters of TChart1.Tag give the
-                                                                ' decimal places for X and Y. With a Tag starting
-                                                                ' "23", a click at 12.34567 / 8.765432 is stored as
-                                                                ' 12.35 and 8.765. The Tag must start with two
-                                                                ' digits here, or CInt throws and the click is only
-                                                                ' logged.
-                                                                Dim Xreplace As Integer = CInt(TChart1.Tag.SubString(0, 1))
-                                                                Dim Yreplace As Integer = CInt(TChart1.Tag.SubString(1, 1))
+                                                                ' The two digits of CvO_DigiDecimals (form Digitizer)
+                                                                ' give the decimal places for X and Y. With "23", a
+                                                                ' click at 12.34567 / 8.765432 is stored as 12.35
+                                                                ' and 8.765.
+                                                                Dim Xreplace As Integer = CInt(CvO_DigiDecimals.Substring(0, 1))
+                                                                Dim Yreplace As Integer = CInt(CvO_DigiDecimals.Substring(1, 1))
                                                                 Dim XX As Double = Math.Round(TChart1.Axes.Bottom.CalcPosPoint(e.X), Xreplace)
                                                                 Dim YY As Double = Math.Round(TChart1.Axes.Left.CalcPosPoint(e.Y), Yreplace)
                                                                 Dim oapp As Microsoft.Office.Interop.Excel.Window = ExcelApp.ActiveWindow
@@ -886,6 +884,8 @@ Public Class ChartPane
 
                     .Multiselect = False
                     .InitialDirectory = CvO_AppPath("excel")
+                    ' Cleared, so cancelling does not take the file chosen last time.
+                    .FileName = ""
                     .ShowDialog()
                     ' In Visual Basic an empty string compares equal to Nothing, so an empty
                     ' FileName also takes this branch.
@@ -929,11 +929,10 @@ Public Class ChartPane
                     .Filter = "Chartvizer Datei (*.txt *.csv)|*.txt *.csv"
                     .Multiselect = False
                     .InitialDirectory = CvO_AppPath("excel")
+                    .FileName = ""
                     .ShowDialog()
-                    If .FileName = "*.*" Then
-
-                        Cvo_DecrypteFile(.FileName, "Datei")
-                    Else
+                    ' The caller (CvO_ReadFile) reads the chosen file from FileName.
+                    If .FileName = "" Then
                         CvO_ShowInfoBoxen("NoFileSelected")
                     End If
                 End With
@@ -982,16 +981,16 @@ Public Class ChartPane
                     .Title = "Chartvizer Datei speichern"
                     .Filter = "Chartvizer Datei   (*.cvo)|*.cvo"
                     Dim ActualPath As String = TChart1.Tag
-                    ' TChart1.Tag must hold a path containing a backslash. The start folder is the
-                    ' text before the last backslash, so "...\files\a.cvo" gives "...\files".
-                    ' Without a backslash, LastIndexOf returns -1, Left throws, and the error is
-                    ' logged before the dialog opens.
-                    PositionSuche = ActualPath.LastIndexOf("\")
+                    ' TChart1.Tag must hold a path. The start folder is the text before the last
+                    ' separator ("\", or "/" in paths the file system gives under Mono), so
+                    ' "...\files\a.cvo" gives "...\files". Without one, Left throws, and the error
+                    ' is logged before the dialog opens.
+                    PositionSuche = ActualPath.LastIndexOfAny("\/".ToCharArray())
                     KMn = Microsoft.VisualBasic.Left(ActualPath, PositionSuche)
                     .InitialDirectory = KMn
                     .ShowDialog()
-                    ChartPane.TChart1.Tag = .FileName
                     If .FileName <> "" Then
+                        ChartPane.TChart1.Tag = .FileName
                         CvO_EncrypteFile(.FileName, "Datei")
                         ChartPane.Tag = .FileName
                     Else
@@ -1008,7 +1007,7 @@ Public Class ChartPane
                     .InitialDirectory = CvO_AppPath("template")
                     .ShowDialog()
                     If .FileName <> "" Then
-                        CvO_EncrypteFile(.FileName, "Datei")
+                        CvO_EncrypteFile(.FileName, "Vorlage")
                     Else
                         CvO_ShowInfoBoxen("NoFileSelected")
                     End If

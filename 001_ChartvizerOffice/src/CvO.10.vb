@@ -78,8 +78,8 @@ Partial Module CvO
                                         TaskPane.ProgressBar1.Maximum = s(a).Count
                                         TaskPane.ProgressBar1.Value = y
                                         ' Data rows start at row 2, under the header.
-                                        For y = 2 To s(a).Count
-                                            Cells.Cells.Item(y, b).Value = s(a).Value
+                                        For y = 1 To s(a).Count
+                                            Cells.Cells.Item(y + 1, b).Value = s(a).Item(y - 1)
                                             TaskPane.ProgressBar1.Value = y
                                         Next
                                         b = b + 1
@@ -203,12 +203,12 @@ Partial Module CvO
                     CvO_ReadFile()
                 Case "mnuImportDatenbanken"
                     'Datenbankfunktion
+                    Call CvO_ShowInfoBoxen("NotImplemented")
                 Case "mnuImportWeb"
+                    Call CvO_ShowInfoBoxen("NotImplemented")
                 Case Else
                     CvO_ReadFile()
             End Select
-            ' This runs after every case, including after a file was read.
-            Call CvO_ShowInfoBoxen("NotImplemented")
 
         Catch ex As Exception
             CvO_ErrorLog(ex)
@@ -246,8 +246,6 @@ Partial Module CvO
         Try
             Dim TaskPane As ChartPane
             TaskPane = AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance
-
-            Dim Scrolltool As New AxisScroll(TaskPane.TChart1.Chart)
 
             Dim x As Integer
             Dim AxIn As String = Title
@@ -317,8 +315,6 @@ Partial Module CvO
         Try
             Dim TaskPane As ChartPane
             TaskPane = AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance
-
-            Dim Scrolltool As New AxisScroll(TaskPane.TChart1.Chart)
 
             Dim x As Integer
 
@@ -512,8 +508,6 @@ Partial Module CvO
         Try
             Dim TaskPane As ChartPane
             TaskPane = AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance
-
-            Dim Scrolltool As New AxisScroll(TaskPane.TChart1.Chart)
 
             Dim x As Integer
             Dim AxIn As String = Title

@@ -67,15 +67,16 @@ Partial Module CvO
             Dim ActWS As Excel.Worksheet
             ActWS = ExcelApp.ActiveSheet
 
-            Dim myChart As Steema.TeeChart.Chart
-            myChart = New Steema.TeeChart.Chart
-
             ' AddingRange is read as an address on the active sheet; an invalid address throws and
             ' is logged.
             Dim R1 As Excel.Range = ActWS.Range(AddingRange, Missing.Value)
             R1.Select()
 
-            R1.Insert(myChart, Missing.Value)
+            ' The chart pane's chart as a picture at the range
+            Dim Bild As String = IO.Path.Combine(IO.Path.GetTempPath(), "CvO_Chart.png")
+            TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane).TChart1.Export.Image.PNG.Save(Bild)
+            ActWS.Shapes.AddPicture(Bild, False, True, R1.Left, R1.Top, -1, -1)
+            IO.File.Delete(Bild)
         Catch ex As Exception
             CvO_ErrorLog(ex)
         End Try

@@ -250,11 +250,11 @@ Partial Module CvO
                                 ' "First", "Center" and "Last", in either language, choose
                                 ' where each computed point sits within its period. An
                                 ' unmatched text keeps the default alignment.
-                                If MeineForm.CvO_SeriesKomplexFuntion_RunValue2 = "Erster Wert" Or MeineForm.CvO_SeriesKomplexFuntion_RunValue2 = "First value" Then
+                                If MeineForm.CvO_SeriesKomplexFuntion_RunValue3 = "Erster Wert" Or MeineForm.CvO_SeriesKomplexFuntion_RunValue3 = "First value" Then
                                     FuntionLine.Function.PeriodAlign = Functions.PeriodAligns.First
-                                ElseIf MeineForm.CvO_SeriesKomplexFuntion_RunValue2 = "Mitte" Or MeineForm.CvO_SeriesKomplexFuntion_RunValue2 = "Center" Then
+                                ElseIf MeineForm.CvO_SeriesKomplexFuntion_RunValue3 = "Mitte" Or MeineForm.CvO_SeriesKomplexFuntion_RunValue3 = "Center" Then
                                     FuntionLine.Function.PeriodAlign = Functions.PeriodAligns.Center
-                                ElseIf MeineForm.CvO_SeriesKomplexFuntion_RunValue2 = "Letzter Wert" Or MeineForm.CvO_SeriesKomplexFuntion_RunValue2 = "Last value" Then
+                                ElseIf MeineForm.CvO_SeriesKomplexFuntion_RunValue3 = "Letzter Wert" Or MeineForm.CvO_SeriesKomplexFuntion_RunValue3 = "Last value" Then
                                     FuntionLine.Function.PeriodAlign = Functions.PeriodAligns.Last
                                 End If
 
@@ -670,26 +670,19 @@ Partial Module CvO
 
                         For SeriesCount = 0 To CP.TChart1.Series.Count - 1
 
-                            If Funktion1 = -1 Then
-
-                                If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                            ' A matching series goes into the first free slot.
+                            If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                                If Funktion1 = -1 Then
                                     Funktion1 = SeriesCount
                                 ElseIf Funktion2 = -1 Then
-
-                                    If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
-                                        Funktion2 = SeriesCount
-                                    ElseIf CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString And Funktion2 > -1 Then
-                                        Funktion3 = SeriesCount
-                                    ElseIf CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString And Funktion3 > -1 Then
-                                        Funktion4 = SeriesCount
-                                    ElseIf CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString And Funktion4 > -1 Then
-                                        Funktion4Series = SeriesCount
-                                    End If
-
-
+                                    Funktion2 = SeriesCount
+                                ElseIf Funktion3 = -1 Then
+                                    Funktion3 = SeriesCount
+                                ElseIf Funktion4 = -1 Then
+                                    Funktion4 = SeriesCount
+                                Else
+                                    Funktion4Series = SeriesCount
                                 End If
-
-
                             End If
 
                         Next
@@ -706,13 +699,13 @@ Partial Module CvO
                         ' series.
                         .Function = CrossFuntion
 
-                        If Funktion4 > -1 Then
+                        If Funktion4Series > -1 Then
                             .DataSource = New Object() {CP.TChart1.Series.Item(Funktion1), CP.TChart1.Series.Item(Funktion2), CP.TChart1.Series.Item(Funktion3), CP.TChart1.Series.Item(Funktion4), CP.TChart1.Series.Item(Funktion4Series)}
-                        ElseIf Funktion3 > -1 Then
+                        ElseIf Funktion4 > -1 Then
                             .DataSource = New Object() {CP.TChart1.Series.Item(Funktion1), CP.TChart1.Series.Item(Funktion2), CP.TChart1.Series.Item(Funktion3), CP.TChart1.Series.Item(Funktion4)}
-                        ElseIf Funktion2 > -1 Then
+                        ElseIf Funktion3 > -1 Then
                             .DataSource = New Object() {CP.TChart1.Series.Item(Funktion1), CP.TChart1.Series.Item(Funktion2), CP.TChart1.Series.Item(Funktion3)}
-                        ElseIf Funktion1 > -1 Then
+                        ElseIf Funktion2 > -1 Then
                             .DataSource = New Object() {CP.TChart1.Series.Item(Funktion1), CP.TChart1.Series.Item(Funktion2)}
                         End If
 
@@ -1004,7 +997,7 @@ Partial Module CvO
                                     Dim ChartDaten2(CP.TChart1.Series.Item(ComboBoxZähler1).Count) As Double
                                     Dim ChartDaten3(CP.TChart1.Series.Item(ComboBoxZähler1).Count) As Double
                                     Dim ChartDaten4() As Double
-                                    Dim ChartDaten5() As Double
+                                    Dim ChartDaten5(CP.TChart1.Series.Item(ComboBoxZähler1).Count) As Double
 
                                     If MeineForm.CvO_SeriesKomplexFuntion_RunValue1 = "y(x)=a+b*Ln[x]" Then
 
@@ -1013,9 +1006,8 @@ Partial Module CvO
                                             ChartDaten1(innen) = Math.Log((CP.TChart1.Series.Item(ComboBoxZähler1).mandatory(innen)))
                                             ChartDaten3(innen) = (CP.TChart1.Series.Item(ComboBoxZähler1).mandatory(innen) * CP.TChart1.Series.Item(ComboBoxZähler1).mandatory(innen))
                                         Next
-                                        ChartDaten4(0) = Math.Exp(ChartDaten4(0))
-
                                         Steema.TeeChart.Functions.Regression.LinearRegression(CP.TChart1.Series.Item(ComboBoxZähler1).Count, ChartDaten2, ChartDaten1, ChartDaten3, ChartDaten4)
+                                        ChartDaten4(0) = Math.Exp(ChartDaten4(0))
 
                                         For innen = 0 To CP.TChart1.Series.Item(ComboBoxZähler1).Count - 1
                                             ChartDaten5(innen) = ChartDaten4(0) * (Math.Exp(ChartDaten4(1) * ChartDaten2(innen)))
@@ -1027,8 +1019,9 @@ Partial Module CvO
 
                                     End If
 
+                                    .Function = Function31
                                     .DataSource = CP.TChart1.Series.Item(ComboBoxZähler1)
-                                    .Title = "Lin. Regression: " & CP.TChart1.Series.Item(SeriesCount).Title
+                                    .Title = "Lin. Regression: " & CP.TChart1.Series.Item(ComboBoxZähler1).Title
                                     .Active = True
                                 End With
                             End If

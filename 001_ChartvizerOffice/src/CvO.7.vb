@@ -325,6 +325,7 @@ Partial Module CvO
                 VersionFileStrm.Flush()
                 VersionFileStrm.Close()
             End If
+            VersionWebresponse.Close()
 
 
             Dim VersionStreamReader As New System.IO.StreamReader(Datei1)

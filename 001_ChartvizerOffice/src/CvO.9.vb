@@ -178,7 +178,7 @@ EndRoutine:
       Try
          Dim cp As ChartPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane)
 
-         Dim day As String = Replace(Replace(Replace(CStr(Today), "\", "_"), "\", "_"), ":", "_")
+         Dim day As String = Replace(Replace(Replace(CStr(Today), "\", "_"), "/", "_"), ":", "_")
          Dim ddown As ADXRibbonDropDown = AddinModule.CurrentInstance.AdxRibbonDropDown1.AsRibbonDropDown
 
          ' Save Act file
@@ -222,6 +222,8 @@ EndRoutine:
          Dim f As IO.FileInfo
 
          For Each f In TempDir.GetFiles()
+            ' The snapshot just written is compared with the others, not with itself.
+            If f.Name = ActFile.Name Then Continue For
             If f.Name.Contains("CvO_tmp") Then
                If f.Length <> ActFile.Length Then
                   CvO_SaveUndoFileCheck = False

@@ -5,9 +5,10 @@
 Public Class CvO_AddFunctions
 
     Public Property CvO_SeriesKomplexFuntion_Typ As String
-    ' Option texts: RunValue1 from ComboBox3 (Label3), RunValue2 from ComboBox2 (Label4)
+    ' Option texts: RunValue1 from ComboBox3 (Label3), RunValue2 from ComboBox2 (Label4), RunValue3 from ComboBox5 (Label5)
     Public Property CvO_SeriesKomplexFuntion_RunValue1 As String
     Public Property CvO_SeriesKomplexFuntion_RunValue2 As String
+    Public Property CvO_SeriesKomplexFuntion_RunValue3 As String
 
     Private Sub CvO_AddFunctions_Load(sender As Object, e As EventArgs) Handles Me.Load
         Try
@@ -26,6 +27,7 @@ Public Class CvO_AddFunctions
         Try
             CvO_SeriesKomplexFuntion_RunValue1 = ComboBox3.Text
             CvO_SeriesKomplexFuntion_RunValue2 = ComboBox2.Text
+            CvO_SeriesKomplexFuntion_RunValue3 = ComboBox5.Text
             ' Checked series first: the Run cases read Items(0) to Items(CheckedItems.Count - 1).
             Dim Alle = CheckedListBox1.Items.Cast(Of Object).ToList
             Dim Gewaehlt = CheckedListBox1.CheckedIndices.Cast(Of Integer).ToList

@@ -6,7 +6,7 @@
 Public Class CvO_LizensCheck
 
     Private Sub CvO_LizensCheck_Load(sender As Object, e As EventArgs) Handles Me.Load
-        If CvO_Rbx_LizensKey = "" OrElse CvO_Rbx_LizensKey = "0" Then
+        If CvO_Rbx_LizensTyp = "Test" Then
             Label3.Text = "Testversion: noch " & CStr(30 - CvO_Rbx_DaysOfUse) & " Tage. Bitte geben Sie Ihren Namen und Ihren Lizenzschlüssel ein."
         Else
             Label3.Text = "Installierte Lizenz: " & CvO_Rbx_LizensKey

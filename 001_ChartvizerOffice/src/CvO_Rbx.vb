@@ -684,7 +684,9 @@ Partial Module CvO
 
                         _cvO_Aboutwin.Show()
                     End If
-
+                Else
+                    ' Trial days 0 to 5: the About box shows the days left.
+                    _cvO_Aboutwin.Show()
                 End If
             Else
                 _cvO_Aboutwin.Show()

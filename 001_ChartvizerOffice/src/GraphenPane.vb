@@ -443,21 +443,12 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            ' Index 0 is rejected like a missing selection. The series at position 0 of TChart1 is
-            ' never changed from a gallery, and the workspace pane is shown together with the
-            ' message.
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
@@ -467,10 +458,8 @@ Partial Public Class GraphenPane
             ' SelIndex is never compared with Index. If the selection points past the last series
             ' of TChart1, this indexer throws and the Catch logs it instead of showing a message.
             ser = WorkPane.TChart1.Series(SelIndex)
-            ' The new type is read from series SelIndex of the gallery's selected preview chart,
-            ' not from the target series. That preview needs at least SelIndex + 1 series; for
-            ' example, SelIndex 2 needs three.
-            Steema.TeeChart.Styles.Series.ChangeType(ser, galleryPanel1.SelectedChart(SelIndex).GetType())
+            ' The new type is that of the clicked preview's own series.
+            Steema.TeeChart.Styles.Series.ChangeType(ser, galleryPanel1.SelectedChart(0).GetType())
 
         Catch ex As Exception
 
@@ -514,18 +503,12 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
@@ -583,27 +566,19 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
 
             Dim ser As Steema.TeeChart.Styles.Series
             ser = WorkPane.TChart1.Series(SelIndex)
-            ' As in galleryPanel1_OnChangeChart, the preview chart needs a series at SelIndex, or
-            ' the call throws and is logged.
-            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel2.SelectedChart(SelIndex).GetType())
+            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel2.SelectedChart(0).GetType())
 
 
         Catch ex As Exception
@@ -648,25 +623,19 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
 
             Dim ser As Steema.TeeChart.Styles.Series
             ser = WorkPane.TChart1.Series(SelIndex)
-            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel3.SelectedChart(SelIndex).GetType())
+            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel3.SelectedChart(0).GetType())
 
 
         Catch ex As Exception
@@ -709,18 +678,12 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
@@ -770,18 +733,12 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
@@ -885,10 +842,10 @@ Partial Public Class GraphenPane
     Private Sub GraphenPane_ADXAfterTaskPaneShow(ByVal sender As Object, ByVal e As AddinExpress.XL.ADXAfterTaskPaneShowEventArgs) Handles Me.ADXAfterTaskPaneShow
         Try
 
-            ' These steps run each time the pane is shown, not only the first time. The ribbon tab
-            ' is activated first, then CvO_ShowAddSeriesTyps is called with False.
+            ' These steps run each time the pane is shown. The galleries are shown only while the
+            ' chart holds a series, as CvO_AddSeries does.
             AddinModule.CurrentInstance.AdxRibbonTab1.Activate()
-            CvO.CvO_ShowAddSeriesTyps(False)
+            CvO.CvO_ShowAddSeriesTyps(TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane).TChart1.Series.Count > 0)
 
 
         Catch ex As Exception
@@ -926,25 +883,19 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
 
             Dim ser As Steema.TeeChart.Styles.Series
             ser = WorkPane.TChart1.Series(SelIndex)
-            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel4.SelectedChart(SelIndex).GetType())
+            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel4.SelectedChart(0).GetType())
 
 
         Catch ex As Exception
@@ -987,18 +938,12 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
@@ -1046,17 +991,13 @@ Partial Public Class GraphenPane
                 Exit Sub
             End If
 
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
                 Exit Sub
 
             End If
+            Dim ser As Steema.TeeChart.Styles.Series = WorkPane.TChart1.Series(SelIndex)
+            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel5.SelectedChart(0).GetType())
 
 
         Catch ex As Exception
@@ -1099,18 +1040,12 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
@@ -1159,25 +1094,19 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
 
             Dim ser As Steema.TeeChart.Styles.Series
             ser = WorkPane.TChart1.Series(SelIndex)
-            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel6.SelectedChart(SelIndex).GetType())
+            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel6.SelectedChart(0).GetType())
 
 
         Catch ex As Exception
@@ -1220,18 +1149,12 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
@@ -1280,18 +1203,12 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
@@ -1299,7 +1216,7 @@ Partial Public Class GraphenPane
 
             Dim ser As Steema.TeeChart.Styles.Series
             ser = WorkPane.TChart1.Series(SelIndex)
-            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel7.SelectedChart(SelIndex).GetType())
+            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel7.SelectedChart(0).GetType())
 
 
         Catch ex As Exception
@@ -1341,18 +1258,12 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
@@ -1401,31 +1312,19 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
 
             Dim ser As Steema.TeeChart.Styles.Series
             ser = WorkPane.TChart1.Series(SelIndex)
-            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel8.SelectedChart(SelIndex).GetType())
+            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel8.SelectedChart(0).GetType())
 
 
         Catch ex As Exception
@@ -1467,18 +1366,12 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
@@ -1528,25 +1421,19 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
 
             Dim ser As Steema.TeeChart.Styles.Series
             ser = WorkPane.TChart1.Series(SelIndex)
-            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel9.SelectedChart(SelIndex).GetType())
+            Steema.TeeChart.Styles.Series.ChangeType(ser, GalleryPanel9.SelectedChart(0).GetType())
 
 
         Catch ex As Exception
@@ -1589,18 +1476,12 @@ Partial Public Class GraphenPane
 
             If SelIndex < 0 Then
                 CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
-                Exit Sub
-
-            End If
-            If SelIndex = 0 Then
-                CvO.CvO_ShowWorkspace()
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If
             If SelIndex = -1 Then
-                CvO.CvO_ShowInfoBoxen("NoSerieSelected")
+                CvO.CvO_ShowInfoBoxen("NoSeriesSelected")
                 Exit Sub
 
             End If

@@ -325,6 +325,8 @@ namespace Steema.TeeChart
         {
             try
             {
+                // Mono's preview control reports a missing printer in a message box instead of throwing.
+                if (PrinterSettings.InstalledPrinters.Count == 0) throw new InvalidPrinterException(new PrinterSettings());
                 using (var d = new PrintPreviewDialog { Document = Document, Text = T.Get("Print Preview", "Druckvorschau"), Width = 800, Height = 600 })
                     d.ShowDialog();
             }

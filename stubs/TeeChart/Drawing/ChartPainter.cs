@@ -895,7 +895,7 @@ namespace Steema.TeeChart.Drawing
             break;
           case Selector sel when sel.DrawHandles && sel.Selection != null:
             var sb = sel.Selection is Shape sp ? sp.ShapeBounds : sel.Selection is Axis ax ? ax.AxisRect
-              : sel.Selection is Series ss && ss.Count > 0 && ss.UseAxis ? Bounds(Enumerable.Range(0, ss.Count).Where(i => !ss.IsNull(i)).Select(i => Pt(ss, i))) : cr;
+              : sel.Selection is Series ss && ss.Chart == chart && ss.Count > 0 && ss.UseAxis ? Bounds(Enumerable.Range(0, ss.Count).Where(i => !ss.IsNull(i)).Select(i => Pt(ss, i))) : cr;
             if (sb.IsEmpty) break;
             g.Pen = sel.Pen; g.Brush = sel.Brush; int hz = Math.Max(2, sel.HandleSize);
             foreach (var p in new[] { sb.Location, new Point(sb.Right, sb.Top), new Point(sb.Left, sb.Bottom), new Point(sb.Right, sb.Bottom),

@@ -50,10 +50,8 @@ namespace Steema.TeeChart.Export
       using (var bmp = Bitmap) bmp.Save(stream, Format);
     }
 
-    public void CopyToClipboard()
-    {
-      using (var bmp = Bitmap) Clipboard.SetImage(bmp);
-    }
+    // Not disposed: Mono's clipboard keeps this very object (a disposed one made GetImage throw).
+    public void CopyToClipboard() => Clipboard.SetImage(Bitmap);
   }
 
   public class PNGFormat : BitmapFormat { public PNGFormat(Chart c) : base(c) { } protected override ImageFormat Format => ImageFormat.Png; }

@@ -1,0 +1,306 @@
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Steema.TeeChart
+Imports ChartvizerOffice
+
+''' <summary>J4, J5, J6, J26, J27: chart files and templates, the projects pane, undo, import, chart book.</summary>
+Public Class FileTests
+
+    Private Shared ReadOnly Daten As String = CvO.CvO_AppPath("excel")
+
+    ' A chart of two line series, as J2 leaves it.
+    Private Shared Function TwoSeries() As ChartPane
+        Dim pane = AddinHost.Chart
+        pane.TChart1.Series.RemoveAllSeries()
+        For n = 1 To 2
+            Dim s As New Styles.Line(pane.TChart1.Chart) With {.Title = "Reihe " & n}
+            s.Add(1.0, 2.0 * n) : s.Add(2.0, 3.0 * n) : s.Add(3.0, 5.0 * n)
+        Next
+        Return pane
+    End Function
+
+    Private Shared Function Values(pane As ChartPane) As String
+        Return String.Join("|", pane.TChart1.Series.Cast(Of Styles.Series).Select(Function(s) s.Title & ":" & String.Join(",", s.YValues.Value.Take(s.Count))))
+    End Function
+
+    ' Runs act while the add-in's dialogs are answered here: a file dialog (Mono's: the editable
+    ' combo box and its Save/Open button) or an input box gets the next text; any other modal form
+    ' AddinHost.Answer. AddinHost's closer waits meanwhile.
+    Private Shared Sub Answering(texts As String(), act As Action)
+        Dim closer = CType(GetType(AddinHost).GetField("_Closer", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Timer)
+        Dim q As New Queue(Of String)(texts)
+        Dim t As New Timer With {.Interval = 30}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If Not f.Modal OrElse f.Tag Is q Then Continue For
+                                   Dim all = AllControls(f).ToList()
+                                   Dim name = all.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                   Dim box = all.OfType(Of TextBox).FirstOrDefault()
+                                   AddinHost.Closed.Add(f.Text)
+                                   If name IsNot Nothing AndAlso q.Count > 0 Then
+                                       name.Text = q.Dequeue()
+                                       f.Tag = q
+                                       Dim ok = all.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open")
+                                       f.BeginInvoke(New Action(AddressOf ok.PerformClick))
+                                   ElseIf box IsNot Nothing AndAlso q.Count > 0 Then
+                                       box.Text = q.Dequeue()
+                                       f.DialogResult = DialogResult.OK
+                                   Else
+                                       f.DialogResult = If(name Is Nothing AndAlso box Is Nothing, AddinHost.Answer, DialogResult.Cancel)
+                                   End If
+                               Next
+                           End Sub
+        closer.Enabled = False
+        t.Start()
+        Try
+            act()
+        Finally
+            t.Dispose()
+            closer.Enabled = True
+        End Try
+        Assert.That(q, [Is].Empty, "every answer was asked for")
+    End Sub
+
+    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    <Test>
+    Public Sub ChartFileSavedClearedAndOpenedAgain()
+        Dim m = AddinHost.Module1
+        Dim pane = TwoSeries()
+        Dim before = Values(pane)
+        Dim file = Daten & "\J4\Umsatz.cvo"
+        Directory.CreateDirectory(Daten & "\J4")
+        Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
+        Assert.That(IO.File.Exists(file), "chart file written")
+        Assert.That(pane.TChart1.Tag, [Is].EqualTo(file))
+        CvO.CvO_NewChart()
+        Assert.That(pane.TChart1.Series.Count, [Is].EqualTo(0))
+        Answering({file}, AddressOf m.AdxRibbonButton104.PerformClick)
+        Assert.That(Values(pane), [Is].EqualTo(before))
+        Assert.That(pane.TChart1.Tag, [Is].EqualTo(file))
+    End Sub
+
+    <Test>
+    Public Sub TemplateKeepsTheLookWithoutData()
+        Dim m = AddinHost.Module1
+        Dim pane = TwoSeries()
+        Dim header = pane.TChart1.Header.Text
+        Dim file = CvO.CvO_AppPath("template") & "\J4\Aussehen.cvt"
+        Directory.CreateDirectory(Path.GetDirectoryName(file.Replace("\", "/")))
+        Try
+            pane.TChart1.Header.Text = "Vorlage J4"
+            pane.TChart1.Series(1).Color = System.Drawing.Color.Red
+            Answering({file}, AddressOf m.AdxRibbonButton107.PerformClick)
+            Assert.That(IO.File.Exists(file), "template written")
+            CvO.CvO_NewChart()
+            pane.TChart1.Header.Text = ""
+            Answering({file}, AddressOf m.AdxRibbonButton105.PerformClick)
+            Assert.That(pane.TChart1.Header.Text, [Is].EqualTo("Vorlage J4"))
+            Assert.That(pane.TChart1.Series.Count, [Is].EqualTo(2))
+            Assert.That(pane.TChart1.Series(1).Color.ToArgb, [Is].EqualTo(System.Drawing.Color.Red.ToArgb))
+            Assert.That(pane.TChart1.Series.Cast(Of Styles.Series).Sum(Function(s) s.Count), [Is].EqualTo(0), "no data in a template")
+        Finally
+            pane.TChart1.Header.Text = header
+        End Try
+    End Sub
+
+    ' Excel's save and the shutdown reminder both ask, and Yes saves the chart through the dialog.
+    <Test>
+    Public Sub SaveQuestionsSaveTheChart()
+        Dim pane = TwoSeries()
+        Dim afterSave = Daten & "\J4\NachExcel.cvo", atEnd = Daten & "\J4\Beenden.cvo"
+        Directory.CreateDirectory(Daten & "\J4")
+        AddinHost.Answer = DialogResult.Yes
+        Try
+            Answering({afterSave}, Sub() AddinHost.Module1.adxExcelEvents.RaiseWorkbookAfterSave(AddinHost.Xl.ActiveWorkbook, True))
+            Answering({atEnd}, Sub() CvO.CvO_ReminderForSave())
+        Finally
+            AddinHost.Answer = DialogResult.No
+        End Try
+        Assert.That(IO.File.Exists(afterSave), "saved after Excel's save")
+        Assert.That(IO.File.Exists(atEnd), "saved at the reminder")
+    End Sub
+
+    ' A cancelled save dialog must not take the chart's path away (the next save starts from it).
+    <Test>
+    Public Sub SaveAfterCancelledSaveStillWorks()
+        Dim m = AddinHost.Module1
+        TwoSeries()
+        Dim first = Daten & "\J4\Erster.cvo", file = Daten & "\J4\Zweiter.cvo"
+        Directory.CreateDirectory(Daten & "\J4")
+        Answering({first}, AddressOf m.AdxRibbonButton106.PerformClick)
+        Answering({}, AddressOf m.AdxRibbonButton106.PerformClick)
+        Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
+        Assert.That(IO.File.Exists(file))
+    End Sub
+
+    ' Cancelling the open or import dialog must not take the file chosen the time before.
+    <Test>
+    Public Sub CancelledOpenAndImportLoadNothing()
+        Dim m = AddinHost.Module1
+        Dim pane = TwoSeries()
+        Dim file = Daten & "\J4\Abbruch.cvo"
+        Directory.CreateDirectory(Daten & "\J4")
+        Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
+        Answering({file}, AddressOf m.AdxRibbonButton104.PerformClick)
+        CvO.CvO_NewChart()
+        Answering({}, AddressOf m.AdxRibbonButton104.PerformClick)
+        Assert.That(pane.TChart1.Series.Count, [Is].EqualTo(0), "no chart loaded")
+        Answering({}, AddressOf m.AdxRibbonButton86.PerformClick)
+        Assert.That(Application.OpenForms.OfType(Of CvO_AddFileData), [Is].Empty, "no file read")
+    End Sub
+
+    <Test>
+    Public Sub ProjectsPaneListsOpensDeletesRestoresRenamesAndSends()
+        Dim m = AddinHost.Module1
+        Dim eigene = CType(m.AdxExcelTaskPanesCollectionItem7.TaskPaneInstance, EigenePane)
+        For Each old In {"J5", "J5 neu"}
+            If Directory.Exists(Daten & "\" & old) Then Directory.Delete(Daten & "\" & old, True)
+        Next
+        Using wizard As New CvO_StartWizard
+            wizard.Show()
+            eigene.Visible = False
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(wizard.SevButton6, {EventArgs.Empty})
+            Assert.That(eigene.Visible, "Beispiele shows the pane")
+        End Using
+        Dim group = Function(name As String) eigene.OutBar1.GroupItems.First(Function(g) g.Text = name)
+        Dim pick = Sub(name As String)
+                       eigene.OutBar1.Group = eigene.OutBar1.GroupItems.IndexOf(group(name)) + 1
+                       eigene.OutBar1.ItemCur = 1
+                   End Sub
+
+        Answering({"J5"}, Sub() eigene.NewProject_Menu_Click(Nothing, EventArgs.Empty))
+        Assert.That(Directory.Exists(Daten & "\J5"), "project folder")
+        Assert.That(group("J5").MenuItems, [Is].Empty)
+
+        Dim pane = TwoSeries()
+        Dim before = Values(pane)
+        Dim file = Daten & "\J5\Umsatz.cvo"
+        Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
+        Assert.That(group("J5").MenuItems.Select(Function(i) i.Text), [Is].EqualTo({"Umsatz"}))
+
+        CvO.CvO_NewChart()
+        pick("J5")
+        Dim key = group("J5").MenuItems(0).Key
+        GetType(EigenePane).GetMethod("OutBar1_ItemDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(eigene, {eigene.OutBar1, New sevSoft.OutBar.ItemClickEventArgs(key, MouseButtons.Left)})
+        Assert.That(Values(pane), [Is].EqualTo(before))
+
+        Dim outbox = Environment.GetEnvironmentVariable("CVO_OUTBOX")
+        Dim mails = If(Directory.Exists(outbox), Directory.GetFiles(outbox, "*.eml").Length, 0)
+        pick("J5")
+        eigene.program_modus_senden(Nothing, EventArgs.Empty)
+        Dim mail = Directory.GetFiles(outbox, "*.eml").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last()
+        Assert.That(Directory.GetFiles(outbox, "*.eml").Length, [Is].EqualTo(mails + 1))
+        Assert.That(IO.File.ReadAllText(mail), Does.Contain("Umsatz.cvo"))
+
+        pick("J5")
+        eigene.delete_Selected_Item(Nothing, EventArgs.Empty)
+        Assert.That(IO.File.Exists(file & "_del"), "deleted to .cvo_del")
+        Assert.That(group("J5").MenuItems, [Is].Empty)
+        eigene.OutBar1.Group = eigene.OutBar1.GroupItems.IndexOf(group("J5")) + 1
+        eigene.ProjektReLoad(Nothing, EventArgs.Empty)
+        Assert.That(IO.File.Exists(file), "restored")
+        Assert.That(group("J5").MenuItems.Count, [Is].EqualTo(1))
+
+        eigene.OutBar1.Group = eigene.OutBar1.GroupItems.IndexOf(group("J5")) + 1
+        Answering({"J5 neu"}, Sub() eigene.RenameProjekt_Menu_Click(Nothing, EventArgs.Empty))
+        Assert.That(IO.File.Exists(Daten & "\J5 neu\Umsatz.cvo"), "project renamed")
+        pick("J5 neu")
+        eigene.program_modus(Nothing, EventArgs.Empty)
+        Assert.That(pane.TChart1.Tag, [Is].EqualTo(group("J5 neu").MenuItems(0).Key), "opened from the renamed project")
+        ' Saving again starts in the folder of the file opened from the pane.
+        Answering({Daten & "\J5 neu\Kopie.cvo"}, AddressOf m.AdxRibbonButton106.PerformClick)
+        Assert.That(group("J5 neu").MenuItems.Select(Function(i) i.Text), Has.Member("Kopie"))
+    End Sub
+
+    <Test>
+    Public Sub UndoStepBringsBackThePreviousChart()
+        Dim m = AddinHost.Module1
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        ' An English date (12/15/2026) must not become folders of the snapshot's name.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            CvO.CvO_SaveUndoCleanUp()
+            Dim pane = TwoSeries()
+            Dim before = Values(pane)
+            GetType(ChartPane).GetMethod("Timer1_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pane, {Nothing, EventArgs.Empty})
+            Dim undo = m.AdxRibbonDropDown1.Items
+            Assert.That(undo.Count, [Is].EqualTo(1), "one snapshot offered")
+            Assert.That(IO.File.Exists(undo(0).Id))
+            Dim third As New Styles.Bar(pane.TChart1.Chart) With {.Title = "Neu"}
+            third.Add(1.0, 7.0)
+            Threading.Thread.Sleep(1100) ' snapshots are named by the second
+            m.AdxRibbonDropDown1.PerformAction(0)
+            Assert.That(Values(pane), [Is].EqualTo(before))
+            Assert.That(undo.Count, [Is].EqualTo(2), "the chart before the undo is a snapshot too")
+            CvO.CvO_SaveUndoCleanUp()
+            Assert.That(undo, [Is].Empty)
+            Assert.That(Directory.GetFiles(CvO.CvO_AppPath("tmp"), "*CvO_tmp*"), [Is].Empty)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub TextFileColumnsBecomeSeries()
+        Dim m = AddinHost.Module1
+        Dim file = Daten & "\J26\Messung.csv"
+        Directory.CreateDirectory(Daten & "\J26")
+        IO.File.WriteAllText(file, "Zeit;Druck;Temperatur" & vbLf & "1;10;20" & vbLf & "2;11,5;22" & vbLf & "3;15;21" & vbLf)
+        Dim pane = AddinHost.Chart
+        CvO.CvO_NewChart()
+        Dim asked = AddinHost.Closed.Count
+        Answering({file}, AddressOf m.AdxRibbonButton86.PerformClick)
+        Assert.That(AddinHost.Closed.Skip(asked), [Is].EqualTo({"Chartvizer Datei öffnen"}), "only the file dialog, no info box")
+        Dim data = Application.OpenForms.OfType(Of CvO_AddFileData).Single()
+        Assert.That(data.TextBox2.Text, [Is].EqualTo(file))
+        data.Button1.PerformClick()
+        Dim table = pane.DataSet1.Tables(0)
+        Assert.That(table.Columns.Count, [Is].EqualTo(3))
+        Assert.That(table.Rows(2)(1), [Is].EqualTo(11.5))
+        Dim add = Application.OpenForms.OfType(Of CvO_AddSeries).Single()
+        Dim commit = Sub(box As ComboBox, text As String)
+                         box.SelectedItem = text
+                         GetType(ComboBox).GetMethod("OnSelectionChangeCommitted", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+                     End Sub
+        Try
+            add.RadioButton2.Checked = True
+            CvO.ImportSeriesTyp = "Linie"
+            commit(add.ComboBox2, "0")
+            For Each column In {"1", "2"}
+                commit(add.ComboBox3, column)
+                add.RadButton3GraphenErstellen.PerformClick()
+            Next
+        Finally
+            add.Close()
+        End Try
+        Assert.That(Application.OpenForms.OfType(Of CvO_AddSeries), [Is].Empty, "dialog closed")
+        Assert.That(Values(pane), [Is].EqualTo("Druck:10,11.5,15|Temperatur:20,22,21"))
+        Assert.That(pane.TChart1.Series(0).XValues.Value.Take(3), [Is].EqualTo({1.0, 2.0, 3.0}))
+        CvO.CvO_NewChart()
+    End Sub
+
+    <Test>
+    Public Sub ChartBookAndFunctionCollection()
+        Dim m = AddinHost.Module1
+        Dim pane = AddinHost.Chart
+        Dim work = CType(m.AdxExcelTaskPanesCollectionItem2.TaskPaneInstance, WorkplacePane)
+        m.AdxRibbonButton64.PerformClick()
+        Assert.That(CvO.CvO_ToolMode, [Is].EqualTo("Tool_Collection"))
+        Assert.That(work.OutBar1.GroupItems.Single().Text, [Is].EqualTo("Chart Collection"))
+        Assert.That(work.OutBar1.GroupItems(0).MenuItems.Count, [Is].EqualTo(4))
+        m.AdxRibbonButton53.PerformClick()
+        Dim book = pane.Controls.OfType(Of ChartBook).Single()
+        Try
+            Assert.That(pane.TChart1.Visible, [Is].False)
+            Assert.That(book.TabPages.Count, [Is].EqualTo(1))
+        Finally
+            pane.Controls.Remove(book)
+            pane.TChart1.Visible = True
+            CvO.CvO_ToolMode = ""
+        End Try
+    End Sub
+End Class
