@@ -88,7 +88,7 @@ Public Class FileTests
         Dim pane = TwoSeries()
         Dim header = pane.TChart1.Header.Text
         Dim file = CvO.CvO_AppPath("template") & "\J4\Aussehen.cvt"
-        Directory.CreateDirectory(Path.GetDirectoryName(file.Replace("\", "/")))
+        Directory.CreateDirectory(CvO.CvO_AppPath("template") & "\J4")
         Try
             pane.TChart1.Header.Text = "Vorlage J4"
             pane.TChart1.Series(1).Color = System.Drawing.Color.Red

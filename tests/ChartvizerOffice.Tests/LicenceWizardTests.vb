@@ -66,7 +66,7 @@ Public Class LicenceWizardTests
                     Assert.That(about, [Is].Not.Null, "the About box shows")
                     Assert.That(about.Controls.Find("RadTextBoxControl5", True)(0).Text, Does.EndWith(" 25"))
                     Assert.That(about.RadTextBoxControl1.Text, [Is].EqualTo("Demoversion"))
-                    Assert.That(about.Controls.Find("RadTextBoxControl6", True)(0).Text, [Is].EqualTo(CvO.CvO_GetMac()))
+                    Assert.That(about.Controls.Find("RadTextBoxControl6", True)(0).Text, [Is].EqualTo(If(CvO.CvO_GetMac(), "")))
                     CloseAll(Of AboutBox1)()
                 Else
                     Assert.That(disposed, [Is].EquivalentTo({"tab", "panes"}), "day 6 blocks")
