@@ -876,7 +876,7 @@ Public Class ChartPane
                     .Title = ""
                     .Filter = ""
                     .Title = "Chartvizer Datei öffnen"
-                    If CvO_GetMac().ToString = "00005E005300" Then
+                    If CvO_GetMac() = "00005E005300" Then
                         .Filter = "Chartvizer Datei(*.cvo; *.ten)|*.cvo; *.ten"
                     Else
                         .Filter = "Chartvizer Datei(*.cvo)|*.cvo"

@@ -12,6 +12,7 @@ Public Class FileTests
     Private Shared Function TwoSeries() As ChartPane
         Dim pane = AddinHost.Chart
         pane.TChart1.Series.RemoveAllSeries()
+        pane.TChart1.Tag = CvO.CvO_AppPath("files")
         For n = 1 To 2
             Dim s As New Styles.Line(pane.TChart1.Chart) With {.Title = "Reihe " & n}
             s.Add(1.0, 2.0 * n) : s.Add(2.0, 3.0 * n) : s.Add(3.0, 5.0 * n)
