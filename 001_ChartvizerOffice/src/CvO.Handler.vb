@@ -702,8 +702,6 @@ Partial Module CvO
                     ' The custom entry is added to Analyse after Advanced and graphic, so it is
                     ' listed last there.
                     cba8_1.Items.Add(cba12_1)
-                    ' Entries with no function in module CvO yet (nor a handled ribbon twin) stay hidden.
-                    cba12_1.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
 
                     cba8.Items.Add(cba13)
                     cba13.Items.Add(cba13_1)
@@ -713,9 +711,6 @@ Partial Module CvO
                     cba13_1.Items.Add(CbaV5)
                     cba13_1.Items.Add(CbaV6)
                     cba13_1.Items.Add(CbaV7)
-                    CbaV5.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
-                    CbaV6.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
-                    CbaV7.Visibility = Telerik.WinControls.ElementVisibility.Collapsed
 
                     cba14.Items.Add(CbaE1)
                     CbaE1.Items.Add(CbaE1_1)

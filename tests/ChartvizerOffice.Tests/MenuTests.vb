@@ -88,4 +88,27 @@ Public Class MenuTests
         Assert.That(pane.TChart1.Series.Count, [Is].EqualTo(1))
         Assert.That(pane.TChart1.Series(0).Title, [Is].EqualTo("Reihe 1"))
     End Sub
+
+    <Test>
+    Public Sub RibbonViewAndToolButtons()
+        Dim pane = ChartWithSeries()
+        Dim m = AddinHost.Module1
+        pane.TChart1.Dock = DockStyle.None
+        m.AdxRibbonButton110.PerformClick()
+        Assert.That(pane.TChart1.Dock, [Is].EqualTo(DockStyle.Fill), "fills the pane")
+        m.AdxRibbonButton111.PerformClick()
+        Assert.That(pane.TChart1.Dock, [Is].EqualTo(DockStyle.Left), "square")
+        Assert.That(pane.TChart1.Width, [Is].EqualTo(pane.TChart1.Height))
+
+        m.AdxRibbonButton114.PerformClick()
+        Assert.That(pane.TChart1.Series.Count, [Is].EqualTo(3), "2 series of 3 points transposed")
+        m.AdxRibbonButton114.PerformClick()
+        m.AdxRibbonButton113.PerformClick()
+        Assert.That(pane.TChart1.Tools.OfType(Of Tools.Magnify)().Count(), [Is].EqualTo(1), "magnify on")
+        m.AdxRibbonButton113.PerformClick()
+        Assert.That(pane.TChart1.Tools.OfType(Of Tools.Magnify)().Count(), [Is].EqualTo(0), "magnify off again")
+        m.AdxRibbonButton80.PerformClick()
+        Assert.That(pane.TChart1.Tools.OfType(Of Tools.Selector)().Count(), [Is].GreaterThanOrEqualTo(1), "selector")
+        pane.TChart1.Dock = DockStyle.Fill
+    End Sub
 End Class
