@@ -12,7 +12,7 @@ Public Class AddinHost
     Public Shared Module1 As ChartvizerOffice.AddinModule
     Public Shared Closed As New List(Of String)
     Public Shared Answer As DialogResult = DialogResult.No
-    Private Shared WithEvents Closer As Timer
+    Public Shared WithEvents Closer As Timer
 
     <OneTimeSetUp>
     Public Sub StartAddin()
@@ -38,6 +38,47 @@ Public Class AddinHost
             End If
         Next
     End Sub
+
+    ' Runs act while the add-in's dialogs are answered here: a file dialog (Mono's: the editable
+    ' combo box and its Save/Open button) or an input box gets the next text; any other modal form
+    ' Answer. The closer waits meanwhile.
+    Public Shared Sub Answering(texts As String(), act As Action)
+        Dim q As New Queue(Of String)(texts)
+        Dim t As New Timer With {.Interval = 30}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   If Not f.Modal OrElse f.Tag Is q Then Continue For
+                                   Dim all = AllControls(f).ToList()
+                                   Dim name = all.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                   Dim box = all.OfType(Of TextBox).FirstOrDefault()
+                                   Closed.Add(f.Text)
+                                   If name IsNot Nothing AndAlso q.Count > 0 Then
+                                       name.Text = q.Dequeue()
+                                       f.Tag = q
+                                       Dim ok = all.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open")
+                                       f.BeginInvoke(New Action(AddressOf ok.PerformClick))
+                                   ElseIf box IsNot Nothing AndAlso q.Count > 0 Then
+                                       box.Text = q.Dequeue()
+                                       f.DialogResult = DialogResult.OK
+                                   Else
+                                       f.DialogResult = If(name Is Nothing AndAlso box Is Nothing, Answer, DialogResult.Cancel)
+                                   End If
+                               Next
+                           End Sub
+        Closer.Enabled = False
+        t.Start()
+        Try
+            act()
+        Finally
+            t.Dispose()
+            Closer.Enabled = True
+        End Try
+        Assert.That(q, [Is].Empty, "every answer was asked for")
+    End Sub
+
+    Public Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
 
     Public Shared ReadOnly Property Chart As ChartvizerOffice.ChartPane
         Get

@@ -55,40 +55,6 @@ Public Class AxesGalleryTests
         If doubleClick Then m("OnDoubleClick").Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ' Runs act while modal dialogs are answered here: an input box gets the next answer (OK),
-    ' any other modal form (message boxes) AddinHost.Answer. AddinHost's closer waits meanwhile.
-    Private Shared Sub Answering(answers As String(), act As Action)
-        Dim closer = CType(GetType(AddinHost).GetField("_Closer", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Timer)
-        Dim q As New Queue(Of String)(answers)
-        Dim t As New Timer With {.Interval = 30}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If Not f.Modal Then Continue For
-                                   Dim box = AllControls(f).OfType(Of TextBox).FirstOrDefault()
-                                   AddinHost.Closed.Add(f.Text)
-                                   If box IsNot Nothing AndAlso q.Count > 0 Then
-                                       box.Text = q.Dequeue()
-                                       f.DialogResult = DialogResult.OK
-                                   Else
-                                       f.DialogResult = If(box Is Nothing, AddinHost.Answer, DialogResult.Cancel)
-                                   End If
-                               Next
-                           End Sub
-        closer.Enabled = False
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Dispose()
-            closer.Enabled = True
-        End Try
-        Assert.That(q, [Is].Empty, "every answer was asked for")
-    End Sub
-
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
-
     Private Shared Function Gallery(panel As Panel) As GalleryPanel
         Return panel.Controls.OfType(Of GalleryPanel).First()
     End Function
@@ -133,7 +99,7 @@ Public Class AxesGalleryTests
         AddinHost.Module1.AdxRibbonButton2.PerformClick()
         Workplace.ChartListBox1.SelectedIndex = -1
         Dim shown = AddinHost.Closed.Count
-        Answering({}, Sub() Click(Gallery(graphen.Panel1).Charts(2)))
+        AddinHost.Answering({}, Sub() Click(Gallery(graphen.Panel1).Charts(2)))
         Assert.That(AddinHost.Closed.Count, [Is].GreaterThan(shown), "an info box is shown")
         Assert.That(TChart.Series.Cast(Of Series).All(Function(s) TypeOf s Is Line))
     End Sub
@@ -148,8 +114,8 @@ Public Class AxesGalleryTests
         Assert.That(TChart.Series(0).VertAxis, [Is].EqualTo(VerticalAxis.Right))
         Assert.That(TChart.Series(0).HorizAxis, [Is].EqualTo(HorizontalAxis.Top))
 
-        Answering({"Druck"}, Sub() m.AdxRibbonButton16.PerformClick())
-        Answering({"Zeit"}, Sub() m.AdxRibbonButton115.PerformClick())
+        AddinHost.Answering({"Druck"}, Sub() m.AdxRibbonButton16.PerformClick())
+        AddinHost.Answering({"Zeit"}, Sub() m.AdxRibbonButton115.PerformClick())
         Assert.That(TChart.Axes.Custom.Count, [Is].EqualTo(2))
         Assert.That(TChart.Axes.Custom(1).Horizontal, "button 115 adds a horizontal axis")
 
@@ -160,7 +126,7 @@ Public Class AxesGalleryTests
         Assert.That(TChart.Series(1).CustomVertAxis, [Is].SameAs(TChart.Axes.Custom(0)))
 
         Dim left = TChart.Axes.Left.TitleOrName, bottom = TChart.Axes.Bottom.TitleOrName
-        Answering({"100", "5", "8", "2", "10", "20", "30"},
+        AddinHost.Answering({"100", "5", "8", "2", "10", "20", "30"},
                   Sub()
                       CvO.CvO_ChangeAxisScale("Maximum", left, left)
                       CvO.CvO_ChangeAxisScale("Minimum", left, left)

@@ -120,7 +120,7 @@ Public Class ExportMailTests
     <Test>
     Public Sub J14_PreviewLandscapeAndPortrait()
         ' The host's closer is held while a closer here notes the page each modal preview shows.
-        Dim closer = CType(GetType(AddinHost).GetField("_Closer", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Timer)
+        Dim closer = AddinHost.Closer
         Dim pages As New List(Of Size)
         closer.Stop()
         Using t As New Timer With {.Interval = 100}

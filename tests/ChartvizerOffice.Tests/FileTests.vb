@@ -24,48 +24,6 @@ Public Class FileTests
         Return String.Join("|", pane.TChart1.Series.Cast(Of Styles.Series).Select(Function(s) s.Title & ":" & String.Join(",", s.YValues.Value.Take(s.Count))))
     End Function
 
-    ' Runs act while the add-in's dialogs are answered here: a file dialog (Mono's: the editable
-    ' combo box and its Save/Open button) or an input box gets the next text; any other modal form
-    ' AddinHost.Answer. AddinHost's closer waits meanwhile.
-    Private Shared Sub Answering(texts As String(), act As Action)
-        Dim closer = CType(GetType(AddinHost).GetField("_Closer", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Timer)
-        Dim q As New Queue(Of String)(texts)
-        Dim t As New Timer With {.Interval = 30}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If Not f.Modal OrElse f.Tag Is q Then Continue For
-                                   Dim all = AllControls(f).ToList()
-                                   Dim name = all.OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
-                                   Dim box = all.OfType(Of TextBox).FirstOrDefault()
-                                   AddinHost.Closed.Add(f.Text)
-                                   If name IsNot Nothing AndAlso q.Count > 0 Then
-                                       name.Text = q.Dequeue()
-                                       f.Tag = q
-                                       Dim ok = all.OfType(Of Button).First(Function(b) b.Text = "Save" OrElse b.Text = "Open")
-                                       f.BeginInvoke(New Action(AddressOf ok.PerformClick))
-                                   ElseIf box IsNot Nothing AndAlso q.Count > 0 Then
-                                       box.Text = q.Dequeue()
-                                       f.DialogResult = DialogResult.OK
-                                   Else
-                                       f.DialogResult = If(name Is Nothing AndAlso box Is Nothing, AddinHost.Answer, DialogResult.Cancel)
-                                   End If
-                               Next
-                           End Sub
-        closer.Enabled = False
-        t.Start()
-        Try
-            act()
-        Finally
-            t.Dispose()
-            closer.Enabled = True
-        End Try
-        Assert.That(q, [Is].Empty, "every answer was asked for")
-    End Sub
-
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
-
     <Test>
     Public Sub ChartFileSavedClearedAndOpenedAgain()
         Dim m = AddinHost.Module1
@@ -73,12 +31,12 @@ Public Class FileTests
         Dim before = Values(pane)
         Dim file = Daten & "\J4\Umsatz.cvo"
         Directory.CreateDirectory(Daten & "\J4")
-        Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
+        AddinHost.Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
         Assert.That(IO.File.Exists(file), "chart file written")
         Assert.That(pane.TChart1.Tag, [Is].EqualTo(file))
         CvO.CvO_NewChart()
         Assert.That(pane.TChart1.Series.Count, [Is].EqualTo(0))
-        Answering({file}, AddressOf m.AdxRibbonButton104.PerformClick)
+        AddinHost.Answering({file}, AddressOf m.AdxRibbonButton104.PerformClick)
         Assert.That(Values(pane), [Is].EqualTo(before))
         Assert.That(pane.TChart1.Tag, [Is].EqualTo(file))
     End Sub
@@ -93,11 +51,11 @@ Public Class FileTests
         Try
             pane.TChart1.Header.Text = "Vorlage J4"
             pane.TChart1.Series(1).Color = System.Drawing.Color.Red
-            Answering({file}, AddressOf m.AdxRibbonButton107.PerformClick)
+            AddinHost.Answering({file}, AddressOf m.AdxRibbonButton107.PerformClick)
             Assert.That(IO.File.Exists(file), "template written")
             CvO.CvO_NewChart()
             pane.TChart1.Header.Text = ""
-            Answering({file}, AddressOf m.AdxRibbonButton105.PerformClick)
+            AddinHost.Answering({file}, AddressOf m.AdxRibbonButton105.PerformClick)
             Assert.That(pane.TChart1.Header.Text, [Is].EqualTo("Vorlage J4"))
             Assert.That(pane.TChart1.Series.Count, [Is].EqualTo(2))
             Assert.That(pane.TChart1.Series(1).Color.ToArgb, [Is].EqualTo(System.Drawing.Color.Red.ToArgb))
@@ -115,8 +73,8 @@ Public Class FileTests
         Directory.CreateDirectory(Daten & "\J4")
         AddinHost.Answer = DialogResult.Yes
         Try
-            Answering({afterSave}, Sub() AddinHost.Module1.adxExcelEvents.RaiseWorkbookAfterSave(AddinHost.Xl.ActiveWorkbook, True))
-            Answering({atEnd}, Sub() CvO.CvO_ReminderForSave())
+            AddinHost.Answering({afterSave}, Sub() AddinHost.Module1.adxExcelEvents.RaiseWorkbookAfterSave(AddinHost.Xl.ActiveWorkbook, True))
+            AddinHost.Answering({atEnd}, Sub() CvO.CvO_ReminderForSave())
         Finally
             AddinHost.Answer = DialogResult.No
         End Try
@@ -131,9 +89,9 @@ Public Class FileTests
         TwoSeries()
         Dim first = Daten & "\J4\Erster.cvo", file = Daten & "\J4\Zweiter.cvo"
         Directory.CreateDirectory(Daten & "\J4")
-        Answering({first}, AddressOf m.AdxRibbonButton106.PerformClick)
-        Answering({}, AddressOf m.AdxRibbonButton106.PerformClick)
-        Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
+        AddinHost.Answering({first}, AddressOf m.AdxRibbonButton106.PerformClick)
+        AddinHost.Answering({}, AddressOf m.AdxRibbonButton106.PerformClick)
+        AddinHost.Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
         Assert.That(IO.File.Exists(file))
     End Sub
 
@@ -144,12 +102,12 @@ Public Class FileTests
         Dim pane = TwoSeries()
         Dim file = Daten & "\J4\Abbruch.cvo"
         Directory.CreateDirectory(Daten & "\J4")
-        Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
-        Answering({file}, AddressOf m.AdxRibbonButton104.PerformClick)
+        AddinHost.Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
+        AddinHost.Answering({file}, AddressOf m.AdxRibbonButton104.PerformClick)
         CvO.CvO_NewChart()
-        Answering({}, AddressOf m.AdxRibbonButton104.PerformClick)
+        AddinHost.Answering({}, AddressOf m.AdxRibbonButton104.PerformClick)
         Assert.That(pane.TChart1.Series.Count, [Is].EqualTo(0), "no chart loaded")
-        Answering({}, AddressOf m.AdxRibbonButton86.PerformClick)
+        AddinHost.Answering({}, AddressOf m.AdxRibbonButton86.PerformClick)
         Assert.That(Application.OpenForms.OfType(Of CvO_AddFileData), [Is].Empty, "no file read")
     End Sub
 
@@ -172,14 +130,14 @@ Public Class FileTests
                        eigene.OutBar1.ItemCur = 1
                    End Sub
 
-        Answering({"J5"}, Sub() eigene.NewProject_Menu_Click(Nothing, EventArgs.Empty))
+        AddinHost.Answering({"J5"}, Sub() eigene.NewProject_Menu_Click(Nothing, EventArgs.Empty))
         Assert.That(Directory.Exists(Daten & "\J5"), "project folder")
         Assert.That(group("J5").MenuItems, [Is].Empty)
 
         Dim pane = TwoSeries()
         Dim before = Values(pane)
         Dim file = Daten & "\J5\Umsatz.cvo"
-        Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
+        AddinHost.Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
         Assert.That(group("J5").MenuItems.Select(Function(i) i.Text), [Is].EqualTo({"Umsatz"}))
 
         CvO.CvO_NewChart()
@@ -207,13 +165,13 @@ Public Class FileTests
         Assert.That(group("J5").MenuItems.Count, [Is].EqualTo(1))
 
         eigene.OutBar1.Group = eigene.OutBar1.GroupItems.IndexOf(group("J5")) + 1
-        Answering({"J5 neu"}, Sub() eigene.RenameProjekt_Menu_Click(Nothing, EventArgs.Empty))
+        AddinHost.Answering({"J5 neu"}, Sub() eigene.RenameProjekt_Menu_Click(Nothing, EventArgs.Empty))
         Assert.That(IO.File.Exists(Daten & "\J5 neu\Umsatz.cvo"), "project renamed")
         pick("J5 neu")
         eigene.program_modus(Nothing, EventArgs.Empty)
         Assert.That(pane.TChart1.Tag, [Is].EqualTo(group("J5 neu").MenuItems(0).Key), "opened from the renamed project")
         ' Saving again starts in the folder of the file opened from the pane.
-        Answering({Daten & "\J5 neu\Kopie.cvo"}, AddressOf m.AdxRibbonButton106.PerformClick)
+        AddinHost.Answering({Daten & "\J5 neu\Kopie.cvo"}, AddressOf m.AdxRibbonButton106.PerformClick)
         Assert.That(group("J5 neu").MenuItems.Select(Function(i) i.Text), Has.Member("Kopie"))
     End Sub
 
@@ -254,7 +212,7 @@ Public Class FileTests
         Dim pane = AddinHost.Chart
         CvO.CvO_NewChart()
         Dim asked = AddinHost.Closed.Count
-        Answering({file}, AddressOf m.AdxRibbonButton86.PerformClick)
+        AddinHost.Answering({file}, AddressOf m.AdxRibbonButton86.PerformClick)
         Assert.That(AddinHost.Closed.Skip(asked), [Is].EqualTo({"Chartvizer Datei öffnen"}), "only the file dialog, no info box")
         Dim data = Application.OpenForms.OfType(Of CvO_AddFileData).Single()
         Assert.That(data.TextBox2.Text, [Is].EqualTo(file))

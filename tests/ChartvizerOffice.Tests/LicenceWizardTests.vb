@@ -184,7 +184,7 @@ Public Class LicenceWizardTests
     ' Types the answers into the InputBoxes, one each, and presses OK. AddinHost's closer rests
     ' meanwhile, so it does not answer a box first.
     Private Shared Sub WithInputBoxAnswers(action As Action, ParamArray answers() As String)
-        Dim closer = CType(GetType(AddinHost).GetProperty("Closer", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing), Timer)
+        Dim closer = AddinHost.Closer
         Dim queue As New Queue(Of String)(answers)
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick,

@@ -66,7 +66,7 @@ Public Class SeriesTests
 
     ' In the dialog: the line preview of the gallery, X and Y by number, then "create".
     Private Shared Sub CreateLine(d As CvO_AddSeries, x As String, y As String)
-        Dim gallery = AllControls(d).OfType(Of GalleryPanel)().First()
+        Dim gallery = AddinHost.AllControls(d).OfType(Of GalleryPanel)().First()
         GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).
             Invoke(gallery.Charts.First(Function(c) TypeOf c.Series(0) Is Line), {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
         d.ComboBox2.SelectedItem = x
@@ -77,15 +77,6 @@ Public Class SeriesTests
         Activate(d)
         d.RadButton3GraphenErstellen.PerformClick()
     End Sub
-
-    Private Shared Iterator Function AllControls(c As Control) As IEnumerable(Of Control)
-        For Each k As Control In c.Controls
-            Yield k
-            For Each kk In AllControls(k)
-                Yield kk
-            Next
-        Next
-    End Function
 
     Private Shared Function Values(s As Series) As Double()
         Return s.YValues.Value
