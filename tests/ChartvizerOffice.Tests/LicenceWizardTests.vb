@@ -126,16 +126,15 @@ Public Class LicenceWizardTests
         Dim chart = AddinHost.Chart
         CvO.CvO_NewChart()
         Dim ws = AddinHost.Sheet()
-        Using filler = FileDialogFiller(chart.OpenFileDialog1, picture)
-            AddinHost.Module1.AdxRibbonButton170.PerformClick()
-            Dim digitizer = Opened(Of Digitizer)()
+        AddinHost.Module1.AdxRibbonButton170.PerformClick()
+        Using digitizer = Opened(Of Digitizer)()
             Assert.That(digitizer, [Is].Not.Null, "ribbon 170 opens the digitizer")
             digitizer.NumericUpDown1.Value = 1
             digitizer.NumericUpDown2.Value = 2
-            digitizer.Button1.PerformClick()
+            AddinHost.Answering({picture}, AddressOf digitizer.Button1.PerformClick)
             Assert.That(CvO.CvO_ToolMode, [Is].EqualTo("Tool_Digitizer"), "the picture is on the back wall")
             ' The axes: maximum and minimum of the bottom, then of the left axis.
-            WithInputBoxAnswers(AddressOf digitizer.Button2.PerformClick, "100", "0", "50", "0")
+            AddinHost.Answering({"100", "0", "50", "0"}, AddressOf digitizer.Button2.PerformClick)
             Dim t = chart.TChart1
             Assert.That({t.Axes.Bottom.Minimum, t.Axes.Bottom.Maximum, t.Axes.Left.Minimum, t.Axes.Left.Maximum}, [Is].EqualTo({0, 100, 0, 50}))
             digitizer.Button3.PerformClick()
@@ -163,51 +162,6 @@ Public Class LicenceWizardTests
         Assert.That(chart.TChart1.Tools.Cast(Of Object).Where(Function(x) x.ToString() = "Cursor"), [Is].Empty, "4. Beenden removes the cursor")
         CvO.CvO_ToolMode = ""
         CvO.CvO_NewChart()
-    End Sub
-
-    ' While the file dialog is open: its file name is typed in and Open pressed (Mono's dialog).
-    Private Shared Function FileDialogFiller(dialog As FileDialog, file As String) As Timer
-        Dim filler As New Timer With {.Interval = 50, .Enabled = True}
-        Dim flags = BindingFlags.Instance Or BindingFlags.NonPublic
-        AddHandler filler.Tick,
-            Sub()
-                Dim box = CType(GetType(FileDialog).GetField("fileNameComboBox", flags).GetValue(dialog), ComboBox)
-                Dim open = CType(GetType(FileDialog).GetField("openSaveButton", flags).GetValue(dialog), Button)
-                If box IsNot Nothing AndAlso box.Visible AndAlso box.FindForm()?.Modal Then
-                    box.Text = file
-                    open.PerformClick()
-                End If
-            End Sub
-        Return filler
-    End Function
-
-    ' Types the answers into the InputBoxes, one each, and presses OK. AddinHost's closer rests
-    ' meanwhile, so it does not answer a box first.
-    Private Shared Sub WithInputBoxAnswers(action As Action, ParamArray answers() As String)
-        Dim closer = AddinHost.Closer
-        Dim queue As New Queue(Of String)(answers)
-        Using timer As New Timer With {.Interval = 50}
-            AddHandler timer.Tick,
-                Sub()
-                    For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                        Dim box = f.Controls.OfType(Of TextBox)().FirstOrDefault()
-                        If box IsNot Nothing AndAlso queue.Count > 0 AndAlso f.AcceptButton IsNot Nothing Then
-                            box.Text = queue.Dequeue()
-                            f.AcceptButton.PerformClick()
-                        Else
-                            f.DialogResult = DialogResult.Cancel
-                        End If
-                    Next
-                End Sub
-            closer.Enabled = False
-            timer.Enabled = True
-            Try
-                action()
-            Finally
-                closer.Enabled = True
-            End Try
-        End Using
-        Assert.That(queue, [Is].Empty, "every InputBox answered")
     End Sub
 
     <Test>
