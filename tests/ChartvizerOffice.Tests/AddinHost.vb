@@ -86,6 +86,18 @@ Public Class AddinHost
         End Get
     End Property
 
+    ' A chart of two line series, as J2 leaves it.
+    Public Shared Function TwoSeries() As ChartvizerOffice.ChartPane
+        Dim pane = Chart
+        pane.TChart1.Series.RemoveAllSeries()
+        pane.TChart1.Tag = ChartvizerOffice.CvO.CvO_AppPath("files")
+        For n = 1 To 2
+            Dim s As New Steema.TeeChart.Styles.Line(pane.TChart1.Chart) With {.Title = "Reihe " & n}
+            s.Add(1.0, 2.0 * n) : s.Add(2.0, 3.0 * n) : s.Add(3.0, 5.0 * n)
+        Next
+        Return pane
+    End Function
+
     ''' <summary>Fills the active sheet from rows of values, starting at A1.</summary>
     Public Shared Function Sheet(ParamArray rows()() As Object) As Excel.Worksheet
         Dim ws As Excel.Worksheet = CType(Xl.ActiveWorkbook.Worksheets.Add(), Excel.Worksheet)

@@ -8,18 +8,6 @@ Public Class FileTests
 
     Private Shared ReadOnly Daten As String = CvO.CvO_AppPath("excel")
 
-    ' A chart of two line series, as J2 leaves it.
-    Private Shared Function TwoSeries() As ChartPane
-        Dim pane = AddinHost.Chart
-        pane.TChart1.Series.RemoveAllSeries()
-        pane.TChart1.Tag = CvO.CvO_AppPath("files")
-        For n = 1 To 2
-            Dim s As New Styles.Line(pane.TChart1.Chart) With {.Title = "Reihe " & n}
-            s.Add(1.0, 2.0 * n) : s.Add(2.0, 3.0 * n) : s.Add(3.0, 5.0 * n)
-        Next
-        Return pane
-    End Function
-
     Private Shared Function Values(pane As ChartPane) As String
         Return String.Join("|", pane.TChart1.Series.Cast(Of Styles.Series).Select(Function(s) s.Title & ":" & String.Join(",", s.YValues.Value.Take(s.Count))))
     End Function
@@ -27,7 +15,7 @@ Public Class FileTests
     <Test>
     Public Sub ChartFileSavedClearedAndOpenedAgain()
         Dim m = AddinHost.Module1
-        Dim pane = TwoSeries()
+        Dim pane = AddinHost.TwoSeries()
         Dim before = Values(pane)
         Dim file = Daten & "\J4\Umsatz.cvo"
         Directory.CreateDirectory(Daten & "\J4")
@@ -44,7 +32,7 @@ Public Class FileTests
     <Test>
     Public Sub TemplateKeepsTheLookWithoutData()
         Dim m = AddinHost.Module1
-        Dim pane = TwoSeries()
+        Dim pane = AddinHost.TwoSeries()
         Dim header = pane.TChart1.Header.Text
         Dim file = CvO.CvO_AppPath("template") & "\J4\Aussehen.cvt"
         Directory.CreateDirectory(CvO.CvO_AppPath("template") & "\J4")
@@ -68,7 +56,7 @@ Public Class FileTests
     ' Excel's save and the shutdown reminder both ask, and Yes saves the chart through the dialog.
     <Test>
     Public Sub SaveQuestionsSaveTheChart()
-        Dim pane = TwoSeries()
+        Dim pane = AddinHost.TwoSeries()
         Dim afterSave = Daten & "\J4\NachExcel.cvo", atEnd = Daten & "\J4\Beenden.cvo"
         Directory.CreateDirectory(Daten & "\J4")
         AddinHost.Answer = DialogResult.Yes
@@ -86,7 +74,7 @@ Public Class FileTests
     <Test>
     Public Sub SaveAfterCancelledSaveStillWorks()
         Dim m = AddinHost.Module1
-        TwoSeries()
+        AddinHost.TwoSeries()
         Dim first = Daten & "\J4\Erster.cvo", file = Daten & "\J4\Zweiter.cvo"
         Directory.CreateDirectory(Daten & "\J4")
         AddinHost.Answering({first}, AddressOf m.AdxRibbonButton106.PerformClick)
@@ -99,7 +87,7 @@ Public Class FileTests
     <Test>
     Public Sub CancelledOpenAndImportLoadNothing()
         Dim m = AddinHost.Module1
-        Dim pane = TwoSeries()
+        Dim pane = AddinHost.TwoSeries()
         Dim file = Daten & "\J4\Abbruch.cvo"
         Directory.CreateDirectory(Daten & "\J4")
         AddinHost.Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
@@ -134,7 +122,7 @@ Public Class FileTests
         Assert.That(Directory.Exists(Daten & "\J5"), "project folder")
         Assert.That(group("J5").MenuItems, [Is].Empty)
 
-        Dim pane = TwoSeries()
+        Dim pane = AddinHost.TwoSeries()
         Dim before = Values(pane)
         Dim file = Daten & "\J5\Umsatz.cvo"
         AddinHost.Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
@@ -183,7 +171,7 @@ Public Class FileTests
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
         Try
             CvO.CvO_SaveUndoCleanUp()
-            Dim pane = TwoSeries()
+            Dim pane = AddinHost.TwoSeries()
             Dim before = Values(pane)
             GetType(ChartPane).GetMethod("Timer1_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pane, {Nothing, EventArgs.Empty})
             Dim undo = m.AdxRibbonDropDown1.Items

@@ -19,16 +19,6 @@ Public Class MenuTests
         Return found
     End Function
 
-    Private Shared Function ChartWithSeries() As ChartPane
-        Dim pane = AddinHost.Chart
-        pane.TChart1.Series.RemoveAllSeries()
-        For n = 1 To 2
-            Dim s As New Styles.Line(pane.TChart1.Chart) With {.Title = "Reihe " & n}
-            s.Add(1.0, 2.0 * n) : s.Add(2.0, 3.0 * n) : s.Add(3.0, 5.0 * n)
-        Next
-        Return pane
-    End Function
-
     Private Shared Sub RightClick(pane As Object, handler As String, sender As Object)
         pane.GetType().GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).
             Invoke(pane, New Object() {sender, New MouseEventArgs(MouseButtons.Right, 1, 10, 10, 0)})
@@ -48,7 +38,7 @@ Public Class MenuTests
 
     <Test>
     Public Sub ChartMenuSwitches3DAndDataTable()
-        Dim pane = ChartWithSeries()
+        Dim pane = AddinHost.TwoSeries()
         Dim view3D = pane.TChart1.Aspect.View3D
         CvO.CvO_ShowPopUp("ChartAllgemein", Nothing)
         Item(pane.RadMainContext.Items, ChartvizerOffice.My.Resources.CvO_Strings.ContextView, "3D").PerformClick()
@@ -66,7 +56,7 @@ Public Class MenuTests
 
     <Test>
     Public Sub LegendMenuSetsPositionAndStyle()
-        Dim pane = ChartWithSeries()
+        Dim pane = AddinHost.TwoSeries()
         RightClick(pane, "TChart1_ClickLegend", pane.TChart1)
         Item(pane.RadMainContext.Items, ChartvizerOffice.My.Resources.CvO_Strings.ContextAllgemein, "Position", ChartvizerOffice.My.Resources.CvO_Strings.ContextLeftAxis).PerformClick()
         Assert.That(pane.TChart1.Legend.Alignment, [Is].EqualTo(LegendAlignments.Left))
@@ -79,7 +69,7 @@ Public Class MenuTests
 
     <Test>
     Public Sub SeriesListMenuDeletesTheSelectedSeries()
-        Dim pane = ChartWithSeries()
+        Dim pane = AddinHost.TwoSeries()
         Dim work = CType(AddinHost.Module1.AdxExcelTaskPanesCollectionItem2.TaskPaneInstance, WorkplacePane)
         work.ChartListBox1.SelectedIndex = 1
         CvO.CvO_ShowPopUp("Series_List", work.ChartListBox1)
@@ -91,7 +81,7 @@ Public Class MenuTests
 
     <Test>
     Public Sub RibbonViewAndToolButtons()
-        Dim pane = ChartWithSeries()
+        Dim pane = AddinHost.TwoSeries()
         Dim m = AddinHost.Module1
         pane.TChart1.Dock = DockStyle.None
         m.AdxRibbonButton110.PerformClick()
