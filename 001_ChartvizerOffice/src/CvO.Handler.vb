@@ -585,7 +585,7 @@ Partial Module CvO
                     AddHandler Dat15.Click, AddressOf wpTask.Button41_Click
 
                     Dat14.Items.Add(Dat16)
-                    AddHandler Dat16.Click, Sub(s, e) wpTask.CvO_ShowGraphenGroup(3)
+                    AddHandler Dat16.Click, Sub(s, e) AddinModule.CurrentInstance.AdxRibbonButton3.PerformClick()
 
                     Dat14.Items.Add(Dat17)
                     AddHandler Dat17.Click, AddressOf wpTask.Button43_Click
@@ -627,7 +627,7 @@ Partial Module CvO
                     AddHandler cba7_2.Click, AddressOf wpTask.Button59_Click
 
                     cba7.Items.Add(cba7_3)
-                    AddHandler cba7_3.Click, Sub(s, e) wpTask.CvO_SetSeriesAxis(Nothing, Steema.TeeChart.Styles.HorizontalAxis.Both)
+                    AddHandler cba7_3.Click, Sub(s, e) AddinModule.CurrentInstance.AdxRibbonButton97.PerformClick()
                     cba7.Items.Add(cba7_4)
                     AddHandler cba7_4.Click, AddressOf wpTask.Button68_Click
 
@@ -635,11 +635,11 @@ Partial Module CvO
                     ' cb18_2 is added later and so comes last.
                     cba6.Items.Add(cba8_0_0)
                     cba8_0_0.Items.Add(cba8_0_1)
-                    AddHandler cba8_0_1.Click, Sub(s, e) wpTask.CvO_SetSeriesDepth(True, False)
+                    AddHandler cba8_0_1.Click, Sub(s, e) AddinModule.CurrentInstance.AdxRibbonButton100.PerformClick()
                     cba8_0_0.Items.Add(cba8_0_2)
-                    AddHandler cba8_0_2.Click, Sub(s, e) wpTask.CvO_SetSeriesDepth(False, True)
+                    AddHandler cba8_0_2.Click, Sub(s, e) AddinModule.CurrentInstance.AdxRibbonButton101.PerformClick()
                     cba8_0_0.Items.Add(cba8_0_3)
-                    AddHandler cba8_0_3.Click, Sub(s, e) wpTask.CvO_SetSeriesDepth(True, True)
+                    AddHandler cba8_0_3.Click, Sub(s, e) AddinModule.CurrentInstance.AdxRibbonButton102.PerformClick()
 
                     ' Functions holds Analyse first and Standard second, in the order added.
                     wpTask.RadMainContext.Items.Add(cba8)

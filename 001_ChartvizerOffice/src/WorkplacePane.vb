@@ -221,59 +221,6 @@ Public Class WorkplacePane
         Return False
     End Function
 
-    ''' <summary>
-    ''' Opens the GraphenPane gallery of one series type group (2 Linien ... 9 Statistik), as ribbon
-    ''' buttons 2-6 and 89-91 do. A click on a preview there changes the selected series' type.
-    ''' </summary>
-    Public Sub CvO_ShowGraphenGroup(ByVal Group As Integer)
-        Try
-            Dim Graphen As GraphenPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem5.TaskPaneInstance, GraphenPane)
-            If Graphen.RegionState = AddinExpress.XL.ADXRegionState.Hidden Then Graphen.RegionState = AddinExpress.XL.ADXRegionState.Normal
-            If Not Graphen.Active Then Graphen.Activate()
-            ' Showing the pane hides the galleries until a chart exists; this one is wanted now.
-            Graphen.OutBar1.GroupItems(Group - 1).Visible = True
-            Graphen.OutBar1.Group = Group
-            Graphen.OutBar1.Refresh()
-        Catch ex As Exception
-            CvO_ErrorLog(ex)
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Puts the selected series on a vertical and/or horizontal axis (Nothing leaves that one as it
-    ''' is), as ribbon buttons 7, 85, 94-97 do, then shows the series in the property pane.
-    ''' </summary>
-    Public Sub CvO_SetSeriesAxis(ByVal Vert As Object, ByVal Horiz As Object)
-        Try
-            If CvO_SeriesSelected() Then
-                If Vert IsNot Nothing Then CvO_Chart.Series(ChartListBox1.SelectedIndex).VertAxis = Vert
-                If Horiz IsNot Nothing Then CvO_Chart.Series(ChartListBox1.SelectedIndex).HorizAxis = Horiz
-                Button111_Click(Me, EventArgs.Empty)
-            End If
-        Catch ex As Exception
-            CvO_ErrorLog(ex)
-        End Try
-    End Sub
-
-    ''' <summary>
-    ''' Shows the depth axis (Depth), the top depth axis (DepthTop) or both for a selected series
-    ''' with Z values in a 3D chart, as ribbon buttons 100-102 do.
-    ''' </summary>
-    Public Sub CvO_SetSeriesDepth(ByVal Depth As Boolean, ByVal DepthTop As Boolean)
-        Try
-            If CvO_SeriesSelected() Then
-                If CvO_Chart.Series(ChartListBox1.SelectedIndex).HasZValues Then
-                    CvO_Chart.Aspect.View3D = True
-                    CvO_Chart.Axes.Depth.Visible = Depth
-                    CvO_Chart.Axes.DepthTop.Visible = DepthTop
-                End If
-                Button111_Click(Me, EventArgs.Empty)
-            End If
-        Catch ex As Exception
-            CvO_ErrorLog(ex)
-        End Try
-    End Sub
-
     ' "Bezeichnung": rename the series in place.
     Public Sub Button65_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
@@ -318,50 +265,51 @@ Public Class WorkplacePane
         CvO_GetChartData(1)
     End Sub
 
-    ' "Graphentyp" and its entries: the type galleries.
+    ' "Graphentyp" and its entries: the type galleries, as the ribbon buttons open them.
     Public Sub Button39_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_ShowGraphenGroup(2)
+        AddinModule.CurrentInstance.AdxRibbonButton2.PerformClick()
     End Sub
 
     Public Sub Button41_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_ShowGraphenGroup(2)
+        AddinModule.CurrentInstance.AdxRibbonButton2.PerformClick()
     End Sub
 
     Public Sub Button43_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_ShowGraphenGroup(4)
+        AddinModule.CurrentInstance.AdxRibbonButton4.PerformClick()
     End Sub
 
     Public Sub Button44_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_ShowGraphenGroup(5)
+        AddinModule.CurrentInstance.AdxRibbonButton5.PerformClick()
     End Sub
 
     Public Sub Button45_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_ShowGraphenGroup(6)
+        AddinModule.CurrentInstance.AdxRibbonButton6.PerformClick()
     End Sub
 
     Public Sub Button46_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_ShowGraphenGroup(7)
+        AddinModule.CurrentInstance.AdxRibbonButton89.PerformClick()
     End Sub
 
     Public Sub Button49_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_ShowGraphenGroup(8)
+        AddinModule.CurrentInstance.AdxRibbonButton90.PerformClick()
     End Sub
 
     Public Sub Button97_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_ShowGraphenGroup(9)
+        AddinModule.CurrentInstance.AdxRibbonButton91.PerformClick()
     End Sub
 
-    ' "Aktive Achse": vertical left, right, both, custom; horizontal bottom, top, custom.
+    ' "Aktive Achse": vertical left, right, both, custom; horizontal bottom, top, custom; each as
+    ' its ribbon button does it.
     Public Sub Button57_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_SetSeriesAxis(VerticalAxis.Left, Nothing)
+        AddinModule.CurrentInstance.AdxRibbonButton7.PerformClick()
     End Sub
 
     Public Sub Button58_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_SetSeriesAxis(VerticalAxis.Right, Nothing)
+        AddinModule.CurrentInstance.AdxRibbonButton85.PerformClick()
     End Sub
 
     Public Sub Button56_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_SetSeriesAxis(VerticalAxis.Both, Nothing)
+        AddinModule.CurrentInstance.AdxRibbonButton94.PerformClick()
     End Sub
 
     Public Sub Button53_Click(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -369,11 +317,11 @@ Public Class WorkplacePane
     End Sub
 
     Public Sub Button60_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_SetSeriesAxis(Nothing, HorizontalAxis.Bottom)
+        AddinModule.CurrentInstance.AdxRibbonButton95.PerformClick()
     End Sub
 
     Public Sub Button59_Click(ByVal sender As Object, ByVal e As System.EventArgs)
-        CvO_SetSeriesAxis(Nothing, HorizontalAxis.Top)
+        AddinModule.CurrentInstance.AdxRibbonButton96.PerformClick()
     End Sub
 
     Public Sub Button68_Click(ByVal sender As Object, ByVal e As System.EventArgs)
