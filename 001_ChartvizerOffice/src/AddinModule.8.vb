@@ -517,10 +517,9 @@ Partial Public Class AddinModule
                 Else
 
                     For i = 0 To ChartPane.TChart1.Tools.Count - 1
-                        ' Tool i is paired with Series(i), so this needs at least as many series
-                        ' as tools. The text compared is the tool's ToString, a colon and a space,
-                        ' then the series title.
-                        Dim ListBoxSeriesObject As String = ChartPane.TChart1.Tools(i).ToString & ": " & ChartPane.TChart1.Series(i).Title.ToString
+                        ' The text compared is the tool's ToString, a colon and a space, then its
+                        ' Tag, as ListBox31 lists it.
+                        Dim ListBoxSeriesObject As String = ChartPane.TChart1.Tools(i).ToString & ": " & ChartPane.TChart1.Tools(i).Tag
                         If ListBoxSeriesObject = RibbonComboBox.Text.ToString Then
                             CurrentPropertyPane.PropGrid1.SelectedObject = ChartPane.TChart1.Tools(i)
                             CurrentPropertyPane.OutBar1.GroupItems(0).Text = "Einstellungen: " & ListBoxSeriesObject

@@ -155,6 +155,7 @@ Partial Class ChartPaneWord
         '
         'Editor1
         '
+        Me.Editor1.Chart = Me.TChart1
         Me.Editor1.HighLightTabs = False
         Me.Editor1.Location = New System.Drawing.Point(0, 0)
         Me.Editor1.Name = "Editor1"

@@ -628,12 +628,11 @@ Partial Module CvO
             Else
 
                 ' Entry 0 is the main chart legend, which cannot be deleted. Entry n from 1 up
-                ' maps to Tools(n - 1), so the list must follow the order of TChart1.Tools. For
-                ' example, entry 3 is Tools(2).
+                ' is the n-th Extra Legend tool.
                 If properties.ListBox31.SelectedIndex = 0 Then CvO_ShowInfoBoxen("DeleteLegende")
 
                 If properties.ListBox31.SelectedIndex > 0 Then
-                    Dim Index As Integer = properties.ListBox31.SelectedIndex - 1
+                    Dim Index As Integer = CvO_ExtraLegendIndex(properties.ListBox31.SelectedIndex)
                     With view.TChart1.Tools
                         Dim i As Integer = 0
                         For i = 0 To .Count - 1 Step 1
@@ -703,8 +702,8 @@ Partial Module CvO
                 End If
 
                 If properties.ListBox31.SelectedIndex > 0 Then
-                    ' Entry n maps to Tools(n - 1), as in CvO_Series_Legend_Delete.
-                    Dim Index As Integer = properties.ListBox31.SelectedIndex - 1
+                    ' Entry n is the n-th Extra Legend tool, as in CvO_Series_Legend_Delete.
+                    Dim Index As Integer = CvO_ExtraLegendIndex(properties.ListBox31.SelectedIndex)
                     With view.TChart1.Tools
                         Dim i As Integer = 0
                         For i = 0 To .Count - 1 Step 1
@@ -777,9 +776,9 @@ Partial Module CvO
                 End If
 
                 If properties.ListBox31.SelectedIndex > 0 Then
-                    ' Entry n maps to Tools(n - 1), and only a tool that reports "Extra Legend" is
-                    ' changed.
-                    Dim Index As Integer = properties.ListBox31.SelectedIndex - 1
+                    ' Entry n is the n-th Extra Legend tool, and only a tool that reports
+                    ' "Extra Legend" is changed.
+                    Dim Index As Integer = CvO_ExtraLegendIndex(properties.ListBox31.SelectedIndex)
                     With view.TChart1.Tools
                         Dim i As Integer = 0
                         For i = 0 To .Count - 1 Step 1

@@ -324,8 +324,7 @@ Partial Friend Module CvO
             Dim ChartPane As ChartPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane)
 
             '/// Digitizer anzeigen
-            If FunctionTyp = "Digitizer" Or FunctionTyp = "Collection" Or FunctionTyp = "Functions" Or FunctionTyp = "Start" Then
-            Else
+            If FunctionTyp = "Digitizer" Then
                 With WorkbenchPane
                     If (.OutBar1.GroupItems.Count > 0) Then
                         .OutBar1.GroupItems.Clear()

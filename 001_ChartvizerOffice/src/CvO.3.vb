@@ -79,10 +79,9 @@ Partial Module CvO
 
                 Else
                     For i As Integer = 0 To CPane.TChart1.Tools.Count - 1
-                        ' Tools(i) is paired with Series(i) by index, so the combo text must read
-                        ' "<tool>: <series title>". The loop does not stop at a match, so the last
-                        ' matching tool is selected.
-                        tString = CPane.TChart1.Tools(i).ToString + ": " + CPane.TChart1.Series(i).Title.ToString
+                        ' The combo text reads "<tool>: <tag>", as ListBox31 lists it. The loop does
+                        ' not stop at a match, so the last matching tool is selected.
+                        tString = CPane.TChart1.Tools(i).ToString + ": " & CPane.TChart1.Tools(i).Tag
                         If tString = CB.Text.ToString Then
                             Prop.PropGrid1.SelectedObject = CPane.TChart1.Tools(i)
                             Prop.OutBar1.GroupItems(0).Text = "Einstellungen: " + tString

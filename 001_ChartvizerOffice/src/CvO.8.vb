@@ -421,6 +421,16 @@ NextStep:
         End Try
     End Function
 
+    ' ListBox31 entry n (from 1) is the n-th Extra Legend tool, as CvO_Count_Legendes lists them.
+    Function CvO_ExtraLegendIndex(ByVal Entry As Integer) As Integer
+        Dim MyPanel As ChartPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane)
+        For I As Integer = 0 To MyPanel.TChart1.Tools.Count - 1
+            If MyPanel.TChart1.Tools.Item(I).ToString = "Extra Legend" Then Entry -= 1
+            If Entry = 0 Then Return I
+        Next
+        Return -1
+    End Function
+
     Function CvO_CountAxis() As Boolean
         Try
 

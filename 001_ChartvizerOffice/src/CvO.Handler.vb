@@ -824,7 +824,7 @@ Partial Module CvO
                         neu = My.Resources.CvO_Strings_en.ContextNew
                         tiefe = My.Resources.CvO_Strings_en.ContextDepth
                         start = My.Resources.CvO_Strings_en.ContextStart
-                        ende = My.Resources.CvO_Strings.ContextEnd
+                        ende = My.Resources.CvO_Strings_en.ContextEnd
                         delete = My.Resources.CvO_Strings_en.ContextDelete
                         beschriftung = My.Resources.CvO_Strings_en.ContextBeschriftung
                         titel = My.Resources.CvO_Strings_en.ContextTitle

@@ -50,9 +50,8 @@ Partial Module CvO
 
                 'Legend 2nd
                 If FRMPROPS.ListBox31.SelectedIndex > 0 Then
-                    ' Later entries map to Tools by position, one lower. For example, entry 3
-                    ' refers to Tools(2).
-                    Dim Index As Integer = FRMPROPS.ListBox31.SelectedIndex - 1
+                    ' Later entries are the Extra Legend tools in their order in Tools.
+                    Dim Index As Integer = CvO_ExtraLegendIndex(FRMPROPS.ListBox31.SelectedIndex)
 
                     For x As Integer = 0 To FRMCHART.TChart1.Tools.Count - 1
                         ' Tools(Index) is read on every pass. An Index past the end of Tools

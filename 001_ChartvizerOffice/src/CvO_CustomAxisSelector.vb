@@ -62,7 +62,7 @@ Public Class CvO_CustomAxisSelector
 
     Private Sub CloseCustomAxisTool()
         Try
-            MyBase.Dispose(Me.Disposing)
+            Me.Close()
         Catch ex As Exception
             CvO_ErrorLog(ex)
         End Try

@@ -124,6 +124,7 @@ Public Class AxesGalleryTests
         Dim picker = Application.OpenForms.OfType(Of CvO_CustomAxisSelector).Single()
         picker.ComboBox1.SelectedIndex = picker.ComboBox1.Items.IndexOf("Druck")
         Assert.That(TChart.Series(1).CustomVertAxis, [Is].SameAs(TChart.Axes.Custom(0)))
+        Assert.That(picker.Visible, [Is].False, "the picker closes once the axis is bound")
 
         Dim left = TChart.Axes.Left.TitleOrName, bottom = TChart.Axes.Bottom.TitleOrName
         AddinHost.Answering({"100", "5", "8", "2", "10", "20", "30"},

@@ -133,11 +133,15 @@ Public Class LicenceWizardTests
             digitizer.NumericUpDown2.Value = 2
             AddinHost.Answering({picture}, AddressOf digitizer.Button1.PerformClick)
             Assert.That(CvO.CvO_ToolMode, [Is].EqualTo("Tool_Digitizer"), "the picture is on the back wall")
+            Dim steps = CType(AddinHost.Module1.AdxExcelTaskPanesCollectionItem2.TaskPaneInstance, WorkplacePane).OutBar1.GroupItems(0).MenuItems
+            Assert.That(steps.Count, [Is].EqualTo(4), "the workplace shows the digitizer's four steps")
+            Assert.That({steps(0).Visible, steps(1).Visible}, [Is].EqualTo({True, False}))
             ' The axes: maximum and minimum of the bottom, then of the left axis.
             AddinHost.Answering({"100", "0", "50", "0"}, AddressOf digitizer.Button2.PerformClick)
             Dim t = chart.TChart1
             Assert.That({t.Axes.Bottom.Minimum, t.Axes.Bottom.Maximum, t.Axes.Left.Minimum, t.Axes.Left.Maximum}, [Is].EqualTo({0, 100, 0, 50}))
             digitizer.Button3.PerformClick()
+            Assert.That({steps(1).Visible, steps(2).Visible, steps(3).Visible}, [Is].EqualTo({False, True, True}), "the last two steps follow")
             t.Size = New Size(400, 300)
             t.Chart.Bitmap(t.Width, t.Height).Dispose()
             Dim clicks = {New Point(150, 120), New Point(200, 100), New Point(250, 160)}

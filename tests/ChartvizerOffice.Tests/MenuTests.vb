@@ -68,6 +68,28 @@ Public Class MenuTests
     End Sub
 
     <Test>
+    Public Sub ExtraLegendEntryActsOnItsOwnTool()
+        Dim pane = AddinHost.TwoSeries()
+        Dim work = CType(AddinHost.Module1.AdxExcelTaskPanesCollectionItem2.TaskPaneInstance, WorkplacePane)
+        Dim props = CType(AddinHost.Module1.AdxExcelTaskPanesCollectionItem4.TaskPaneInstance, PropertyPane)
+        Assert.That(pane.TChart1.Tools(0), [Is].Not.InstanceOf(Of Tools.ExtraLegend), "the chart's own tools come first")
+        For i = 0 To 1
+            work.ChartListBox1.SelectedIndex = i
+            CvO.CvO_Series_Legend_AddExtra()
+        Next
+        Dim legends = pane.TChart1.Tools.OfType(Of Tools.ExtraLegend)().ToList()
+        props.ListBox31.SelectedIndex = 2
+        CvO.CvO_ShowLegendSelectedPropertys()
+        Assert.That(props.PropGrid1.SelectedObject, [Is].SameAs(legends(1)), "Details finds the listed legend")
+        CvO.CvO_Series_Legende_Visible()
+        Assert.That({legends(0).Active, legends(1).Active}, [Is].EqualTo({True, False}))
+        props.ListBox31.SelectedIndex = 1
+        CvO.CvO_Series_Legend_Delete()
+        Assert.That(pane.TChart1.Tools.OfType(Of Tools.ExtraLegend)(), [Is].EqualTo({legends(1)}))
+        pane.TChart1.Tools.Remove(legends(1))
+    End Sub
+
+    <Test>
     Public Sub SeriesListMenuDeletesTheSelectedSeries()
         Dim pane = AddinHost.TwoSeries()
         Dim work = CType(AddinHost.Module1.AdxExcelTaskPanesCollectionItem2.TaskPaneInstance, WorkplacePane)
