@@ -241,7 +241,8 @@ namespace Steema.TeeChart
         {
             switch (t)
             {
-                case ChartEditorTabs.DataSeries: case ChartEditorTabs.Series: return ListAndGrid(c, () => c.Series.Cast<object>());
+                case ChartEditorTabs.Series: return ListAndGrid(c, () => c.Series.Cast<object>(), () => { var s = new Styles.Line(c.Chart); s.FillSampleValues(6); return s; });
+                case ChartEditorTabs.DataSeries: return ListAndGrid(c, () => c.Series.Cast<object>());
                 case ChartEditorTabs.Axes: return ListAndGrid(c, () => c.Axes.All.Cast<object>());
                 case ChartEditorTabs.Tools: return ListAndGrid(c, () => c.Tools.Cast<object>());
                 case ChartEditorTabs.Titles: return ListAndGrid(c, () => new object[] { c.Header, c.SubHeader, c.Footer, c.SubFooter });
@@ -278,7 +279,8 @@ namespace Steema.TeeChart
             g.PropertyValueChanged += (s, e) => c.Invalidate();
             return g;
         }
-        static Control ListAndGrid(TChart c, Func<IEnumerable<object>> items)
+        // add: the page's "Add" button, a new item for the chart.
+        static Control ListAndGrid(TChart c, Func<IEnumerable<object>> items, Func<object> add = null)
         {
             var split = new SplitContainer { Dock = DockStyle.Fill, SplitterDistance = 160 };
             var list = new ListBox { Dock = DockStyle.Fill, IntegralHeight = false };
@@ -286,6 +288,12 @@ namespace Steema.TeeChart
             var g = Grid(c, null);
             list.SelectedIndexChanged += (o, e) => g.SelectedObject = list.SelectedItem;
             split.Panel1.Controls.Add(list); split.Panel2.Controls.Add(g);
+            if (add != null)
+            {
+                var b = new Button { Text = T.Get("Add...", "Hinzufügen..."), Dock = DockStyle.Top };
+                b.Click += (o, e) => { list.SelectedIndex = list.Items.Add(add()); c.Invalidate(); };
+                split.Panel1.Controls.Add(b);
+            }
             if (list.Items.Count > 0) list.SelectedIndex = 0;
             return split;
         }
