@@ -138,7 +138,12 @@ namespace AddinExpress.MSO
         }
     }
     public class ADXRibbonEditBox : ADXRibbonCustomComboBox { public ADXRibbonEditBox(IContainer c) : base(c) { } }
-    public class ADXRibbonComboBox : ADXRibbonCustomComboBox { public ADXRibbonComboBox(IContainer c) : base(c) { } }
+    public class ADXRibbonComboBox : ADXRibbonCustomComboBox
+    {
+        public ADXRibbonComboBox(IContainer c) : base(c) { }
+        // The list the user can pick a text from.
+        public List<ADXRibbonItem> Items { get; } = new List<ADXRibbonItem>();
+    }
     public class ADXRibbonDropDown : ADXRibbonCustomControl
     {
         public ADXRibbonDropDown(IContainer c) : base(c) { }

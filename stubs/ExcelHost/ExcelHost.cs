@@ -247,6 +247,7 @@ namespace ExcelHost
             grid.ContextMenuStrip.Opening += (s, e) =>
             {
                 var items = grid.ContextMenuStrip.Items;
+                foreach (var x in items.Cast<ToolStripItem>().ToList()) x.Dispose();
                 items.Clear();
                 foreach (var cm in module.ComponentsOf<ADXRibbonContextMenu>().Where(m => m.Visible && m.ContextMenuNames.Contains("Excel.ContextMenuCell")))
                     foreach (var c in cm.Controls) Add(items, c);
@@ -341,6 +342,7 @@ namespace ExcelHost
                     // Built each time it opens, so it shows the controls' current state.
                     mi.DropDownOpening += (s, e) =>
                     {
+                        foreach (var x in mi.DropDownItems.Cast<ToolStripItem>().ToList()) x.Dispose();
                         mi.DropDownItems.Clear();
                         foreach (var c in g.Controls) Add(mi.DropDownItems, c);
                         if (mi.DropDownItems.Count == 0) mi.DropDownItems.Add(new ToolStripMenuItem("(empty)") { Enabled = false });
@@ -371,11 +373,9 @@ namespace ExcelHost
                     into.Add(new ToolStripLabel(cap));
                     return;
                 case ADXRibbonCustomComboBox cb:
-                    if (cb.ShowCaption) into.Add(new ToolStripLabel(cap));
-                    var box = new ToolStripTextBox { Text = cb.Text, ToolTipText = tip, Enabled = cb.Enabled };
-                    void Commit() { if (box.Text != cb.Text) Fire(cb, () => cb.PerformChange(box.Text)); }
-                    box.KeyDown += (s, e) => { if (e.KeyCode == Keys.Enter) { e.SuppressKeyPress = true; Commit(); } };
-                    box.Leave += (s, e) => Commit();
+                    // The caption and the text; a click asks for the text (Mono can't paint a ToolStripTextBox).
+                    var box = new ToolStripMenuItem(cap.TrimEnd(':') + ": [" + cb.Text + "]", c.GetImage()) { ToolTipText = tip, Enabled = cb.Enabled };
+                    box.Click += (s, e) => { var t = AskText(cap.TrimEnd(':'), cb); if (t != null) Fire(cb, () => cb.PerformChange(t)); };
                     into.Add(box);
                     return;
             }
@@ -410,6 +410,21 @@ namespace ExcelHost
                     break;
             }
             into.Add(mi);
+        }
+
+        // The text of an edit box, or of a combo box with its items to pick from; null when cancelled.
+        string AskText(string caption, ADXRibbonCustomComboBox cb)
+        {
+            using (var dlg = new Form { Text = caption, FormBorderStyle = FormBorderStyle.FixedDialog, MinimizeBox = false, MaximizeBox = false, ShowInTaskbar = false, StartPosition = FormStartPosition.CenterParent, ClientSize = new Size(320, 70) })
+            {
+                var box = new ComboBox { Text = cb.Text, Bounds = new Rectangle(10, 10, 300, 24) };
+                if (cb is ADXRibbonComboBox list) box.Items.AddRange(list.Items.Select(Caption).ToArray());
+                var ok = new Button { Text = "OK", DialogResult = DialogResult.OK, Bounds = new Rectangle(150, 40, 75, 24) };
+                var cancel = new Button { Text = "Cancel", DialogResult = DialogResult.Cancel, Bounds = new Rectangle(235, 40, 75, 24) };
+                dlg.Controls.AddRange(new Control[] { box, ok, cancel });
+                dlg.AcceptButton = ok; dlg.CancelButton = cancel;
+                return dlg.ShowDialog(this) == DialogResult.OK ? box.Text : null;
+            }
         }
 
         void Fire(ADXRibbonCustomControl c, Action a)
