@@ -11,7 +11,6 @@ using System.Globalization;
 using System.IO;
 using System.Linq;
 using System.Reflection;
-using System.Threading.Tasks;
 using System.Windows.Forms;
 using AddinExpress.MSO;
 using AddinExpress.WD;
@@ -440,11 +439,14 @@ namespace ExcelHost
         }
 
         // ---- host actions from --script ----
-        async void RunScript()
+        // One step per timer tick on the UI thread (no await, which would put the thread's culture back), so a
+        // step leaves the add-in as a menu click does.
+        void RunScript() => RunScript(new Queue<string>(File.ReadAllLines(script)));
+        void RunScript(Queue<string> lines)
         {
-            foreach (var raw in File.ReadAllLines(script))
+            while (lines.Count > 0)
             {
-                var line = raw.Trim();
+                var line = lines.Dequeue().Trim();
                 if (line.Length == 0 || line.StartsWith("#")) continue;
                 Console.WriteLine("> " + line);
                 int sp = line.IndexOf(' ');
@@ -461,7 +463,10 @@ namespace ExcelHost
                     }
                 }
                 catch (Exception ex) { Console.Error.WriteLine("script: " + line + ": " + ex.Message); }
-                await Task.Delay(100);
+                var next = new Timer { Interval = 100 };
+                next.Tick += (s, e) => { next.Dispose(); RunScript(lines); };
+                next.Start();
+                return;
             }
         }
 
