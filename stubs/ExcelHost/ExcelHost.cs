@@ -241,7 +241,15 @@ namespace ExcelHost
                 new Rectangle(e.RowBounds.Left, e.RowBounds.Top, grid.RowHeadersWidth, e.RowBounds.Height), grid.RowHeadersDefaultCellStyle.ForeColor);
             // Excel reports a selection once the mouse is released.
             grid.SelectionChanged += (s, e) => { if (!syncing && MouseButtons == MouseButtons.None) CommitSelection(); };
-            grid.MouseUp += (s, e) => { if (!syncing) CommitSelection(); };
+            // A right-click inside Excel's selection keeps it (the grid has moved its own to the clicked cell).
+            grid.MouseUp += (s, e) =>
+            {
+                if (syncing) return;
+                var h = grid.HitTest(e.X, e.Y);
+                if (e.Button == MouseButtons.Right && xl.Selection is Excel.Range cur && cur.Worksheet == Sheet && cur.Areas.Cast<Excel.Range>().Any(a =>
+                    h.RowIndex >= a.Row - 1 && h.RowIndex < a.Row - 1 + a.Rows.Count && h.ColumnIndex >= a.Column - 1 && h.ColumnIndex < a.Column - 1 + a.Columns.Count)) SyncGrid(cur);
+                else CommitSelection();
+            };
             grid.ContextMenuStrip = new ContextMenuStrip();
             grid.ContextMenuStrip.Opening += (s, e) =>
             {
