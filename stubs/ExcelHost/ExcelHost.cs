@@ -239,6 +239,20 @@ namespace ExcelHost
             grid.CellToolTipTextNeeded += (s, e) => { if (e.RowIndex >= 0 && e.ColumnIndex >= 0) e.ToolTipText = Sheet?.GetComment(e.RowIndex + 1, e.ColumnIndex + 1) ?? ""; };
             grid.RowPostPaint += (s, e) => TextRenderer.DrawText(e.Graphics, (e.RowIndex + 1).ToString(), grid.Font,
                 new Rectangle(e.RowBounds.Left, e.RowBounds.Top, grid.RowHeadersWidth, e.RowBounds.Height), grid.RowHeadersDefaultCellStyle.ForeColor);
+            // The sheet's pictures at their cells (Excel's Range.Left/Top count 48 pt a column, 15 pt a row), in their own size.
+            grid.Paint += (s, e) =>
+            {
+                if (Sheet == null || grid.RowCount == 0) return;
+                e.Graphics.IntersectClip(Rectangle.FromLTRB(grid.RowHeadersWidth, grid.ColumnHeadersHeight,
+                    grid.ClientSize.Width - SystemInformation.VerticalScrollBarWidth, grid.ClientSize.Height - SystemInformation.HorizontalScrollBarHeight));
+                foreach (Excel.Shape p in Sheet.Shapes)
+                {
+                    int c = Math.Min((int)(p.Left / 48), grid.ColumnCount - 1), r = (int)(p.Top / 15);
+                    float x = grid.RowHeadersWidth - grid.HorizontalScrollingOffset + grid.Columns.Cast<DataGridViewColumn>().Take(c).Sum(k => k.Width) + (p.Left - c * 48) / 48 * grid.Columns[c].Width;
+                    float y = grid.ColumnHeadersHeight + (r - grid.FirstDisplayedScrollingRowIndex + (p.Top - r * 15) / 15) * grid.RowTemplate.Height;
+                    if (p.Image != null) e.Graphics.DrawImage(p.Image, x, y, p.Width * 4 / 3, p.Height * 4 / 3);
+                }
+            };
             // Excel reports a selection once the mouse is released.
             grid.SelectionChanged += (s, e) => { if (!syncing && MouseButtons == MouseButtons.None) CommitSelection(); };
             // A right-click inside Excel's selection keeps it (the grid has moved its own to the clicked cell).
@@ -438,6 +452,7 @@ namespace ExcelHost
         {
             status.Text = names.TryGetValue(c, out var n) ? n : c.Id;
             Try(status.Text, a);
+            grid.Invalidate();
         }
 
         void Save(string file)
