@@ -216,6 +216,8 @@ namespace AddinExpress.MSO
         public new void Activate()
         {
             if (state == ADXRegionState.Hidden || state == ADXRegionState.Minimized) RegionState = ADXRegionState.Normal;
+            // Brought forward: the host's tab that holds the pane is selected.
+            if (Parent is TabPage page && page.Parent is TabControl tabs) tabs.SelectedTab = page;
             if (!Visible && Parent != null) ShowPane();
             activePane = this;
             RegionStateChanged?.Invoke(this, EventArgs.Empty);
