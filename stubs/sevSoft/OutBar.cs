@@ -112,6 +112,7 @@ namespace sevSoft
 
         readonly ToolTip tip = new ToolTip();
         int group, groupStartUp, itemCur, scroll;
+        bool groupUnraised;
         // Hit codes: group header g -> -g, item i (1-based) -> i, nothing -> 0.
         int hover, pressed;
         string tipShown;
@@ -137,8 +138,17 @@ namespace sevSoft
             itemCur = 0;
             scroll = 0;
             Invalidate();
+            groupUnraised = !IsHandleCreated;
             if (IsHandleCreated && index >= 1 && index <= GroupItems.Count)
                 GroupClick?.Invoke(this, new GroupClickEventArgs(index, GroupItems[index - 1].Key, button));
+        }
+
+        // A group opened before the bar was on screen raises its GroupClick once the bar is there and its form
+        // has finished loading (scaled and laid out).
+        protected override void OnHandleCreated(EventArgs e)
+        {
+            base.OnHandleCreated(e);
+            if (groupUnraised) BeginInvoke((Action)(() => { if (groupUnraised) SetGroup(group); }));
         }
 
         // The area below the open group's header where its items are drawn, in bar coordinates.
