@@ -409,14 +409,14 @@ Partial Public Class AddinModule
                     End If
                 Next
 
-                ' Both branches select group 0 and refresh. The only difference is that an
+                ' Both branches select group 1 and refresh. The only difference is that an
                 ' inactive pane is activated first.
                 If CurrentPropertyPane.Active = False Then
                     CurrentPropertyPane.Activate()
-                    CurrentPropertyPane.OutBar1.Group = 0
+                    CurrentPropertyPane.OutBar1.Group = 1
                     CurrentPropertyPane.OutBar1.Refresh()
                 Else
-                    CurrentPropertyPane.OutBar1.Group = 0
+                    CurrentPropertyPane.OutBar1.Group = 1
                     CurrentPropertyPane.OutBar1.Refresh()
                 End If
             End If

@@ -612,13 +612,13 @@ Partial Public Class AddinModule
 
                 If CurrentPropertiesTaskpane.Active = False Then
                     CurrentPropertiesTaskpane.Activate()
-                    ' Setting group 2 before 0 makes the assignment to 0 an actual change of group
+                    ' Setting group 2 before 1 makes the assignment to 1 an actual change of group
                     ' on a freshly activated pane.
                     CurrentPropertiesTaskpane.OutBar1.Group = 2
-                    CurrentPropertiesTaskpane.OutBar1.Group = 0
+                    CurrentPropertiesTaskpane.OutBar1.Group = 1
                     CurrentPropertiesTaskpane.OutBar1.Refresh()
                 Else
-                    CurrentPropertiesTaskpane.OutBar1.Group = 0
+                    CurrentPropertiesTaskpane.OutBar1.Group = 1
                     CurrentPropertiesTaskpane.OutBar1.Refresh()
                 End If
             Else

@@ -620,7 +620,7 @@ Partial Module CvO
                 If Not properties.Active Then
                     properties.Activate()
                     properties.OutBar1.Group = 1
-                    properties.OutBar1.Group = 5
+                    properties.OutBar1.Group = 3
                 End If
 
                 CvO_ShowInfoBoxen("Legend")
@@ -686,7 +686,7 @@ Partial Module CvO
                 If Not properties.Active Then
                     properties.Activate()
                     properties.OutBar1.Group = 1
-                    properties.OutBar1.Group = 5
+                    properties.OutBar1.Group = 3
                 End If
 
                 CvO_ShowInfoBoxen("Legend")
@@ -756,7 +756,7 @@ Partial Module CvO
                 If Not properties.Active Then
                     properties.Activate()
                     properties.OutBar1.Group = 1
-                    properties.OutBar1.Group = 5
+                    properties.OutBar1.Group = 3
                 End If
 
                 CvO_ShowInfoBoxen("Legend")

@@ -57,13 +57,13 @@ Partial Module CvO
             If aPropertyPane.Active = False Then
                 aPropertyPane.Activate()
                 If Typ = "Axen" Then
-                    ' Group 1 is set before group 4, so the assignment of group 4 is a change of
-                    ' value even when group 4 was already selected.
+                    ' Group 1 is set before group 2, so the assignment of group 2 is a change of
+                    ' value even when group 2 was already selected.
                     aPropertyPane.OutBar1.Group = 1
-                    aPropertyPane.OutBar1.Group = 4
+                    aPropertyPane.OutBar1.Group = 2
                 ElseIf Typ = "Legende" Then
                     aPropertyPane.OutBar1.Group = 1
-                    aPropertyPane.OutBar1.Group = 5
+                    aPropertyPane.OutBar1.Group = 3
                 End If
             End If
         Catch ex As Exception

@@ -28,10 +28,10 @@ Partial Module CvO
                 If FRMPROPS.RegionState = AddinExpress.XL.ADXRegionState.Collapsed Then FRMPROPS.RegionState = AddinExpress.XL.ADXRegionState.Docked
                 If Not FRMPROPS.Active Then
                     FRMPROPS.Activate()
-                    ' Group 1 is set first so that the assignment to 5 is always a change, even
-                    ' when group 5 is already current.
+                    ' Group 1 is set first so that the assignment to 3 is always a change, even
+                    ' when group 3 is already current.
                     FRMPROPS.OutBar1.Group = 1
-                    FRMPROPS.OutBar1.Group = 5
+                    FRMPROPS.OutBar1.Group = 3
                 End If
 
                 Call CvO_ShowInfoBoxen("Legend")
@@ -458,7 +458,7 @@ Partial Module CvO
             If Not FRMPROPS.Active Then
                 FRMPROPS.Activate()
                 FRMPROPS.OutBar1.Group = 1
-                FRMPROPS.OutBar1.Group = 5
+                FRMPROPS.OutBar1.Group = 3
             End If
 
         Catch ex As Exception
@@ -544,11 +544,11 @@ Partial Module CvO
                     If FRMCHART.TChart1.Axes(Zaehler).TitleOrName = Achse.ToString Then
                         FRMPROPS.PropGrid1.SelectedObject = FRMCHART.TChart1.Axes(Zaehler)
                         FRMPROPS.OutBar1.GroupItems.Item(0).Text = "Einstellungen: " & Achse.ToString
-                        ' Group 2 is set before 0 so that selecting group 0 is always a change.
-                        ' SetGroup(0) then sets the same group again through the method.
+                        ' Group 2 is set before 1 so that selecting group 1 is always a change.
+                        ' SetGroup(1) then sets the same group again through the method.
                         FRMPROPS.OutBar1.Group = 2
-                        FRMPROPS.OutBar1.Group = 0
-                        FRMPROPS.OutBar1.SetGroup(0)
+                        FRMPROPS.OutBar1.Group = 1
+                        FRMPROPS.OutBar1.SetGroup(1)
                         Call CvO_ShowAxisSelectedPropertys()
                     End If
                 Next Zaehler
@@ -557,7 +557,7 @@ Partial Module CvO
                     ' An inactive pane is brought to the front here rather than activated.
                     FRMPROPS.BringToFront()
                     FRMPROPS.OutBar1.Group = 2
-                    FRMPROPS.OutBar1.Group = 0
+                    FRMPROPS.OutBar1.Group = 1
                 End If
             End If
 

@@ -26,9 +26,9 @@ Partial Public Class CvO_AddSeries
             Dim CvO_PropertyPane As PropertyPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem4.TaskPaneInstance, PropertyPane)
 
             '## Show the Editor
-            If CvO_PropertyPane.Active = True And CvO_PropertyPane.OutBar1.Group = 5 Then
+            If CvO_PropertyPane.Active = True And CvO_PropertyPane.OutBar1.Group = 3 Then
                 ' And evaluates both operands, so OutBar1.Group is read even when the pane is
-                ' inactive. Legends are recounted only while the property pane shows group 5.
+                ' inactive. Legends are recounted only while the property pane shows group 3.
                 Call CvO.CvO_Count_Legendes()
             End If
         Catch ex As Exception
@@ -80,9 +80,9 @@ Partial Public Class CvO_AddSeries
             Dim CvO_PropertyPane As PropertyPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem4.TaskPaneInstance, PropertyPane)
 
             '## Show the Editor
-            If CvO_PropertyPane.Active = True And CvO_PropertyPane.OutBar1.Group = 5 Then
+            If CvO_PropertyPane.Active = True And CvO_PropertyPane.OutBar1.Group = 3 Then
                 ' Uses the same condition as the double click, so editing a series recounts
-                ' legends only while group 5 of the active property pane is open.
+                ' legends only while group 3 of the active property pane is open.
                 Call CvO.CvO_Count_Legendes()
             End If
 

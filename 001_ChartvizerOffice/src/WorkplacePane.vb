@@ -40,7 +40,7 @@ Public Class WorkplacePane
         Try
             ChartListBox1.ShowEditor()
             Dim ch As PropertyPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem4.TaskPaneInstance, PropertyPane)
-            If ch.Active And ch.OutBar1.Group = 5 Then
+            If ch.Active And ch.OutBar1.Group = 3 Then
                 Call CvO_Count_Legendes()
             End If
         Catch ex As Exception
@@ -84,7 +84,7 @@ Public Class WorkplacePane
     Private Sub ChartListBox1_EditSeries(ByVal sender As Steema.TeeChart.ChartListBox, ByVal s As Steema.TeeChart.Styles.Series) Handles ChartListBox1.EditSeries
         Try
             Dim p As PropertyPane = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem4.TaskPaneInstance, PropertyPane)
-            If p.Active And p.OutBar1.Group = 5 Then
+            If p.Active And p.OutBar1.Group = 3 Then
                 Call CvO_Count_Legendes()
             End If
         Catch ex As Exception

@@ -181,8 +181,11 @@ Public Class AxesGalleryTests
 
         Workplace.ChartListBox1.SelectedIndex = 2
         Assert.That(m.AdxRibbonEditBox4.Text, [Is].EqualTo("Reihe2"), "selecting a series names it in edit box 4")
+        Props.OutBar1.Group = 2
         m.AdxRibbonButton182.PerformClick()
         Assert.That(grid.SelectedObject, [Is].SameAs(TChart.Series(2)))
+        Assert.That(Props.OutBar1.SelectedGroup, [Is].SameAs(Props.OutBar1.GroupItems(0)), "182 from the Achsen group opens the details group")
+        Assert.That(grid.Visible, [Is].True, "with the grid showing")
         System.ComponentModel.TypeDescriptor.GetProperties(grid.SelectedObject)("Color").SetValue(grid.SelectedObject, System.Drawing.Color.Olive)
         m.AdxRibbonButton14.PerformClick()
         Assert.That(Props.OutBar1.SelectedGroup, [Is].SameAs(Props.OutBar1.GroupItems(0)), "button 14 ends on the details group")
