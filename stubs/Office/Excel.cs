@@ -372,7 +372,8 @@ namespace Microsoft.Office.Interop.Excel
         internal void Rename(string n) { name = n; Touch(); }
 
         public object GetValue(int row, int col) => cells.TryGetValue(Key(row, col), out var x) ? x.V : null;
-        public void SetValue(int row, int col, object value) { Put(row, col, Norm(value)); Touch(); }
+        // The grid's edit: only a value that differs from the cell's marks the workbook changed.
+        public void SetValue(int row, int col, object value) { value = Norm(value); if (Equals(value, GetValue(row, col))) return; Put(row, col, value); Touch(); }
         public int? GetColor(int row, int col) => cells.TryGetValue(Key(row, col), out var x) ? x.Color : null;
         public string GetComment(int row, int col) => cells.TryGetValue(Key(row, col), out var x) ? x.Note : null;
         public int UsedRowCount => cells.Count == 0 ? 0 : cells.Keys.Max(RowOf);
