@@ -92,7 +92,7 @@ Partial Class Digitizer
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button1, Me.Button2, Me.Button3, Me.Button4, Me.Label1, Me.NumericUpDown1, Me.NumericUpDown2})
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Name = "Digitizer"
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
         Me.Text = "Digitizer"
         Me.TopMost = True
         CType(Me.NumericUpDown1, System.ComponentModel.ISupportInitialize).EndInit()

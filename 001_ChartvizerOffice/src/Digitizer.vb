@@ -6,6 +6,8 @@
 Public Class Digitizer
 
     Private Sub Digitizer_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' Top-most in the screen's lower right corner, clear of the centred message boxes it raises.
+        Location = New Point(Screen.PrimaryScreen.WorkingArea.Right - Width, Screen.PrimaryScreen.WorkingArea.Bottom - Height)
         Dim Stellen As String = CvO_DigiDecimals
         NumericUpDown1.Value = CInt(Stellen.Substring(0, 1))
         NumericUpDown2.Value = CInt(Stellen.Substring(1, 1))
