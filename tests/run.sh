@@ -15,7 +15,7 @@ for dll in tests/ChartvizerOffice.Tests/bin/Debug/ChartvizerOffice.Tests.dll \
            tests/SteemaTeeChartDrawing.Tests/bin/Debug/SteemaTeeChartDrawing.Tests.dll; do
   [ -f "$dll" ] || { echo "missing $dll"; rc=1; continue; }
   name=$(basename "$dll" .dll)
-  timeout 1200 xvfb-run -a bash -c 'jwm >/dev/null 2>&1 & exec mono "$@"' run "$runner" "$dll" --inprocess --noheader --labels=Before --result="$PWD/out/$name.xml" --work="$PWD/out" || rc=1
+  timeout 1200 xvfb-run -a bash -c 'jwm -f tests/jwmrc >/dev/null 2>&1 & exec mono "$@"' run "$runner" "$dll" --inprocess --noheader --labels=Before --result="$PWD/out/$name.xml" --work="$PWD/out" || rc=1
   p=$(grep -o 'passed="[0-9]*"' "out/$name.xml" | head -1 | tr -dc 0-9)
   f=$(grep -o 'failed="[0-9]*"' "out/$name.xml" | head -1 | tr -dc 0-9)
   passed=$((passed + ${p:-0})); failed=$((failed + ${f:-0}))

@@ -10,11 +10,16 @@ Public Class FunctionTests
     Private Culture As CultureInfo
 
     ' The Run cases find the dialog as Form.ActiveForm, which Mono takes from the window manager
-    ' (_NET_ACTIVE_WINDOW): a bare Xvfb has none, so one is started as on a desktop.
+    ' (_NET_ACTIVE_WINDOW): a bare Xvfb has none, so one is started as on a desktop, its focus moved
+    ' by clicks and requests, not by the pointer (tests/jwmrc; tests/run.sh starts it so too). The
+    ' top-most start wizard, still open from the start, is closed first as a user would.
     <OneTimeSetUp>
     Public Sub Desktop()
+        For Each f In Application.OpenForms.OfType(Of CvO_StartWizard)().ToList()
+            f.Close()
+        Next
         If File.Exists("/usr/bin/jwm") Then
-            Wm = Process.Start(New ProcessStartInfo("/usr/bin/jwm") With {.UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
+            Wm = Process.Start(New ProcessStartInfo("/usr/bin/jwm", "-f " & TestContext.CurrentContext.TestDirectory & "/../../../jwmrc") With {.UseShellExecute = False, .RedirectStandardError = True, .RedirectStandardOutput = True})
             Thread.Sleep(500)
         End If
     End Sub
