@@ -67,7 +67,16 @@ namespace Steema.TeeChart.Drawing
 
       // With textBaseline "top", y is the top of the text; the extra 2 px moves it down slightly.
       // For example, y = 10 places the text top at 12.
-      AddToStream(" ctx.fillText(\"" + JSString(text) + "\"," + PointToStr(x, y+2) + ");");
+      if (degangle != 0)
+      {
+        AddToStream(" ctx.save();");
+        AddToStream(" ctx.translate(" + PointToStr(x, y) + ");");
+        AddToStream(" ctx.rotate(" + FloatToStr(-Utils.Deg2Rad(degangle)) + ");");
+        AddToStream(" ctx.fillText(\"" + JSString(text) + "\"," + PointToStr(0, 2) + ");");
+        AddToStream(" ctx.restore();");
+      }
+      else
+        AddToStream(" ctx.fillText(\"" + JSString(text) + "\"," + PointToStr(x, y+2) + ");");
     }
 
     /// <summary>
@@ -288,11 +297,11 @@ namespace Steema.TeeChart.Drawing
     private string HTML5Color(Color color)
     {
       string s="";
-      if (color.A > 0)
+      if (color.A == 255)
         s = "rgb(" + color.R.ToString() + ", " + color.G.ToString() + ", " + color.B.ToString() + ")";
       else
         s = "rgba(" + color.R.ToString() + ", " + color.G.ToString() + ", " + 
-               color.B.ToString() + ", " + FloatToStr(1 - 0.01 * color.A) + ")";
+               color.B.ToString() + ", " + FloatToStr(color.A / 255.0) + ")";
       return s; 
     }
 
@@ -332,10 +341,10 @@ namespace Steema.TeeChart.Drawing
       if ((x2 != x1) && (Pen.Visible))
       {
         Rectangle rect=Utils.FromLTRB(x1,y1,x2,y2);
-        // The circle is drawn with the half-width as radius when the width is larger, then
-        // squashed vertically. For example, width 100 and height 50 give radius 50 and scale 0.5,
+        // The circle is drawn with the half-width as radius, then scaled vertically by
+        // height/width. For example, width 100 and height 50 give radius 50 and scale 0.5,
         // which is a 50 by 25 ellipse.
-        double tmpRadio=(rect.Width<rect.Height ? rect.Height/2.0 : rect.Width/2.0);
+        double tmpRadio=rect.Width/2.0;
 
         // save/restore keeps the translate and scale from affecting later drawing.
         AddToStream(" ctx.save();" );
@@ -432,7 +441,7 @@ namespace Steema.TeeChart.Drawing
         if ((Brush.Gradient.Visible) || (Brush.Visible) || (Pen.Visible))
         {
           Rectangle rect=Utils.FromLTRB(x1,y1,x2,y2);
-          double tmpRadio=(rect.Width<rect.Height ? rect.Height/2.0 : rect.Width/2.0);
+          double tmpRadio=rect.Width/2.0;
 
           if (Brush.Gradient.Visible)
             AddGradient(Brush.Gradient, rect);

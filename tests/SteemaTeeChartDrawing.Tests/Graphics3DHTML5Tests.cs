@@ -71,6 +71,34 @@ namespace SteemaTeeChartDrawing.Tests
     }
 
     [Test]
+    public void EllipseTallerThanWideStaysInItsBoundsAndAlphaIsItsOpacity()
+    {
+      var sb = new StringBuilder();
+      var g = new Graphics3DHTML5(sb, new Chart())
+      {
+        Brush = new ChartBrush(Color.FromArgb(51, 255, 0, 0)),
+        Pen = new ChartPen(Color.Transparent)
+      };
+      g.Ellipse(10, 20, 30, 60);
+
+      string s = sb.ToString();
+      StringAssert.Contains(" ctx.fillStyle = \"rgba(255, 0, 0, 0.2)\";", s);
+      StringAssert.Contains(" ctx.translate(20,40);\n ctx.scale(1,2);\n ctx.beginPath();\n ctx.arc(0,0,10,0,Math.PI*2,true);", s);
+      StringAssert.Contains(" ctx.strokeStyle = \"rgba(255, 255, 255, 0)\";", s);
+    }
+
+    [Test]
+    public void PainterRotatesTheLeftAxisTitleAboutItsPosition()
+    {
+      var chart = NewChart();
+      chart.Axes.Left.Title.Text = "Werte";
+      new Line(chart).Add(0, 1);
+      string page = Paint(chart);
+
+      StringAssert.Contains(" ctx.rotate(-1.571);\n ctx.fillText(\"Werte\",0,2);\n ctx.restore();", page);
+    }
+
+    [Test]
     public void PainterDrawsLineSeriesAcrossTheBackWallInItsColour()
     {
       var chart = NewChart();
