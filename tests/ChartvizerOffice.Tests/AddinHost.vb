@@ -86,7 +86,7 @@ Public Class AddinHost
         End Get
     End Property
 
-    ' A chart of two line series, as J2 leaves it.
+    ' A chart of two line series, as a chart from the selected range leaves it.
     Public Shared Function TwoSeries() As ChartvizerOffice.ChartPane
         Dim pane = Chart
         pane.TChart1.Series.RemoveAllSeries()

@@ -4,7 +4,7 @@ Imports Steema.TeeChart
 Imports Steema.TeeChart.Styles
 Imports ChartvizerOffice
 
-''' <summary>J7 series-type galleries, J8 axes, J9 property pane and chart editor, each kept through a .cvo save and load.</summary>
+''' <summary>Series-type galleries, axes, property pane and chart editor, each kept through a .cvo save and load.</summary>
 Public Class AxesGalleryTests
     Private Shared ReadOnly Property TChart As TChart
         Get
@@ -60,7 +60,7 @@ Public Class AxesGalleryTests
     End Function
 
     <Test>
-    Public Sub J7_GalleryPreviewChangesSelectedSeriesType()
+    Public Sub GalleryPreviewChangesSelectedSeriesType()
         ChartWithSeries()
         Dim graphen = CType(AddinHost.Module1.AdxExcelTaskPanesCollectionItem5.TaskPaneInstance, GraphenPane)
         Dim unused = graphen.OutBar1.Handle ' on screen, so that setting a group raises GroupClick
@@ -92,7 +92,7 @@ Public Class AxesGalleryTests
     End Sub
 
     <Test>
-    Public Sub J7_GalleryWithoutSelectionTellsAndChangesNothing()
+    Public Sub GalleryWithoutSelectionTellsAndChangesNothing()
         ChartWithSeries()
         Dim graphen = CType(AddinHost.Module1.AdxExcelTaskPanesCollectionItem5.TaskPaneInstance, GraphenPane)
         Dim unused = graphen.OutBar1.Handle
@@ -105,7 +105,7 @@ Public Class AxesGalleryTests
     End Sub
 
     <Test>
-    Public Sub J8_AxesAssignAddScaleLogInvertBreakScroll()
+    Public Sub AxesAssignAddScaleLogInvertBreakScroll()
         ChartWithSeries()
         Dim m = AddinHost.Module1
         Workplace.ChartListBox1.SelectedIndex = 0
@@ -167,7 +167,7 @@ Public Class AxesGalleryTests
     End Sub
 
     <Test>
-    Public Sub J9_PropertyPaneShowsChosenPartAndEditorOpens()
+    Public Sub PropertyPaneShowsChosenPartAndEditorOpens()
         ChartWithSeries()
         Dim m = AddinHost.Module1
         Dim grid = Props.PropGrid1

@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Windows.Forms
 Imports ChartvizerOffice
 
-''' <summary>J13 export, J14 print, J15 copy, J19 mail, J20 error log, J21 update, J25 help links.</summary>
+''' <summary>Export, print, copy, mail, error log, update, help links.</summary>
 <NonParallelizable>
 Public Class ExportMailTests
     ' tests/run.sh starts the server stand-ins with their data under out/servers (next to out/config).
@@ -72,7 +72,7 @@ Public Class ExportMailTests
     End Function
 
     <Test>
-    Public Sub J13_EachExportKeyWritesTheChartOrItsData()
+    Public Sub EachExportKeyWritesTheChartOrItsData()
         Dim images = New Dictionary(Of AddinExpress.MSO.ADXRibbonButton, String) From {{M.AdxRibbonButton163, "c.bmp"}, {M.AdxRibbonButton164, "c.emf"},
             {M.AdxRibbonButton165, "c.jpg"}, {M.AdxRibbonButton166, "c.png"}, {M.AdxRibbonButton167, "c.gif"}, {M.AdxRibbonButton168, "c.tif"}}
         Dim t0 = DateTime.UtcNow
@@ -106,7 +106,7 @@ Public Class ExportMailTests
     End Sub
 
     <Test>
-    Public Sub J13_PdfAndPostscriptAskForOneFileOnly()
+    Public Sub PdfAndPostscriptAskForOneFileOnly()
         ' The export labels used to fall through: PDF went on to EPS, text, XML and HTML.
         Dim pdf = ExportTo(M.AdxRibbonButton171, "one.pdf")
         Assert.That(AddinHost.Closed.Count, [Is].EqualTo(1))
@@ -118,7 +118,7 @@ Public Class ExportMailTests
     End Sub
 
     <Test>
-    Public Sub J14_PreviewLandscapeAndPortrait()
+    Public Sub PreviewLandscapeAndPortrait()
         ' The host's closer is held while a closer here notes the page each modal preview shows.
         Dim closer = AddinHost.Closer
         Dim pages As New List(Of Size)
@@ -148,7 +148,7 @@ Public Class ExportMailTests
     End Sub
 
     <Test>
-    Public Sub J14_PrintInsideExcelPutsThePictureIntoANewWorkbook()
+    Public Sub PrintInsideExcelPutsThePictureIntoANewWorkbook()
         Dim images = ClipboardReturnsImages()
         Dim t0 = DateTime.UtcNow
         Dim books = AddinHost.Xl.Workbooks.Count
@@ -164,7 +164,7 @@ Public Class ExportMailTests
     End Sub
 
     <Test>
-    Public Sub J15_CopyPutsTheChartPictureOnTheClipboard()
+    Public Sub CopyPutsTheChartPictureOnTheClipboard()
         Dim images = ClipboardReturnsImages()
         Dim t0 = DateTime.UtcNow
         Clipboard.SetText("vorher")
@@ -188,7 +188,7 @@ Public Class ExportMailTests
     End Function
 
     <Test>
-    Public Sub J19_SendOpenChartHandsTheCvoToAMailItem()
+    Public Sub SendOpenChartHandsTheCvoToAMailItem()
         Dim cvo = Path.Combine(Dir, "Umsatz.cvo")
         AddinHost.Chart.TChart1.Export.Template.Save(cvo)
         AddinHost.Chart.TChart1.Tag = cvo
@@ -202,7 +202,7 @@ Public Class ExportMailTests
     End Sub
 
     <Test>
-    Public Sub J19_UnsavedChartIsNotMailed()
+    Public Sub UnsavedChartIsNotMailed()
         AddinHost.Chart.TChart1.Tag = CvO.CvO_AppPath("files")
         Dim t0 = DateTime.UtcNow
         M.AdxRibbonButton195.PerformClick()
@@ -211,7 +211,7 @@ Public Class ExportMailTests
     End Sub
 
     <Test>
-    Public Sub J19_ErrorLogDraftAttachesTheWrittenLog()
+    Public Sub ErrorLogDraftAttachesTheWrittenLog()
         Dim t0 = DateTime.UtcNow
         CvO.CvO_Mail_SendPerClient("ErrorMessages", "Fehlertext 4711")
         Dim log = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Chartvizer", "CvOErrorLog.txt")
@@ -223,7 +223,7 @@ Public Class ExportMailTests
     End Sub
 
     <Test>
-    Public Sub J19_SmtpMailsErrorLogAndZippedLicenceRequest()
+    Public Sub SmtpMailsErrorLogAndZippedLicenceRequest()
         Dim t0 = DateTime.UtcNow
         CvO.Cvo_Mail_Send("ErrorLog", "Fehlerbericht 0815")
         CvO.CvO_WriteFile("LizenzRequest", "Anfrage 4242")
@@ -244,7 +244,7 @@ Public Class ExportMailTests
     End Sub
 
     <Test>
-    Public Sub J20_ErrorLogSubmitsTheBugReport()
+    Public Sub ErrorLogSubmitsTheBugReport()
         Dim t0 = DateTime.UtcNow
         Try
             Throw New InvalidOperationException("Testfehler 1234")
@@ -255,11 +255,11 @@ Public Class ExportMailTests
         Assert.That(reports.Length, [Is].EqualTo(1), "one report at " & Srv)
         Dim r = File.ReadAllText(reports(0))
         Assert.That(r, Does.Contain("System.InvalidOperationException: Testfehler 1234").And.Contain("[ScoutProject]" & vbLf & "CvO"))
-        Assert.That(r, Does.Contain("J20_ErrorLogSubmitsTheBugReport"), "stack trace sent")
+        Assert.That(r, Does.Contain("ErrorLogSubmitsTheBugReport"), "stack trace sent")
     End Sub
 
     <Test>
-    Public Sub J21_UpdateCheckDownloadsTheNewVersion()
+    Public Sub UpdateCheckDownloadsTheNewVersion()
         Dim downloads = Path.Combine(Srv, "downloads")
         Dim payload = Enumerable.Range(0, 5000).Select(Function(i) CByte(i Mod 251)).ToArray()
         Dim served = Path.Combine(downloads, "version.txt")
@@ -282,7 +282,7 @@ Public Class ExportMailTests
     End Sub
 
     <Test>
-    Public Sub J21_ChartPaneAlertsANewerVersion()
+    Public Sub ChartPaneAlertsANewerVersion()
         Dim served = Path.Combine(Srv, "downloads", "version.txt")
         Dim before = If(File.Exists(served), File.ReadAllText(served), Nothing)
         File.WriteAllText(served, "99.0.0.0" & vbLf)
@@ -302,7 +302,7 @@ Public Class ExportMailTests
     End Sub
 
     <Test>
-    Public Sub J25_HelpLinksOpenTheirPages()
+    Public Sub HelpLinksOpenTheirPages()
         ' Under Mono 6.8 Process.Start(url) fails ("Cannot find the specified file") even with xdg-open on PATH.
         Try
             Process.Start("http://127.0.0.1/")

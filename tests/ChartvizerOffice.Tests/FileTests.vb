@@ -3,7 +3,7 @@ Imports System.Windows.Forms
 Imports Steema.TeeChart
 Imports ChartvizerOffice
 
-''' <summary>J4, J5, J6, J26, J27: chart files and templates, the projects pane, undo, import, chart book.</summary>
+''' <summary>Chart files and templates, the projects pane, undo, import, chart book.</summary>
 Public Class FileTests
 
     Private Shared ReadOnly Daten As String = CvO.CvO_AppPath("excel")
@@ -17,8 +17,8 @@ Public Class FileTests
         Dim m = AddinHost.Module1
         Dim pane = AddinHost.TwoSeries()
         Dim before = Values(pane)
-        Dim file = Daten & "\J4\Umsatz.cvo"
-        Directory.CreateDirectory(Daten & "\J4")
+        Dim file = Daten & "\Dateien\Umsatz.cvo"
+        Directory.CreateDirectory(Daten & "\Dateien")
         AddinHost.Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
         Assert.That(IO.File.Exists(file), "chart file written")
         Assert.That(pane.TChart1.Tag, [Is].EqualTo(file))
@@ -34,17 +34,17 @@ Public Class FileTests
         Dim m = AddinHost.Module1
         Dim pane = AddinHost.TwoSeries()
         Dim header = pane.TChart1.Header.Text
-        Dim file = CvO.CvO_AppPath("template") & "\J4\Aussehen.cvt"
-        Directory.CreateDirectory(CvO.CvO_AppPath("template") & "\J4")
+        Dim file = CvO.CvO_AppPath("template") & "\Dateien\Aussehen.cvt"
+        Directory.CreateDirectory(CvO.CvO_AppPath("template") & "\Dateien")
         Try
-            pane.TChart1.Header.Text = "Vorlage J4"
+            pane.TChart1.Header.Text = "Vorlage Aussehen"
             pane.TChart1.Series(1).Color = System.Drawing.Color.Red
             AddinHost.Answering({file}, AddressOf m.AdxRibbonButton107.PerformClick)
             Assert.That(IO.File.Exists(file), "template written")
             CvO.CvO_NewChart()
             pane.TChart1.Header.Text = ""
             AddinHost.Answering({file}, AddressOf m.AdxRibbonButton105.PerformClick)
-            Assert.That(pane.TChart1.Header.Text, [Is].EqualTo("Vorlage J4"))
+            Assert.That(pane.TChart1.Header.Text, [Is].EqualTo("Vorlage Aussehen"))
             Assert.That(pane.TChart1.Series.Count, [Is].EqualTo(2))
             Assert.That(pane.TChart1.Series(1).Color.ToArgb, [Is].EqualTo(System.Drawing.Color.Red.ToArgb))
             Assert.That(pane.TChart1.Series.Cast(Of Styles.Series).Sum(Function(s) s.Count), [Is].EqualTo(0), "no data in a template")
@@ -57,8 +57,8 @@ Public Class FileTests
     <Test>
     Public Sub SaveQuestionsSaveTheChart()
         Dim pane = AddinHost.TwoSeries()
-        Dim afterSave = Daten & "\J4\NachExcel.cvo", atEnd = Daten & "\J4\Beenden.cvo"
-        Directory.CreateDirectory(Daten & "\J4")
+        Dim afterSave = Daten & "\Dateien\NachExcel.cvo", atEnd = Daten & "\Dateien\Beenden.cvo"
+        Directory.CreateDirectory(Daten & "\Dateien")
         AddinHost.Answer = DialogResult.Yes
         Try
             AddinHost.Answering({afterSave}, Sub() AddinHost.Module1.adxExcelEvents.RaiseWorkbookAfterSave(AddinHost.Xl.ActiveWorkbook, True))
@@ -75,8 +75,8 @@ Public Class FileTests
     Public Sub SaveAfterCancelledSaveStillWorks()
         Dim m = AddinHost.Module1
         AddinHost.TwoSeries()
-        Dim first = Daten & "\J4\Erster.cvo", file = Daten & "\J4\Zweiter.cvo"
-        Directory.CreateDirectory(Daten & "\J4")
+        Dim first = Daten & "\Dateien\Erster.cvo", file = Daten & "\Dateien\Zweiter.cvo"
+        Directory.CreateDirectory(Daten & "\Dateien")
         AddinHost.Answering({first}, AddressOf m.AdxRibbonButton106.PerformClick)
         AddinHost.Answering({}, AddressOf m.AdxRibbonButton106.PerformClick)
         AddinHost.Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
@@ -88,8 +88,8 @@ Public Class FileTests
     Public Sub CancelledOpenAndImportLoadNothing()
         Dim m = AddinHost.Module1
         Dim pane = AddinHost.TwoSeries()
-        Dim file = Daten & "\J4\Abbruch.cvo"
-        Directory.CreateDirectory(Daten & "\J4")
+        Dim file = Daten & "\Dateien\Abbruch.cvo"
+        Directory.CreateDirectory(Daten & "\Dateien")
         AddinHost.Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
         AddinHost.Answering({file}, AddressOf m.AdxRibbonButton104.PerformClick)
         CvO.CvO_NewChart()
@@ -103,7 +103,7 @@ Public Class FileTests
     Public Sub ProjectsPaneListsOpensDeletesRestoresRenamesAndSends()
         Dim m = AddinHost.Module1
         Dim eigene = CType(m.AdxExcelTaskPanesCollectionItem7.TaskPaneInstance, EigenePane)
-        For Each old In {"J5", "J5 neu"}
+        For Each old In {"Messreihe", "Messreihe neu"}
             If Directory.Exists(Daten & "\" & old) Then Directory.Delete(Daten & "\" & old, True)
         Next
         Using wizard As New CvO_StartWizard
@@ -118,49 +118,49 @@ Public Class FileTests
                        eigene.OutBar1.ItemCur = 1
                    End Sub
 
-        AddinHost.Answering({"J5"}, Sub() eigene.NewProject_Menu_Click(Nothing, EventArgs.Empty))
-        Assert.That(Directory.Exists(Daten & "\J5"), "project folder")
-        Assert.That(group("J5").MenuItems, [Is].Empty)
+        AddinHost.Answering({"Messreihe"}, Sub() eigene.NewProject_Menu_Click(Nothing, EventArgs.Empty))
+        Assert.That(Directory.Exists(Daten & "\Messreihe"), "project folder")
+        Assert.That(group("Messreihe").MenuItems, [Is].Empty)
 
         Dim pane = AddinHost.TwoSeries()
         Dim before = Values(pane)
-        Dim file = Daten & "\J5\Umsatz.cvo"
+        Dim file = Daten & "\Messreihe\Umsatz.cvo"
         AddinHost.Answering({file}, AddressOf m.AdxRibbonButton106.PerformClick)
-        Assert.That(group("J5").MenuItems.Select(Function(i) i.Text), [Is].EqualTo({"Umsatz"}))
+        Assert.That(group("Messreihe").MenuItems.Select(Function(i) i.Text), [Is].EqualTo({"Umsatz"}))
 
         CvO.CvO_NewChart()
-        pick("J5")
-        Dim key = group("J5").MenuItems(0).Key
+        pick("Messreihe")
+        Dim key = group("Messreihe").MenuItems(0).Key
         GetType(EigenePane).GetMethod("OutBar1_ItemDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
             Invoke(eigene, {eigene.OutBar1, New sevSoft.OutBar.ItemClickEventArgs(key, MouseButtons.Left)})
         Assert.That(Values(pane), [Is].EqualTo(before))
 
         Dim outbox = Environment.GetEnvironmentVariable("CVO_OUTBOX")
         Dim mails = If(Directory.Exists(outbox), Directory.GetFiles(outbox, "*.eml").Length, 0)
-        pick("J5")
+        pick("Messreihe")
         eigene.program_modus_senden(Nothing, EventArgs.Empty)
         Dim mail = Directory.GetFiles(outbox, "*.eml").OrderBy(Function(f) IO.File.GetLastWriteTime(f)).Last()
         Assert.That(Directory.GetFiles(outbox, "*.eml").Length, [Is].EqualTo(mails + 1))
         Assert.That(IO.File.ReadAllText(mail), Does.Contain("Umsatz.cvo"))
 
-        pick("J5")
+        pick("Messreihe")
         eigene.delete_Selected_Item(Nothing, EventArgs.Empty)
         Assert.That(IO.File.Exists(file & "_del"), "deleted to .cvo_del")
-        Assert.That(group("J5").MenuItems, [Is].Empty)
-        eigene.OutBar1.Group = eigene.OutBar1.GroupItems.IndexOf(group("J5")) + 1
+        Assert.That(group("Messreihe").MenuItems, [Is].Empty)
+        eigene.OutBar1.Group = eigene.OutBar1.GroupItems.IndexOf(group("Messreihe")) + 1
         eigene.ProjektReLoad(Nothing, EventArgs.Empty)
         Assert.That(IO.File.Exists(file), "restored")
-        Assert.That(group("J5").MenuItems.Count, [Is].EqualTo(1))
+        Assert.That(group("Messreihe").MenuItems.Count, [Is].EqualTo(1))
 
-        eigene.OutBar1.Group = eigene.OutBar1.GroupItems.IndexOf(group("J5")) + 1
-        AddinHost.Answering({"J5 neu"}, Sub() eigene.RenameProjekt_Menu_Click(Nothing, EventArgs.Empty))
-        Assert.That(IO.File.Exists(Daten & "\J5 neu\Umsatz.cvo"), "project renamed")
-        pick("J5 neu")
+        eigene.OutBar1.Group = eigene.OutBar1.GroupItems.IndexOf(group("Messreihe")) + 1
+        AddinHost.Answering({"Messreihe neu"}, Sub() eigene.RenameProjekt_Menu_Click(Nothing, EventArgs.Empty))
+        Assert.That(IO.File.Exists(Daten & "\Messreihe neu\Umsatz.cvo"), "project renamed")
+        pick("Messreihe neu")
         eigene.program_modus(Nothing, EventArgs.Empty)
-        Assert.That(pane.TChart1.Tag, [Is].EqualTo(group("J5 neu").MenuItems(0).Key), "opened from the renamed project")
+        Assert.That(pane.TChart1.Tag, [Is].EqualTo(group("Messreihe neu").MenuItems(0).Key), "opened from the renamed project")
         ' Saving again starts in the folder of the file opened from the pane.
-        AddinHost.Answering({Daten & "\J5 neu\Kopie.cvo"}, AddressOf m.AdxRibbonButton106.PerformClick)
-        Assert.That(group("J5 neu").MenuItems.Select(Function(i) i.Text), Has.Member("Kopie"))
+        AddinHost.Answering({Daten & "\Messreihe neu\Kopie.cvo"}, AddressOf m.AdxRibbonButton106.PerformClick)
+        Assert.That(group("Messreihe neu").MenuItems.Select(Function(i) i.Text), Has.Member("Kopie"))
     End Sub
 
     <Test>
@@ -194,8 +194,8 @@ Public Class FileTests
     <Test>
     Public Sub TextFileColumnsBecomeSeries()
         Dim m = AddinHost.Module1
-        Dim file = Daten & "\J26\Messung.csv"
-        Directory.CreateDirectory(Daten & "\J26")
+        Dim file = Daten & "\Import\Messung.csv"
+        Directory.CreateDirectory(Daten & "\Import")
         IO.File.WriteAllText(file, "Zeit;Druck;Temperatur" & vbLf & "1;10;20" & vbLf & "2;11,5;22" & vbLf & "3;15;21" & vbLf)
         Dim pane = AddinHost.Chart
         CvO.CvO_NewChart()

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports Steema.TeeChart
 Imports ChartvizerOffice
 
-''' <summary>J11: series functions from the ribbon, and the complex ones through the dialog CvO_AddFunctions.</summary>
+''' <summary>Series functions from the ribbon, and the complex ones through the dialog CvO_AddFunctions.</summary>
 Public Class FunctionTests
     Private Shared Wm As Process
     Private Culture As CultureInfo

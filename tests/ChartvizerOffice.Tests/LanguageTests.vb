@@ -1,6 +1,6 @@
 Imports System.Threading
 
-''' <summary>J24: the language buttons switch which strings the messages show.</summary>
+''' <summary>The language buttons switch which strings the messages show.</summary>
 Public Class LanguageTests
     <Test>
     Public Sub RibbonLanguageButtonsSwitchMessageTexts()

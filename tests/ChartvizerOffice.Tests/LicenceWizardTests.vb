@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports ChartvizerOffice
 
-''' <summary>J22 licence form and trial rule, J23 start wizard, J18 digitizer, J29 Word pane.</summary>
+''' <summary>Licence form and trial rule, start wizard, digitizer, Word pane.</summary>
 Public Class LicenceWizardTests
 
     ' The last open form of a type (Mono keeps a form that disposes itself in Load in OpenForms).

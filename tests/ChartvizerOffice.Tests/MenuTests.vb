@@ -6,7 +6,7 @@ Imports Telerik.WinControls
 Imports Telerik.WinControls.UI
 Imports ChartvizerOffice
 
-''' <summary>J17, J10, J12: the right-click menus that CvO_ShowPopUp builds and what their items do.</summary>
+''' <summary>The right-click menus that CvO_ShowPopUp builds and what their items do.</summary>
 Public Class MenuTests
     Private Shared ReadOnly De As New CultureInfo("de-DE")
 

@@ -6,7 +6,7 @@ Imports Steema.TeeChart.Styles
 Imports ChartvizerOffice
 Imports Excel = Microsoft.Office.Interop.Excel
 
-''' <summary>J2 a chart from the selected range (form CvO_AddSeries), J3 new chart, J16 chart data back into sheets.</summary>
+''' <summary>A chart from the selected range (form CvO_AddSeries), new chart, chart data back into sheets.</summary>
 Public Class SeriesTests
     Private Shared ReadOnly Property TChart As TChart
         Get
@@ -97,7 +97,7 @@ Public Class SeriesTests
     End Sub
 
     <Test>
-    Public Sub J2_ColumnsWithHeaderGiveTwoSeriesAndMarkTextCell()
+    Public Sub ColumnsWithHeaderGiveTwoSeriesAndMarkTextCell()
         Dim ws = AddinHost.Sheet({"Jahr", "A", "B"}, {1, 10, 20}, {2, 11, 21}, {3, 12, "x"})
         Dim d = OpenFromGraphenPane(ws, "A1:C4")
         Assert.That(d, [Is].Not.Null, "the dialog opens")
@@ -123,7 +123,7 @@ Public Class SeriesTests
     End Sub
 
     <Test>
-    Public Sub J2_RowsFromContextMenuNoLeavesCellsAndFinish()
+    Public Sub RowsFromContextMenuNoLeavesCellsAndFinish()
         Dim ws = AddinHost.Sheet({"X", 1, 2}, {"A", 10, 11}, {"B", 20, "y"})
         ws.Range("A1:C3").Select()
         AddinHost.Module1.AdxRibbonButton198.PerformClick()
@@ -148,7 +148,7 @@ Public Class SeriesTests
     End Sub
 
     <Test>
-    Public Sub J3_NewChartEmptiesChartAndList()
+    Public Sub NewChartEmptiesChartAndList()
         Dim ws = AddinHost.Sheet({"X", "A", "B"}, {1, 10, 20}, {2, 11, 21})
         Dim d = OpenFromGraphenPane(ws, "A1:C3")
         CreateLine(d, "0", "1")
@@ -164,7 +164,7 @@ Public Class SeriesTests
 
     ' Ribbon 181 a new workbook, a chart from its data, 191/192 the data into new sheets, 199 the chart into the sheet.
     <Test>
-    Public Sub J16_ChartDataIntoNewSheetsAndChartIntoSheet()
+    Public Sub ChartDataIntoNewSheetsAndChartIntoSheet()
         Dim first = AddinHost.Xl.ActiveWorkbook
         Dim books = AddinHost.Xl.Workbooks.Count
         AddinHost.Module1.AdxRibbonButton181.PerformClick()
@@ -205,7 +205,7 @@ Public Class SeriesTests
 
     ' Ribbon 196 selects a series' source cells, 197 reads them again after a change.
     <Test>
-    Public Sub J16_SeriesSourceShownAndRefreshed()
+    Public Sub SeriesSourceShownAndRefreshed()
         Dim ws = AddinHost.Sheet({"X", "A"}, {1, 10}, {2, 11}, {3, 12})
         Dim csv = Path.Combine(Path.GetTempPath(), "hseries_" & Guid.NewGuid().ToString("N") & ".csv")
         AddinHost.Xl.ActiveWorkbook.SaveAs(csv)

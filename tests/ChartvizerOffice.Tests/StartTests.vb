@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-''' <summary>J1: the start through the module's own events.</summary>
+''' <summary>The start through the module's own events.</summary>
 Public Class StartTests
     Private Shared ReadOnly Licence As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Chartvizer", "CvO_License.xts")
 
