@@ -1,6 +1,0 @@
-Imports AddinExpress.MSO
-
-Partial Public Class AddinModule
-    Inherits ADXAddinModule
-
-End Class
