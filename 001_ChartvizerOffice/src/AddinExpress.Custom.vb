@@ -91,7 +91,7 @@ Partial Public Class AddinModule
     End Sub
 
 
-    Private Sub AdxRibbonButton190_OnClick(ByVal sender As System.Object, ByVal control As AddinExpress.MSO.IRibbonControl, ByVal pressed As Boolean)
+    Private Sub AdxRibbonButton190_OnClick(ByVal sender As System.Object, ByVal control As AddinExpress.MSO.IRibbonControl, ByVal pressed As Boolean) Handles AdxRibbonButton190.OnClick
         Try
             CvO.CvO_GetActiveProject()
         Catch ex As Exception
@@ -329,15 +329,15 @@ Partial Public Class AddinModule
                         Case Windows.Forms.DialogResult.Yes
                             Using fd As New SaveFileDialog
                                 ' A workbook that has never been saved has an empty Path, so it
-                                ' needs a file name from the dialog. Otherwise SaveAs without
-                                ' arguments is called.
+                                ' needs a file name from the dialog. Otherwise the workbook is
+                                ' saved in place.
                                 If ExcelApp.ActiveWorkbook.Path = "" Then
                                     fd.Filter = "Excel-Datei | *xlsx"
                                     If fd.ShowDialog = DialogResult.OK Then
                                         ExcelApp.ActiveWorkbook.SaveAs(fd.FileName)
                                     End If
                                 Else
-                                    ExcelApp.ActiveWorkbook.SaveAs()
+                                    ExcelApp.ActiveWorkbook.Save()
                                 End If
                             End Using
                         Case Windows.Forms.DialogResult.No
@@ -354,7 +354,7 @@ Partial Public Class AddinModule
                                         ExcelApp.ActiveWorkbook.SaveAs(fd.FileName)
                                     End If
                                 Else
-                                    ExcelApp.ActiveWorkbook.SaveAs()
+                                    ExcelApp.ActiveWorkbook.Save()
                                 End If
                             End Using
                         Case Windows.Forms.DialogResult.No
