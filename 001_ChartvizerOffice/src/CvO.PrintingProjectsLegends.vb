@@ -57,7 +57,7 @@ Partial Module CvO
 
                 With view.Editor1
                     .HighLightTabs = True
-                    .HideTabs = New ChartEditorTabs() {ChartEditorTabs.DataSeries, ChartEditorTabs.General, ChartEditorTabs.Titles, ChartEditorTabs.Titles, ChartEditorTabs.Axes, ChartEditorTabs.Legend, ChartEditorTabs.Chart, ChartEditorTabs.Panel, ChartEditorTabs.Paging, ChartEditorTabs.Walls, ChartEditorTabs.Export, ChartEditorTabs.Tools, ChartEditorTabs.Print}
+                    .HideTabs = New ChartEditorTabs() {ChartEditorTabs.DataSeries, ChartEditorTabs.General, ChartEditorTabs.Titles, ChartEditorTabs.Titles, ChartEditorTabs.Axes, ChartEditorTabs.Legend, ChartEditorTabs.Chart, ChartEditorTabs.Panel, ChartEditorTabs.Paging, ChartEditorTabs.Walls, ChartEditorTabs.Export, ChartEditorTabs.Tools}
                     .Options = New ChartEditorOptions(0) {}
                     .DefaultTab = ChartEditorTabs.Print
                     .Title = "Chartvizer Druckvorschau"
@@ -136,8 +136,8 @@ Partial Module CvO
                     ' 800x600 gives a 790x590 image that drops the top and left 10 px.
                     breite = (view.TChart1.Width - 10)
                     hoehe = (view.TChart1.Height - 10)
-                    ' This replaces whatever the user had on the clipboard. GetImage and Paste
-                    ' below both read from it, so nothing may write to the clipboard in between.
+                    ' This replaces whatever the user had on the clipboard. GetImage below reads
+                    ' from it, and the cropped image is put back on it for Paste.
                     .CopyToClipboard()
                 End With
 
@@ -145,10 +145,13 @@ Partial Module CvO
 
                 Dim imgSize As System.Drawing.Rectangle = New System.Drawing.Rectangle(10, 10, breite, hoehe)
                 Dim imgClipped As System.Drawing.Image = Clipboard.GetImage()
-                Dim imgOutput = New Bitmap(imgSize.Width, imgSize.Height)
+                Using imgOutput As New Bitmap(imgSize.Width, imgSize.Height)
 
-                Using g As Graphics = Graphics.FromImage(imgOutput)
-                    g.DrawImage(imgClipped, New Rectangle(0, 0, imgSize.Width, imgSize.Height), imgSize, GraphicsUnit.Pixel)
+                    Using g As Graphics = Graphics.FromImage(imgOutput)
+                        g.DrawImage(imgClipped, New Rectangle(0, 0, imgSize.Width, imgSize.Height), imgSize, GraphicsUnit.Pixel)
+                    End Using
+
+                    Clipboard.SetImage(imgOutput)
                 End Using
 
                 imgClipped.Dispose()
@@ -158,7 +161,7 @@ Partial Module CvO
                 ' Paste inserts the current clipboard content with its top left at B3.
                 ws.Paste(rng)
 
-                With ws.Shapes.Item(imgOutput)
+                With ws.Shapes.Item(ws.Shapes.Count)
                     .Top = ws.Range(rng).Top
                     .Left = ws.Range(rng).Left
                 End With
@@ -564,11 +567,11 @@ Partial Module CvO
 
 
                     Dim xExtraLegend As New ExtraLegend
-                    view.TChart1.Tools.Add(xExtraLegend)
                     ' The list index is used directly as the series index, so the list must keep
                     ' the order of TChart1.Series.
                     xExtraLegend.Series = view.TChart1.Series(workspace.ChartListBox1.SelectedIndex)
                     xExtraLegend.Tag = view.TChart1.Series(workspace.ChartListBox1.SelectedIndex).TitleOrName
+                    view.TChart1.Tools.Add(xExtraLegend)
                     With xExtraLegend.Legend
 
                         .CustomPosition = False

@@ -158,7 +158,7 @@ Public Class ExportMailTests
         Assert.That(ws.Name, [Is].EqualTo("Chartvizer Druck"))
         If Not images Then Assert.Ignore("Mono's X11 clipboard gives back text only; CvO_Printing(""InsideExcel"") reads the picture from it")
         Assert.That(ws.Shapes.Count, [Is].EqualTo(1))
-        Assert.That(ws.Shapes(1).Image.Width, [Is].EqualTo(AddinHost.Chart.TChart1.Width))
+        Assert.That(ws.Shapes(1).Image.Width, [Is].EqualTo(AddinHost.Chart.TChart1.Width - 10), "the picture cropped by 10 px")
         Assert.That(ws.Shapes(1).Top, [Is].EqualTo(ws.Range("B3").Top))
         Assert.That(Bugs(t0), [Is].Empty, "no error reported")
     End Sub

@@ -77,7 +77,10 @@ Public Class MenuTests
             work.ChartListBox1.SelectedIndex = i
             CvO.CvO_Series_Legend_AddExtra()
         Next
+        work.ChartListBox1.SelectedIndex = -1
+        CvO.CvO_Series_Legend_AddExtra()
         Dim legends = pane.TChart1.Tools.OfType(Of Tools.ExtraLegend)().ToList()
+        Assert.That(legends.Count, [Is].EqualTo(2), "no legend without a selected series")
         props.ListBox31.SelectedIndex = 2
         CvO.CvO_ShowLegendSelectedPropertys()
         Assert.That(props.PropGrid1.SelectedObject, [Is].SameAs(legends(1)), "Details finds the listed legend")
