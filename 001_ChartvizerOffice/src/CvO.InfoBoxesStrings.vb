@@ -54,11 +54,11 @@ Partial Module CvO
 
                 Case "Axis"
                     Dim p As PropertyPane
-                    ' If the task pane is not a PropertyPane, TryCast yields Nothing. Reading
-                    ' Active then throws, the Catch below logs it, and the axis message is not
-                    ' shown.
+                    ' If the task pane is not a PropertyPane, TryCast yields Nothing. The pane is
+                    ' then left alone and only the axis message is shown.
                     p = TryCast(AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem4.TaskPaneInstance, PropertyPane)
-                    If p.Active = True Then
+                    If p Is Nothing Then
+                    ElseIf p.Active = True Then
 
                         ' Both branches leave the outlook bar on group 2, after first setting
                         ' group 1.
@@ -120,7 +120,7 @@ Partial Module CvO
                     Else
                         strText = My.Resources.CvO_Strings_en.AskForNewSelection
                     End If
-                    MessageBox.Show(strText, "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
+                    CvO_ShowInfoBoxen = (MessageBox.Show(strText, "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.Yes)
                 Case "ActivateSelectRange"
                     If System.Threading.Thread.CurrentThread.CurrentCulture.ToString.Contains("de") Then
                         strText = My.Resources.CvO_Strings.InfoBoxen_NoDataSelectMode
