@@ -167,9 +167,20 @@ Partial Friend Module CvO
         Try
             ' The offset is added to the letter's 1-based position, e.g. "A" with "2" gives 1 + 2
             ' = 3 and Chr(67) = "C". A letter not found counts as position 0.
-            Dim Value As Integer = "ABCDEFGHIJKLMNOPQRSTUVWXYZ".IndexOf(Buchstabe) + 1 + CDbl(Counter)
-            ' Only one character is ever returned.
-            Return Chr(64 + Value)
+            Dim Value As Integer = 0
+            For Each Zeichen As Char In Buchstabe
+                Value = Value * 26 + "ABCDEFGHIJKLMNOPQRSTUVWXYZ".IndexOf(Zeichen) + 1
+            Next
+            Value = Value + CDbl(Counter)
+            ' Up to Z one character is returned; past Z the column gets further letters.
+            If Value <= 26 Then Return Chr(64 + Value)
+            Dim Spalte As String = ""
+            While Value > 0
+                Value -= 1
+                Spalte = Chr(65 + (Value Mod 26)) & Spalte
+                Value \= 26
+            End While
+            Return Spalte
         Catch ex As Exception
             CvO_ErrorLog(ex)
         End Try
@@ -229,7 +240,7 @@ Partial Friend Module CvO
                     RangeSplitChar = RangeTrim.IndexOf(":")
                     DollarSignBack = RangeTrim.LastIndexOf("$")
 
-                    AchsenAlphabet = CutAlphabet.Substring(0, CutAlphabet.Length - DollarSign)
+                    AchsenAlphabet = CutAlphabet.Substring(0, DollarSign)
 
                 End If
 

@@ -203,23 +203,30 @@ Public Class SeriesTests
         End Try
     End Sub
 
-    ' Ribbon 196 selects a series' source cells, 197 reads them again after a change.
-    <Test>
-    Public Sub SeriesSourceShownAndRefreshed()
-        Dim ws = AddinHost.Sheet({"X", "A"}, {1, 10}, {2, 11}, {3, 12})
+    ' Ribbon 196 selects a series' source cells, 197 reads them again after a change; also in
+    ' columns of two letters.
+    <TestCase("A", "B")>
+    <TestCase("AA", "AB")>
+    Public Sub SeriesSourceShownAndRefreshed(x As String, y As String)
+        Dim ws = AddinHost.Sheet()
+        Dim c = ws.Range(x & "1").Column
+        For Each row In {({"X", "A", 1}), ({1, 10, 2}), ({2, 11, 3}), ({3, 12, 4})}
+            ws.SetValue(row(2), c, row(0))
+            ws.SetValue(row(2), c + 1, row(1))
+        Next
         Dim csv = Path.Combine(Path.GetTempPath(), "hseries_" & Guid.NewGuid().ToString("N") & ".csv")
         AddinHost.Xl.ActiveWorkbook.SaveAs(csv)
         Try
-            Dim d = OpenFromGraphenPane(ws, "A1:B4")
+            Dim d = OpenFromGraphenPane(ws, x & "1:" & y & "4")
             CreateLine(d, "0", "1")
             d.RadButton5.PerformClick()
             Workplace.ChartListBox1.SelectedIndex = 0
             ws.Range("D1").Select()
 
             AddinHost.Module1.AdxRibbonButton196.PerformClick()
-            Assert.That(CType(AddinHost.Xl.Selection, Excel.Range).Address, Does.Contain("$B$2:$B$4"), "196 selects the source")
+            Assert.That(CType(AddinHost.Xl.Selection, Excel.Range).Address, Does.Contain("$" & y & "$2:$" & y & "$4"), "196 selects the source")
 
-            ws.Range("B3").Value = 99
+            ws.Range(y & "3").Value = 99
             AddinHost.Module1.AdxRibbonButton197.PerformClick()
             Assert.That(Values(TChart.Series(0)), [Is].EqualTo({10, 99, 12}), "197 reads the changed cell")
         Finally
