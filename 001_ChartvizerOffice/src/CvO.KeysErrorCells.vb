@@ -160,10 +160,12 @@ Partial Module CvO
                     ' from.
                     aRng = CType(ExcelApp.ActiveSheet, Excel.Worksheet).Range(aCurrentFieldName)
                     aRng.Select()
-                    aRng.Interior.Color = Color.GreenYellow
-                    ' AddComment fails on a cell that already has a comment, and the catch then
-                    ' ends the loop for all later cells.
-                    aRng.AddComment("Fehlerhaftes Datenformat - Chartvizer Office")
+                    aRng.Interior.Color = System.Drawing.ColorTranslator.ToOle(Color.GreenYellow)
+                    ' AddComment fails on a cell that already has a comment, so such a cell keeps
+                    ' its existing comment.
+                    If aRng.Comment Is Nothing Then
+                        aRng.AddComment("Fehlerhaftes Datenformat - Chartvizer Office")
+                    End If
                 Next
             End If
 

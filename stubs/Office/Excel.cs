@@ -627,6 +627,8 @@ namespace Microsoft.Office.Interop.Excel
             return true;
         }
 
+        public Comment Comment => ws.GetComment(Row, Column) == null ? null : new Comment(ws, Row, Column);
+
         public Comment AddComment(object Text = null)
         {
             if (Count != 1 || ws.GetComment(Row, Column) != null) throw Xl.Fail("AddComment method of Range class failed");
@@ -691,7 +693,7 @@ namespace Microsoft.Office.Interop.Excel
         public object Color
         {
             get => (double)(r.ws.GetColor(r.Row, r.Column) ?? 0xFFFFFF);
-            set => r.SetColor(Xl.None(value) ? (int?)null : value is Color c ? ColorTranslator.ToOle(c) : Xl.Int(value));
+            set => r.SetColor(Xl.None(value) ? (int?)null : Xl.Int(value));
         }
     }
 
