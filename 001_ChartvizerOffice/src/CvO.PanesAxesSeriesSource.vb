@@ -97,7 +97,6 @@ Partial Module CvO
             '#Selector...
             If ToolTyp = "Selector" Then
 
-            End If
             ' The Selector is added only when the chart has at least one series.
             ' CvO_SelectorPresent keeps repeated calls from adding a second Selector.
             If aChartPane.TChart1.Series.Count > 0 Then
@@ -117,6 +116,7 @@ Partial Module CvO
                     CvO_SelectorPresent = True
                 End If
 
+            End If
             End If
 
         Catch ex As Exception
@@ -203,7 +203,7 @@ Partial Module CvO
             Dim PropertyPane As PropertyPane = AddinModule.CurrentInstance.AdxExcelTaskPanesCollectionItem4.TaskPaneInstance
 
             If ChartPane.TChart1.Axes.Count <> PropertyPane.ListBox2.Items.Count Then
-                PropertyPane.ListBox1.Items.Clear()
+                PropertyPane.ListBox2.Items.Clear()
                 For j As Integer = 0 To ChartPane.TChart1.Axes.Count - 1
                     PropertyPane.ListBox2.Items.Add(ChartPane.TChart1.Axes(j).TitleOrName)
                 Next
@@ -296,12 +296,11 @@ Partial Module CvO
                         Dim AbfrageFarbe As DialogResult = MessageBox.Show(My.Resources.CvO_Strings.AskForColor, "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                         Select Case AbfrageFarbe
                             Case DialogResult.Yes
-                                ' The dialog result is not checked, so after Cancel the dialog's
-                                ' current Color is applied.
-                                ChartPane.ColorDialog1.ShowDialog()
-                                newY.AxisPen.Color = ChartPane.ColorDialog1.Color
-                                ' The title text takes the colour of the axis line.
-                                newY.Title.Font.Color = newY.AxisPen.Color
+                                If ChartPane.ColorDialog1.ShowDialog() = DialogResult.OK Then
+                                    newY.AxisPen.Color = ChartPane.ColorDialog1.Color
+                                    ' The title text takes the colour of the axis line.
+                                    newY.Title.Font.Color = newY.AxisPen.Color
+                                End If
                             Case DialogResult.No
 
                         End Select
@@ -399,9 +398,10 @@ Partial Module CvO
                         Dim AbfrageFarbe As DialogResult = MessageBox.Show("Möchten Sie eine benutzerdefinierte Farbe festlegen?", "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                         Select Case AbfrageFarbe
                             Case DialogResult.Yes
-                                ChartPane.ColorDialog1.ShowDialog()
-                                newX.AxisPen.Color = ChartPane.ColorDialog1.Color
-                                newX.Title.Font.Color = newX.AxisPen.Color
+                                If ChartPane.ColorDialog1.ShowDialog() = DialogResult.OK Then
+                                    newX.AxisPen.Color = ChartPane.ColorDialog1.Color
+                                    newX.Title.Font.Color = newX.AxisPen.Color
+                                End If
                             Case DialogResult.No
 
                         End Select
@@ -483,9 +483,10 @@ Partial Module CvO
                         Dim AbfrageFarbe As DialogResult = MessageBox.Show("Möchten Sie eine benutzerdefinierte Farbe festlegen?", "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                         Select Case AbfrageFarbe
                             Case DialogResult.Yes
-                                ChartPane.ColorDialog1.ShowDialog()
-                                newY.AxisPen.Color = ChartPane.ColorDialog1.Color
-                                newY.Title.Font.Color = newY.AxisPen.Color
+                                If ChartPane.ColorDialog1.ShowDialog() = DialogResult.OK Then
+                                    newY.AxisPen.Color = ChartPane.ColorDialog1.Color
+                                    newY.Title.Font.Color = newY.AxisPen.Color
+                                End If
                             Case DialogResult.No
 
                         End Select
