@@ -35,21 +35,24 @@ Partial Module CvO
                 If HasDateTime = True Then
                     If Date.TryParse(tmpStr, MyDate) = False Then
                         CvO_ShowInfoBoxen("NoCorrectValues")
+                        Return False
                     End If
                 ElseIf Double.TryParse(tmpStr, myDec) = False Then
                     CvO_ShowInfoBoxen("NoCorrectValues")
+                    Return False
                 End If
             ElseIf CheckTyp = "DateValues" Then
 
 
             End If
+            Return True
         Catch ex As Exception
             ' Exceptions raised during the "SeriesValues" check are neither shown nor logged.
             If CheckTyp = "SeriesCaption" Then
                 ' The warning appears only when the exception came from this Date.Parse overload;
                 ' any other failure for "SeriesCaption" is logged instead.
                 If ex.TargetSite.ToString = "System.DateTime Parse(System.String, System.Globalization.DateTimeFormatInfo, System.Globalization.DateTimeStyles)" Then
-                    MessageBox.Show(My.Resources.CvO_Strings.AskForNewSelection, "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
+                    Return MessageBox.Show(My.Resources.CvO_Strings.AskForNewSelection, "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.No
                 Else
                     CvO_ErrorLog(ex)
                 End If
@@ -161,6 +164,7 @@ Partial Module CvO
             myAddSeries.BringToFront()
             myAddSeries.Focus()
             myAddSeries.ShowInTaskbar = True
+            Return True
 
         Catch ex As Exception
             CvO_ErrorLog(ex)
