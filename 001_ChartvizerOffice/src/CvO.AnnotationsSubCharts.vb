@@ -104,11 +104,12 @@ Partial Module CvO
                     If ChartPane1.TChart1.Tools(NumberOfTools).Description = "SubChart" Then
                         Dim Sub1 As Tools.SubChartTool = TryCast(ChartPane1.TChart1.Tools(NumberOfTools), Tools.SubChartTool)
                         Dim newChart As Steema.TeeChart.TChart
-                        ' The name comes from the tool's index plus one, e.g. a SubChart tool at
-                        ' index 2 adds "Chart3".
-                        Dim cName As String = "Chart" & NumberOfTools + 1
+                        ' The name comes from the number of charts the tool already holds, e.g. a
+                        ' SubChart tool holding 2 charts adds "Chart2".
+                        Dim ChartIndex As Integer = Sub1.Charts.Count
+                        Dim cName As String = "Chart" & ChartIndex
                         newChart = CType(Sub1.Charts.AddChart(cName), Steema.TeeChart.TChart)
-                        newChart.Left = 200
+                        newChart.Left = 200 * ChartIndex
                     End If
 
                 Next
