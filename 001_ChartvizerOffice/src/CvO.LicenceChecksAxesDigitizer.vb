@@ -356,11 +356,14 @@ NextStep:
             mFile = SSS.Substring(0, index_bereich)
             If IO.File.Exists(mFile) Then
                 Dim i As Integer
-                For i = 0 To ExcelApp.Workbooks.Count
+                For i = 1 To ExcelApp.Workbooks.Count + 1
                     If IO.File.Exists(mFile) Then
-                        If i > 0 Then
-                            If ExcelApp.Workbooks(i).Path = mFile Then
-                                ExcelApp.ActiveSheet.SetRange(mRange).Select()
+                        If i <= ExcelApp.Workbooks.Count Then
+                            If String.Equals(ExcelApp.Workbooks(i).FullName, mFile, StringComparison.OrdinalIgnoreCase) Then
+                                CType(ExcelApp.Workbooks(i), Excel._Workbook).Activate()
+                                ExcelApp.Worksheets(mSheet).select()
+                                CType(ExcelApp.ActiveSheet, Microsoft.Office.Interop.Excel.Worksheet).Range(mRange).Select()
+                                Exit For
                             End If
                         Else
                             ExcelApp.Workbooks.Open(mFile)
@@ -468,9 +471,9 @@ NextStep:
         Try
 
             Dim objWindow As Excel.Window = ExcelApp.ActiveWindow
-            Dim objWorkbook As New Excel.Workbook
+            Dim objWorkbook As Excel.Workbook = ExcelApp.Workbooks.Add()
             objWorkbook.Worksheets.Add()
-            objWorkbook.Active()
+            CType(objWorkbook, Excel._Workbook).Activate()
 
         Catch ex As Exception
 

@@ -54,9 +54,8 @@ namespace Microsoft.Office.Interop.Excel
     // Changed (cells, sheets, workbooks or activation changed), SelectionChanged and AfterSave.
     public class _Application
     {
-        internal static _Application Last;
         internal Workbook active;
-        public _Application() { Last = this; Workbooks = new Workbooks(this); }
+        public _Application() { Workbooks = new Workbooks(this); }
         public Workbooks Workbooks { get; }
         public Workbook ActiveWorkbook => active;
         public object ActiveSheet => active?.ActiveSheet;
@@ -133,16 +132,15 @@ namespace Microsoft.Office.Interop.Excel
         }
     }
 
-    public class Workbook
+    public interface _Workbook { void Activate(); }
+
+    public class Workbook : _Workbook
     {
         internal readonly _Application app;
         internal readonly Sheets sheets;
         internal Worksheet active;
         internal readonly Window Window;
         char sep = ',';
-
-        // As `New Workbook` does in Excel: a workbook with one sheet in the running application.
-        public Workbook() : this(_Application.Last ?? new Application()) { }
 
         internal Workbook(_Application a)
         {
@@ -170,9 +168,6 @@ namespace Microsoft.Office.Interop.Excel
             app.active = this;
             app.OnChanged();
         }
-
-        // Called by CvO_CreateNewWorkbook; same as Activate.
-        public void Active() => Activate();
 
         public void Save() => SaveAs();
 
