@@ -93,8 +93,9 @@ Partial Module CvO
 
                     ' The dialog lives on ChartPane and keeps its Color between calls, so it opens
                     ' on the colour picked last.
-                    FRMCHART.ColorDialog1.ShowDialog()
-                    FRMCHART.TChart1.Series(Index).Color = FRMCHART.ColorDialog1.Color
+                    If FRMCHART.ColorDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                        FRMCHART.TChart1.Series(Index).Color = FRMCHART.ColorDialog1.Color
+                    End If
 
                 End If
             End If
