@@ -103,7 +103,7 @@ Partial Public Class CvO_AddSeries
 
             Else
 
-                RadDropDownButton2Variablen.Text = My.Resources.CvO_Strings.Variablen2
+                RadDropDownButton2Variablen.Text = My.Resources.CvO_Strings_en.Variablen2
                 RadMenuButtonItem1.Text = My.Resources.CvO_Strings_en.Balken
                 RadMenuButtonItem2.Text = My.Resources.CvO_Strings_en.Linie
                 RadMenuButtonItem3.Text = My.Resources.CvO_Strings_en.Netz
