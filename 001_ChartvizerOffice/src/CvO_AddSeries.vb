@@ -98,7 +98,7 @@ Partial Public Class CvO_AddSeries
                                 If DataGridView1.RowCount > 1 Then
                                     Select Case MessageBox.Show("Möchten Sie den Graphen nach Zeilen erstellen?", "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                                         Case MsgBoxResult.Yes
-                                            RadioButton2.Checked = True
+                                            RadioButton1.Checked = True
                                             Exit Function
                                         Case MsgBoxResult.No
                                             Close()
