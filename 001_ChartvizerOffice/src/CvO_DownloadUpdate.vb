@@ -45,10 +45,10 @@ Public NotInheritable Class CvO_DownloadUpdate
     Private Sub ApplyUpdate()
         Try
             Dim request As System.Net.WebRequest = System.Net.WebRequest.Create("http://www.update-host.example/downloads/ChartvizerOffice.zip")
-            Dim Response As System.Net.WebResponse = request.GetResponse
-            Dim ResponseStream As System.IO.Stream = Response.GetResponseStream
-            Dim Reader As New System.IO.BinaryReader(ResponseStream)
             Dim sTmpZip As String = CvO.CvO_AppPath("tmp") & "\ChartvizerOffice.zip"
+            Using Response As System.Net.WebResponse = request.GetResponse
+            Using ResponseStream As System.IO.Stream = Response.GetResponseStream
+            Using Reader As New System.IO.BinaryReader(ResponseStream)
             Me.RadWaitingBar1.WaitingStyle = Telerik.WinControls.Enumerations.WaitingBarStyles.FadingRing
             Me.RadWaitingBar1.StartWaiting()
 
@@ -56,16 +56,23 @@ Public NotInheritable Class CvO_DownloadUpdate
                 System.IO.File.Delete(sTmpZip)
             End If
             Dim Writer As New System.IO.FileStream(sTmpZip, System.IO.FileMode.Create)
+            Try
+                Dim buffer(4095) As Byte
+                Dim lReadByte As Integer = Reader.Read(buffer, 0, buffer.Length)
 
-            Dim lReadByte As Long
+                Do While lReadByte > 0
+                    Writer.Write(buffer, 0, lReadByte)
+                    lReadByte = Reader.Read(buffer, 0, buffer.Length)
+                Loop
 
-            For lReadByte = 1 To Response.ContentLength
-                Writer.WriteByte(Reader.ReadByte)
-            Next
-
-            Writer.Flush()
-            Writer.Close()
+                Writer.Flush()
+            Finally
+                Writer.Close()
+            End Try
             Me.RadWaitingBar1.StopWaiting()
+            End Using
+            End Using
+            End Using
 
 
             Process.Start(sTmpZip)
