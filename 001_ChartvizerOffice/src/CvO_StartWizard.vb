@@ -4,7 +4,7 @@ Imports sev.Mail
 
 ''' <summary>
 ''' Welcome dialog. The stored start mode decides whether it shows, and the checkbox writes that
-''' mode back as False.
+''' mode back as False when ticked and True when unticked.
 ''' </summary>
 Public Class CvO_StartWizard
 
@@ -26,7 +26,7 @@ Public Class CvO_StartWizard
 
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Try
-            ' Only a checked box writes False. Unchecking it never writes True back.
+            ' Only a checked box writes False here. Unchecking it writes True back in its handler.
             If CheckBox1.Checked Then
                 CvO.CvO_StartWizardOpenModus(False)
             End If
@@ -113,6 +113,8 @@ Public Class CvO_StartWizard
         Try
             If CheckBox1.Checked = True Then
                 CvO.CvO_StartWizardOpenModus(False)
+            Else
+                CvO.CvO_StartWizardOpenModus(True)
             End If
         Catch ex As Exception
             CvO.CvO_ErrorLog(ex)

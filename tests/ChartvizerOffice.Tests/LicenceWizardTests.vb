@@ -106,6 +106,12 @@ Public Class LicenceWizardTests
         wizard = Opened(Of CvO_StartWizard)()
         Assert.That(wizard, [Is].Not.Null, "the start opens the wizard")
         wizard.CheckBox1.Checked = True
+        wizard.CheckBox1.Checked = False
+        wizard.OK_Button.PerformClick()
+        AddinHost.Module1.RaiseAddinStartupComplete()
+        wizard = Opened(Of CvO_StartWizard)()
+        Assert.That(wizard, [Is].Not.Null, "ticked and unticked again, the next start opens it")
+        wizard.CheckBox1.Checked = True
         wizard.OK_Button.PerformClick()
         Assert.That(CvO.sevLock_GetUserCounter(1), [Is].EqualTo(1))
         AddinHost.Module1.RaiseAddinStartupComplete()
