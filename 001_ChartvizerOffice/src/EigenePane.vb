@@ -40,7 +40,7 @@ Public Class EigenePane
         Try
             ' This is set on every group click, whatever the mouse button, before the right-click
             ' check.
-            CvO_ActiveProject = sender.ToString
+            CvO_ActiveProject = e.Key.ToString
 
             If e.Button = MouseButtons.Right Then
                 CvO.CvO_ShowPopUp("EigeneFilesGroups", e.Key, 0, 0)
