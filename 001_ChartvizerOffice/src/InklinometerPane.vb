@@ -26,7 +26,7 @@ Public Class InklinometerPane
 
     Private Sub TelerikTestPane_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.DoubleClick
         Try
-            MsgBox(e)
+            MsgBox(e.ToString())
 
         Catch ex As Exception
             CvO_ErrorLog(ex)
