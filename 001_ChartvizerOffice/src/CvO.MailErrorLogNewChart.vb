@@ -50,10 +50,13 @@ Imports Steema.TeeChart.Tools
                         SMTP1.Connect()
                     End If
                     If SMTP1.Connect() = True Then
-                        If SMTP1.SendMail > 0 Then
-                            MessageBox.Show(My.Resources.CvO_Strings.ReminderErrorLogSend, "ObnoTia Support", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation)
+                        Try
+                            If SMTP1.SendMail > 0 Then
+                                MessageBox.Show(My.Resources.CvO_Strings.ReminderErrorLogSend, "ObnoTia Support", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation)
+                            End If
+                        Finally
                             SMTP1.Disconnect()
-                        End If
+                        End Try
                     Else
                         ' If no SMTP connection can be made, the error text goes to a desktop mail
                         ' draft instead, so the report is not lost.
@@ -84,11 +87,14 @@ Imports Steema.TeeChart.Tools
                     End If
                     If SMTP1.Connect() = True Then
                         ' A SendMail result above zero counts as delivered; only then is the user
-                        ' told and the connection closed.
-                        If SMTP1.SendMail > 0 Then
-                            MessageBox.Show(My.Resources.CvO_Strings.ReminderLizensQuestion, "ObnoTia Support", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                        ' told. The connection is closed either way.
+                        Try
+                            If SMTP1.SendMail > 0 Then
+                                MessageBox.Show(My.Resources.CvO_Strings.ReminderLizensQuestion, "ObnoTia Support", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                            End If
+                        Finally
                             SMTP1.Disconnect()
-                        End If
+                        End Try
                     End If
                 End If
 
@@ -136,7 +142,6 @@ Imports Steema.TeeChart.Tools
                     Exit Function
                 End If
                 Cvo_Mail_Send("ErrorLog", Exx.ToString & Exx.StackTrace)
-                Cvo_Mail_Send("ErrorLog", Exx.ToString & Exx.StackTrace)
             End Try
 
 
@@ -162,7 +167,7 @@ Imports Steema.TeeChart.Tools
                     Dim SendMail As Microsoft.Office.Interop.Outlook._MailItem
 
                     SendMail = OutlookApp.GetNamespace("MAPI").GetDefaultFolder(Microsoft.Office.Interop.Outlook.
-                                        OlDefaultFolders.olFolderSentMail).Items.Add(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem)
+                                        OlDefaultFolders.olFolderDrafts).Items.Add(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem)
                     SendMail.To = "service@vendor.example"
                     SendMail.Subject = "ObnoTia Error Log - Bitte versenden - CvO"
                     SendMail.Body = "Bitte unterstützen Sie die Verbesserung von ObnoTia und versenden Sie diesen Error Log"
@@ -176,7 +181,7 @@ Imports Steema.TeeChart.Tools
                     Dim SendMail As Microsoft.Office.Interop.Outlook._MailItem
 
                     SendMail = OutlookApp.GetNamespace("MAPI").GetDefaultFolder(Microsoft.Office.Interop.Outlook.
-                                        OlDefaultFolders.olFolderSentMail).Items.Add(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem)
+                                        OlDefaultFolders.olFolderDrafts).Items.Add(Microsoft.Office.Interop.Outlook.OlItemType.olMailItem)
                     SendMail.To = ""
                     SendMail.Subject = "ObnoTia Diagramm"
                     SendMail.Body = "Im Anhang finden Sie ein mit ObnoTia erstelltes Diagramm. Weitere Informationen finden Sie unter http://www.vendor.example"
