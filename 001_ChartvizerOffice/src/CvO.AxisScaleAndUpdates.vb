@@ -307,21 +307,13 @@ Partial Module CvO
             If System.IO.File.Exists(Datei1) Then
                 System.IO.File.Delete(Datei1)
                 Dim VersionFileStrm As New System.IO.FileStream(Datei1, System.IO.FileMode.Create)
-                Dim pp As Long
-
-                For pp = 1 To VersionWebresponse.ContentLength
-                    VersionFileStrm.WriteByte(VersionBinaryReader.ReadByte())
-                Next
+                VersionStream.CopyTo(VersionFileStrm)
                 VersionFileStrm.Flush()
                 VersionFileStrm.Close()
 
             Else
                 Dim VersionFileStrm As New System.IO.FileStream(Datei1, System.IO.FileMode.Create)
-                Dim pp As Long
-
-                For pp = 1 To VersionWebresponse.ContentLength
-                    VersionFileStrm.WriteByte(VersionBinaryReader.ReadByte())
-                Next
+                VersionStream.CopyTo(VersionFileStrm)
                 VersionFileStrm.Flush()
                 VersionFileStrm.Close()
             End If
@@ -352,24 +344,17 @@ Partial Module CvO
             If System.IO.File.Exists(Datei1) Then
                 System.IO.File.Delete(Datei1)
                 Dim VersionFileStrm As New System.IO.FileStream(Datei1, System.IO.FileMode.Create)
-                Dim pp As Long
-
-                For pp = 1 To VersionWebresponse.ContentLength
-                    VersionFileStrm.WriteByte(VersionBinaryReader.ReadByte())
-                Next
+                VersionStream.CopyTo(VersionFileStrm)
                 VersionFileStrm.Flush()
                 VersionFileStrm.Close()
 
             Else
                 Dim VersionFileStrm As New System.IO.FileStream(Datei1, System.IO.FileMode.Create)
-                Dim pp As Long
-
-                For pp = 1 To VersionWebresponse.ContentLength
-                    VersionFileStrm.WriteByte(VersionBinaryReader.ReadByte())
-                Next
+                VersionStream.CopyTo(VersionFileStrm)
                 VersionFileStrm.Flush()
                 VersionFileStrm.Close()
             End If
+            VersionWebresponse.Close()
 
 
             Dim VersionStreamReader As New System.IO.StreamReader(Datei1)
