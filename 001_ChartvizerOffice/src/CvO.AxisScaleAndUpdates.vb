@@ -301,7 +301,6 @@ Partial Module CvO
             Dim VersionWebRequest As System.Net.WebRequest = System.Net.WebRequest.Create("http://www.update-server.example/downloads/version.txt")
             Dim VersionWebresponse As System.Net.WebResponse = VersionWebRequest.GetResponse()
             Dim VersionStream As System.IO.Stream = VersionWebresponse.GetResponseStream()
-            Dim VersionBinaryReader As New System.IO.BinaryReader(VersionStream)
             Dim Datei1 As String = CvO_AppPath("tmp") & "\version.txt"
 
             If System.IO.File.Exists(Datei1) Then
@@ -338,7 +337,6 @@ Partial Module CvO
             Dim VersionWebRequest As System.Net.WebRequest = System.Net.WebRequest.Create("http://www.update-server.example/downloads/version.txt")
             Dim VersionWebresponse As System.Net.WebResponse = VersionWebRequest.GetResponse()
             Dim VersionStream As System.IO.Stream = VersionWebresponse.GetResponseStream()
-            Dim VersionBinaryReader As New System.IO.BinaryReader(VersionStream)
             Dim Datei1 As String = CvO_AppPath("tmp") & "\version.txt"
 
             If System.IO.File.Exists(Datei1) Then
