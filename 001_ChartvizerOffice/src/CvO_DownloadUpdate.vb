@@ -48,7 +48,6 @@ Public NotInheritable Class CvO_DownloadUpdate
             Dim sTmpZip As String = CvO.CvO_AppPath("tmp") & "\ChartvizerOffice.zip"
             Using Response As System.Net.WebResponse = request.GetResponse
             Using ResponseStream As System.IO.Stream = Response.GetResponseStream
-            Using Reader As New System.IO.BinaryReader(ResponseStream)
             Me.RadWaitingBar1.WaitingStyle = Telerik.WinControls.Enumerations.WaitingBarStyles.FadingRing
             Me.RadWaitingBar1.StartWaiting()
 
@@ -57,20 +56,12 @@ Public NotInheritable Class CvO_DownloadUpdate
             End If
             Dim Writer As New System.IO.FileStream(sTmpZip, System.IO.FileMode.Create)
             Try
-                Dim buffer(4095) As Byte
-                Dim lReadByte As Integer = Reader.Read(buffer, 0, buffer.Length)
-
-                Do While lReadByte > 0
-                    Writer.Write(buffer, 0, lReadByte)
-                    lReadByte = Reader.Read(buffer, 0, buffer.Length)
-                Loop
-
+                ResponseStream.CopyTo(Writer)
                 Writer.Flush()
             Finally
                 Writer.Close()
             End Try
             Me.RadWaitingBar1.StopWaiting()
-            End Using
             End Using
             End Using
 
