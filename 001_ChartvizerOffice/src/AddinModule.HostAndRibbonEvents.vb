@@ -466,13 +466,11 @@ Partial Public Class AddinModule
                     NewString = Replace(readmeString, ValueToReplace, "\%username%\", 1, -1)
                     DataSourceChartPane.ImportPathString = NewString & "\" & DataSourceWorkbook.Name & "\" & "Sheet:" & DataSourceWorksheet.Name & "\Range:" & range.Address
 
-                Else
-                    DataSourceChartPane.ImportPathString = DataSourceWorkbook.Path & "\" & DataSourceWorkbook.Name & "\" & "Sheet:" & DataSourceWorksheet.Name & "\Range:" & range.Address
                 End If
+            Else
+                DataSourceChartPane.ImportPathString = DataSourceWorkbook.Path & "\" & DataSourceWorkbook.Name & "\" & "Sheet:" & DataSourceWorksheet.Name & "\Range:" & range.Address
             End If
 
-            ' ImportPathString is only updated for workbook paths containing both "Users" and
-            ' "App". For any other path the pane keeps its earlier value.
             cnt = 0
             ' Range.Address is absolute, so a single rectangular block has at most four "$"
             ' ("$A$1:$B$5"). Two blocks such as "$A$1:$B$2,$D$1:$D$3" give eight and are rejected.

@@ -41,7 +41,7 @@ Partial Public Class AddinModule
                 Dim ChartPane As ChartPane = TryCast(CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane)
 
                 'Testen ob über Ribbon angewählte Series ein Z-Values besitzt
-                If ChartPane.TChart1.Series(WorkplacePane.ChartListBox1.SelectedIndex).HasZValues = True Then
+                If WorkplacePane.ChartListBox1.SelectedIndex > -1 AndAlso ChartPane.TChart1.Series(WorkplacePane.ChartListBox1.SelectedIndex).HasZValues = True Then
 
                     ChartPane.TChart1.Aspect.View3D = True
 

@@ -556,7 +556,7 @@ Partial Public Class AddinModule
                 Dim _myChartPane = TryCast(Me.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane)
                 ' Only a series with Z values turns on the 3D view and the depth axis. For a 2D
                 ' series the chart is left unchanged, but the property pane still opens.
-                If _myChartPane.TChart1.Series(_myWorkplaceEditor.ChartListBox1.SelectedIndex).HasZValues Then
+                If _myWorkplaceEditor.ChartListBox1.SelectedIndex > -1 AndAlso _myChartPane.TChart1.Series(_myWorkplaceEditor.ChartListBox1.SelectedIndex).HasZValues Then
                     _myChartPane.TChart1.Aspect.View3D = True
                     ' The depth axes are shown one at a time. DepthTop is hidden before Depth is
                     ' shown, and button 101 does the reverse.
@@ -581,7 +581,7 @@ Partial Public Class AddinModule
                 If _myPropertyEditor.RegionState = ADXRegionState.Hidden Then _myPropertyEditor.RegionState = ADXRegionState.Normal
 
                 Dim _myChartPane = TryCast(Me.CurrentInstance.AdxExcelTaskPanesCollectionItem1.TaskPaneInstance, ChartPane)
-                If _myChartPane.TChart1.Series(_myWorkplaceEditor.ChartListBox1.SelectedIndex).HasZValues Then
+                If _myWorkplaceEditor.ChartListBox1.SelectedIndex > -1 AndAlso _myChartPane.TChart1.Series(_myWorkplaceEditor.ChartListBox1.SelectedIndex).HasZValues Then
                     _myChartPane.TChart1.Aspect.View3D = True
                     ' This mirrors button 100. Depth is hidden so that only DepthTop shows, and
                     ' this happens only for a series with Z values.

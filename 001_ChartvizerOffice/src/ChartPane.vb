@@ -400,12 +400,11 @@ Public Class ChartPane
             Dim VerOnIndex As Integer = OldVersionString.IndexOf(".")
             Dim CurrentVersionString As String = NewVersionString.Replace(".", "")
             Dim CurrentOldVersionString As String = OldVersionString.Replace(".", "")
-            ' Dots are removed before the numeric comparison, so "2.1.3" becomes 213 and "2.1.4"
-            ' becomes 214.
-            Dim CurrentNewVersion As Double = CDbl(CurrentVersionString)
-            Dim CurrentOldVersion As Double = CDbl(CurrentOldVersionString)
-            ' The alert shows only when the online value is strictly larger; an equal or smaller
-            ' value stays silent.
+            ' Compared part by part, so "1.0.10.0" is newer than "1.0.9.0".
+            Dim CurrentNewVersion As New Version(NewVersionString)
+            Dim CurrentOldVersion As New Version(OldVersionString)
+            ' The alert shows only when the online version is strictly newer; an equal or older
+            ' one stays silent.
             If CurrentOldVersion > CurrentNewVersion Then
 
                 RadDesktopAlert1.Show()
@@ -1001,7 +1000,8 @@ Public Class ChartPane
                 CvO_LoadPreparedFiles("Files")
             ElseIf Typ = "CvO_Template" Then
                 With SaveFileDialog1
-
+                    ' Cleared as for a chart file, so cancelling saves nothing.
+                    .FileName = ""
                     .Title = "Chartvizer Vorlage speichern"
                     .Filter = "Chartvizer Vorlage  (*.cvt)|*.cvt"
                     .InitialDirectory = CvO_AppPath("template")
@@ -1021,6 +1021,7 @@ Public Class ChartPane
 
                     With SaveFileDialog1
                         .Title = "Datenquelle speichern"
+                        .FileName = ""
                         .AddExtension = True
                         .Filter = "Excel Datei (*.xls *.xlsx)|*.xls *xlsx"
                         .InitialDirectory = CvO_AppPath("SourceFile")

@@ -249,8 +249,8 @@ Partial Module CvO
             Dim Position1 As Integer = Version.IndexOf(".")
             Dim Position2 As Integer = OnlineVersion.IndexOf(".")
             Dim VersionFine As String = Version.Replace(".", "")
-            Dim verfine As Double = VersionFine
-            Dim onlverfine As Double = OnlineVersion.Replace(".", "")
+            Dim verfine As New System.Version(Version)
+            Dim onlverfine As New System.Version(OnlineVersion)
             If onlverfine > verfine Then
                 CvO_ApplyUpdate()
                 Return True
@@ -268,8 +268,8 @@ Partial Module CvO
             Dim Position1 As Integer = Version.IndexOf(".")
             Dim Position2 As Integer = OnlineVersion.IndexOf(".")
             Dim VersionFine As String = Version.Replace(".", "")
-            Dim verfine As Double = VersionFine
-            Dim onlverfine As Double = OnlineVersion.Replace(".", "")
+            Dim verfine As New System.Version(Version)
+            Dim onlverfine As New System.Version(OnlineVersion)
             If onlverfine > verfine Then
                 CvO_ApplyUpdate()
                 Return False

@@ -210,8 +210,7 @@ Partial Module CvO
                     ' is re-read after each new line is created.
                     SeriesCount = CP.TChart1.Series.Count - 1
 
-                    ' Runs once per checked entry. The text compared is read from Items(i) of
-                    ' the checked list.
+                    ' Runs once per checked entry. The text compared is the i-th checked entry.
                     For i = 0 To MeineForm.CheckedListBox1.CheckedItems.Count - 1
 
                         ' VB evaluates the For upper bound once, so result lines added inside
@@ -223,7 +222,7 @@ Partial Module CvO
                             ' Matching is by title and the loop does not stop at the first
                             ' hit. Two chart series with the same title each get their own
                             ' result line.
-                            If CP.TChart1.Series.Item(BoxCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                            If CP.TChart1.Series.Item(BoxCount).Title.ToString = MeineForm.CheckedListBox1.CheckedItems.Item(i).ToString Then
                                 ComboBoxZähler1 = BoxCount
 
 
@@ -327,7 +326,7 @@ Partial Module CvO
                     For i = 0 To MeineForm.CheckedListBox1.CheckedItems.Count - 1
 
                         For BoxCount = 0 To CP.TChart1.Series.Count - 1
-                            If CP.TChart1.Series.Item(BoxCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                            If CP.TChart1.Series.Item(BoxCount).Title.ToString = MeineForm.CheckedListBox1.CheckedItems.Item(i).ToString Then
                                 ComboBoxZähler1 = BoxCount
                                 Dim FuntionLine As New Styles.Line(CP.TChart1.Chart)
                                 Dim Function31 As New Functions.Cumulative
@@ -408,7 +407,7 @@ Partial Module CvO
                     For i = 0 To MeineForm.CheckedListBox1.CheckedItems.Count - 1
 
                         For BoxCount = 0 To CP.TChart1.Series.Count - 1
-                            If CP.TChart1.Series.Item(BoxCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                            If CP.TChart1.Series.Item(BoxCount).Title.ToString = MeineForm.CheckedListBox1.CheckedItems.Item(i).ToString Then
                                 ComboBoxZähler1 = BoxCount
 
                                 ' The line is held only by the chart it was created on; no
@@ -488,7 +487,7 @@ Partial Module CvO
                         ' SeriesCount is the loop variable here, so the value set before the
                         ' loop is overwritten. The bound is fixed when the loop starts.
                         For SeriesCount = 0 To CP.TChart1.Series.Count - 1
-                            If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                            If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.CheckedItems.Item(i).ToString Then
                                 ComboBoxZähler1 = SeriesCount
 
                                 With New Styles.Line(CP.TChart1.Chart)
@@ -547,7 +546,7 @@ Partial Module CvO
                         ' Same title matching as above: every series whose title equals list
                         ' entry i gets its own standard deviation line.
                         For BoxCount = 0 To CP.TChart1.Series.Count - 1
-                            If CP.TChart1.Series.Item(BoxCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                            If CP.TChart1.Series.Item(BoxCount).Title.ToString = MeineForm.CheckedListBox1.CheckedItems.Item(i).ToString Then
                                 ComboBoxZähler1 = BoxCount
 
 
@@ -598,7 +597,7 @@ Partial Module CvO
                     For i = 0 To MeineForm.CheckedListBox1.CheckedItems.Count - 1
 
                         For BoxCount = 0 To CP.TChart1.Series.Count - 1
-                            If CP.TChart1.Series.Item(BoxCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                            If CP.TChart1.Series.Item(BoxCount).Title.ToString = MeineForm.CheckedListBox1.CheckedItems.Item(i).ToString Then
                                 ComboBoxZähler1 = BoxCount
 
                                 With New Styles.Line(CP.TChart1.Chart)
@@ -671,7 +670,7 @@ Partial Module CvO
                         For SeriesCount = 0 To CP.TChart1.Series.Count - 1
 
                             ' A matching series goes into the first free slot.
-                            If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                            If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.CheckedItems.Item(i).ToString Then
                                 If Funktion1 = -1 Then
                                     Funktion1 = SeriesCount
                                 ElseIf Funktion2 = -1 Then
@@ -776,7 +775,7 @@ Partial Module CvO
                     For i = 0 To MeineForm.CheckedListBox1.CheckedItems.Count - 1
 
                         For SeriesCount = 0 To CP.TChart1.Series.Count - 1
-                            If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                            If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.CheckedItems.Item(i).ToString Then
                                 ComboBoxZähler1 = SeriesCount
 
                                 With New Styles.Line(CP.TChart1.Chart)
@@ -860,7 +859,7 @@ Partial Module CvO
                     For i = 0 To MeineForm.CheckedListBox1.CheckedItems.Count - 1
 
                         For SeriesCount = 0 To CP.TChart1.Series.Count - 1
-                            If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                            If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.CheckedItems.Item(i).ToString Then
                                 ComboBoxZähler1 = SeriesCount
 
                                 With New Styles.Line(CP.TChart1.Chart)
@@ -924,7 +923,7 @@ Partial Module CvO
                     For i = 0 To MeineForm.CheckedListBox1.CheckedItems.Count - 1
 
                         For SeriesCount = 0 To CP.TChart1.Series.Count - 1
-                            If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                            If CP.TChart1.Series.Item(SeriesCount).Title.ToString = MeineForm.CheckedListBox1.CheckedItems.Item(i).ToString Then
                                 ComboBoxZähler1 = SeriesCount
 
                                 With New Styles.Line(CP.TChart1.Chart)
@@ -987,7 +986,7 @@ Partial Module CvO
                     For i = 0 To MeineForm.CheckedListBox1.CheckedItems.Count - 1
 
                         For BoxCount = 0 To CP.TChart1.Series.Count - 1
-                            If CP.TChart1.Series.Item(BoxCount).Title.ToString = MeineForm.CheckedListBox1.Items.Item(i).ToString Then
+                            If CP.TChart1.Series.Item(BoxCount).Title.ToString = MeineForm.CheckedListBox1.CheckedItems.Item(i).ToString Then
                                 ComboBoxZähler1 = BoxCount
 
                                 With New Styles.Line(CP.TChart1.Chart)

@@ -212,8 +212,8 @@ EndRoutine:
    End Function
 
    ''' <summary>
-   ''' Snapshots are compared by byte length only, and any file in the folder without "CvO_tmp" in
-   ''' its name sets the result to False.
+   ''' Snapshots are compared by byte length only; True as soon as one earlier snapshot has the
+   ''' length of this one.
    ''' </summary>
    Public Function CvO_SaveUndoFileCheck(ByVal FileName As String) As Boolean
       Try
@@ -229,6 +229,7 @@ EndRoutine:
                   CvO_SaveUndoFileCheck = False
                Else
                   CvO_SaveUndoFileCheck = True
+                  Exit For
                End If
             Else
                CvO_SaveUndoFileCheck = False
@@ -287,52 +288,52 @@ EndRoutine:
 
             Case "BildExportDummy"
                cP.SaveFileDialog1.Filter = "Bitmap (*.bmp)|*.bmp"
-               cP.SaveFileDialog1.ShowDialog()
+               If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
                cP.TChart1.Export.Image.Bitmap.Save(cP.SaveFileDialog1.FileName)
 
             Case "MetafileExportDummy"
                cP.SaveFileDialog1.Filter = "enhanced Metafile (*.emf)|*.emf"
-               cP.SaveFileDialog1.ShowDialog()
+               If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
                cP.TChart1.Export.Image.Metafile.Save(cP.SaveFileDialog1.FileName)
 
             Case "JPEGExportDummy"
                cP.SaveFileDialog1.Filter = "JPEG (*.jpg)|*.jpg"
-               cP.SaveFileDialog1.ShowDialog()
+               If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
                cP.TChart1.Export.Image.JPEG.Save(cP.SaveFileDialog1.FileName)
 
             Case "PNGExportDummy"
                cP.SaveFileDialog1.Filter = "PNG (*.png)|*.png"
-               cP.SaveFileDialog1.ShowDialog()
+               If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
                cP.TChart1.Export.Image.PNG.Save(cP.SaveFileDialog1.FileName)
 
             Case "GIFFExportDummy"
                cP.SaveFileDialog1.Filter = "GIFF (*.gif)|*.gif"
-               cP.SaveFileDialog1.ShowDialog()
+               If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
                cP.TChart1.Export.Image.GIF.Save(cP.SaveFileDialog1.FileName)
 
             Case "TIFFExportDummy"
                cP.SaveFileDialog1.Filter = "TIFF (*.tif)|*.tif"
-               cP.SaveFileDialog1.ShowDialog()
+               If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
                cP.TChart1.Export.Image.TIFF.Save(cP.SaveFileDialog1.FileName)
 
             Case "SVGExportDummy"
                cP.SaveFileDialog1.Filter = "SVG (*.svg)|*.svg"
-               cP.SaveFileDialog1.ShowDialog()
+               If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
                cP.TChart1.Export.Image.SVG.Save(cP.SaveFileDialog1.FileName)
 
             Case "VMLExportDummy"
                cP.SaveFileDialog1.Filter = "VML (*.vml)|*.vml"
-               cP.SaveFileDialog1.ShowDialog()
+               If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
                cP.TChart1.Export.Image.VML.Save(cP.SaveFileDialog1.FileName)
 
             Case "XAMLExportDummy"
                cP.SaveFileDialog1.Filter = "XAML (*.xaml)|*.xaml"
-               cP.SaveFileDialog1.ShowDialog()
+               If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
                cP.TChart1.Export.Image.XAML.Save(cP.SaveFileDialog1.FileName)
 
             Case "FlexExportDummy"
                cP.SaveFileDialog1.Filter = "FLEX (*.flx)|*.flx"
-               cP.SaveFileDialog1.ShowDialog()
+               If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
                cP.TChart1.Export.Image.Flex.Save(cP.SaveFileDialog1.FileName)
 
             Case "ThemeExportDummy"
@@ -344,19 +345,19 @@ EndRoutine:
          GoTo EndRoutine
 ExportPDF:
          cP.SaveFileDialog1.Filter = "PDF (*.pdf)|*.pdf"
-         cP.SaveFileDialog1.ShowDialog()
+         If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
          cP.TChart1.Export.Image.PDF.Save(cP.SaveFileDialog1.FileName)
 
          GoTo EndRoutine
 ExportEPS:
          cP.SaveFileDialog1.Filter = "Postscript (*.eps)|*.eps"
-         cP.SaveFileDialog1.ShowDialog()
+         If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
          cP.TChart1.Export.Image.EPS.Save(cP.SaveFileDialog1.FileName)
 
          GoTo EndRoutine
 ExportText:
          cP.SaveFileDialog1.Filter = "Text (*.txt)|*.txt"
-         cP.SaveFileDialog1.ShowDialog()
+         If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
          With exporter.Text
             .IncludeHeader = True
             .IncludeIndex = True
@@ -371,7 +372,7 @@ ExportText:
          GoTo EndRoutine
 ExportXML:
          cP.SaveFileDialog1.Filter = "XML (*.xml)|*.xml"
-         cP.SaveFileDialog1.ShowDialog()
+         If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
          With exporter.XML
             .IncludeHeader = True
             .IncludeIndex = True
@@ -384,7 +385,7 @@ ExportXML:
          GoTo EndRoutine
 ExportHTML:
          cP.SaveFileDialog1.Filter = "HTML (*.html)|*.html"
-         cP.SaveFileDialog1.ShowDialog()
+         If cP.SaveFileDialog1.ShowDialog() <> DialogResult.OK Then GoTo EndRoutine
          With exporter.HTML
             .IncludeHeader = True
             .IncludeIndex = True

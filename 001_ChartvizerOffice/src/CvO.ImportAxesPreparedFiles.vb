@@ -257,11 +257,12 @@ Partial Module CvO
 
                             InputTitel = InputBox("Geben das Increment an:", "Typ: " & Title)
 
-                            ' Increment is set only when the first answer is numeric. Axis is used
-                            ' only in the caption of the second prompt.
+                            ' A non-numeric answer is asked for once more; Increment is set from the
+                            ' numeric answer. Axis is used only in the caption of the second prompt.
                             If IsNumeric(InputTitel) = False Then
                                 InputTitel = InputBox("Geben das Inkrement als ZAHL an:", "Chartvizer: " & Axis)
-                            Else
+                            End If
+                            If IsNumeric(InputTitel) Then
                                 ' IsNumeric was true, so this conversion succeeds.
                                 .Increment = InputTitel
                             End If
@@ -405,6 +406,7 @@ Partial Module CvO
                         End If
 
                     Next
+                    x = x + 1
                 Next
             End If
         Catch ex As Exception

@@ -358,7 +358,7 @@ Partial Module CvO
         End Sub
 
         Friend Sub qs(ByVal sender As System.Object, ByVal e As System.EventArgs)
-            Call CvO_ApplySeriesFunction("SeriesPointMedian")
+            Call CvO_ApplySeriesFunction("SeriesPointExpAverage")
         End Sub
 
     End Class

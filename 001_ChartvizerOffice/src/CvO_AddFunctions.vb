@@ -28,16 +28,6 @@ Public Class CvO_AddFunctions
             CvO_SeriesKomplexFuntion_RunValue1 = ComboBox3.Text
             CvO_SeriesKomplexFuntion_RunValue2 = ComboBox2.Text
             CvO_SeriesKomplexFuntion_RunValue3 = ComboBox5.Text
-            ' Checked series first: the Run cases read Items(0) to Items(CheckedItems.Count - 1).
-            Dim Alle = CheckedListBox1.Items.Cast(Of Object).ToList
-            Dim Gewaehlt = CheckedListBox1.CheckedIndices.Cast(Of Integer).ToList
-            CheckedListBox1.Items.Clear()
-            For Each i In Gewaehlt
-                CheckedListBox1.Items.Add(Alle(i), True)
-            Next
-            For i = 0 To Alle.Count - 1
-                If Not Gewaehlt.Contains(i) Then CheckedListBox1.Items.Add(Alle(i))
-            Next
             ' The Run cases take this dialog from Form.ActiveForm.
             Activate()
             CvO_ApplyComplexSeriesFunction(CvO_SeriesKomplexFuntion_Typ & "Run")

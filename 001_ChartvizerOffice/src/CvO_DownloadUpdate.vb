@@ -44,7 +44,7 @@ Public NotInheritable Class CvO_DownloadUpdate
 
     Private Sub ApplyUpdate()
         Try
-            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create("http://www.update-host.example/downloads/ChartvizerOffice.zip")
+            Dim request As System.Net.WebRequest = System.Net.WebRequest.Create("https://www.update-host.example/downloads/ChartvizerOffice.zip")
             Dim sTmpZip As String = CvO.CvO_AppPath("tmp") & "\ChartvizerOffice.zip"
             Using Response As System.Net.WebResponse = request.GetResponse
             Using ResponseStream As System.IO.Stream = Response.GetResponseStream

@@ -5,7 +5,7 @@
 # to serve go into DIR/downloads; mail lands in DIR/mail, bug reports in DIR/bugs, log DIR/servers.log.
 # DIR/downloads gets version.txt (the online version: $CVO_ONLINE_VERSION, default 1.0.0.0 = the add-in's
 # assembly version, so no update is offered) and a small ChartvizerOffice.zip for the update download.
-# A self-signed certificate (DIR/tls.pfx) serves https and SMTP STARTTLS; it is put into Mono's
+# A self-signed certificate (DIR/tls.pfx) serves https (bug reports, update download) and SMTP STARTTLS; it is put into Mono's
 # trusted roots of this user (${XDG_CONFIG_HOME:-~/.config}/.mono/new-certs/Trust, where Mono looks with the
 # same environment) so the add-in accepts it.
 set -e
@@ -22,9 +22,9 @@ for h in www.update-server.example www.update-host.example www.license-server.ex
   awk -v h="$h" '$1=="127.0.0.1"{for(i=2;i<=NF;i++)if($i==h)f=1}END{exit !f}' /etc/hosts || echo "127.0.0.1 $h" >> /etc/hosts
 done
 if command -v openssl >/dev/null; then
-  if [ ! -f "$D/tls.pfx" ]; then
+  if [ ! -f "$D/tls.pfx" ] || ! openssl x509 -in "$D/tls.crt" -noout -text | grep -q DNS:www.update-host.example; then
     openssl req -x509 -newkey rsa:2048 -nodes -days 3650 -subj "/CN=bugs.vendor.example/O=stand-in $(date +%s%N)" \
-      -addext "subjectAltName=DNS:bugs.vendor.example,DNS:smtp.vendor.example" \
+      -addext "subjectAltName=DNS:bugs.vendor.example,DNS:smtp.vendor.example,DNS:www.update-host.example" \
       -keyout "$D/tls.key" -out "$D/tls.crt" 2>/dev/null
     openssl pkcs12 -export -keypbe PBE-SHA1-3DES -certpbe PBE-SHA1-3DES -macalg sha1 -passout pass: -inkey "$D/tls.key" -in "$D/tls.crt" -out "$D/tls.pfx"
   fi

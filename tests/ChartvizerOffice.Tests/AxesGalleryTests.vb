@@ -127,14 +127,16 @@ Public Class AxesGalleryTests
         Assert.That(picker.Visible, [Is].False, "the picker closes once the axis is bound")
 
         Dim left = TChart.Axes.Left.TitleOrName, bottom = TChart.Axes.Bottom.TitleOrName
-        AddinHost.Answering({"100", "5", "8", "2", "10", "20", "30"},
+        AddinHost.Answering({"100", "5", "8", "2", "10", "20", "30", "x", "4"},
                   Sub()
                       CvO.CvO_ChangeAxisScale("Maximum", left, left)
                       CvO.CvO_ChangeAxisScale("Minimum", left, left)
                       CvO.CvO_ChangeAxisScale("Custom", bottom, bottom)
                       CvO.CvO_LogAxis(left, left)
                       CvO.Cvo_BreakAxis(left, left)
+                      CvO.CvO_IncrementAxis(bottom, bottom)
                   End Sub)
+        Assert.That(TChart.Axes.Bottom.Increment, [Is].EqualTo(4.0), "the number given when asked again")
         CvO.CvO_InvertAxis(bottom, bottom)
         CvO.CvO_ScrollAxis(bottom, bottom)
 
@@ -164,6 +166,7 @@ Public Class AxesGalleryTests
         TChart.Axes.Custom.Clear()
         TChart.Axes.Left.Logarithmic = False
         TChart.Axes.Bottom.Inverted = False
+        TChart.Axes.Bottom.Increment = 0
     End Sub
 
     <Test>
@@ -178,6 +181,13 @@ Public Class AxesGalleryTests
         Next
         m.AdxRibbonButton187.PerformClick()
         System.ComponentModel.TypeDescriptor.GetProperties(grid.SelectedObject)("Text").SetValue(grid.SelectedObject, "Messung")
+
+        Workplace.ChartListBox1.SelectedIndex = -1
+        For Each depth In {m.AdxRibbonButton100, m.AdxRibbonButton101, m.AdxRibbonButton102}
+            Props.OutBar1.Group = 2
+            depth.PerformClick()
+            Assert.That(Props.OutBar1.SelectedGroup, [Is].SameAs(Props.OutBar1.GroupItems(0)), "with no series selected the depth buttons still open the details group")
+        Next
 
         Workplace.ChartListBox1.SelectedIndex = 2
         Assert.That(m.AdxRibbonEditBox4.Text, [Is].EqualTo("Reihe2"), "selecting a series names it in edit box 4")

@@ -48,13 +48,11 @@ Public Class ExportMailTests
         Directory.Delete(Dir, True)
     End Sub
 
-    ' Clicks a ribbon button whose SaveFileDialog is answered OK with the given file name.
+    ' Clicks a ribbon button whose SaveFileDialog, opened in the test's folder, is given the file name and saved.
     Private Function ExportTo(button As AddinExpress.MSO.ADXRibbonButton, name As String) As String
         Dim target = Path.Combine(Dir, name)
         AddinHost.Chart.SaveFileDialog1.FileName = target
-        AddinHost.Answer = DialogResult.OK
-        button.PerformClick()
-        AddinHost.Answer = DialogResult.No
+        AddinHost.Answering({target}, AddressOf button.PerformClick)
         Return target
     End Function
 
@@ -114,6 +112,8 @@ Public Class ExportMailTests
         Dim eps = ExportTo(M.AdxRibbonButton172, "one.eps")
         Assert.That(AddinHost.Closed.Count, [Is].EqualTo(2))
         Assert.That(File.ReadAllText(eps), Does.StartWith("%!PS"))
+        AddinHost.Answering({}, AddressOf M.AdxRibbonButton171.PerformClick)
+        Assert.That(File.ReadAllText(eps), Does.StartWith("%!PS"), "a cancelled export writes nothing")
         Assert.That(IO.Directory.GetFiles(Dir).Length, [Is].EqualTo(2))
     End Sub
 
@@ -272,6 +272,7 @@ Public Class ExportMailTests
             M.AdxRibbonButton204.PerformClick()
             Assert.That(File.ReadAllText(Path.Combine(tmp, "version.txt")).Trim(), [Is].EqualTo("99.0.0.0"))
             Assert.That(File.ReadAllBytes(Path.Combine(tmp, "ChartvizerOffice.zip")), [Is].EqualTo(payload))
+            Assert.That(File.ReadAllText(Path.Combine(Srv, "servers.log")), Does.Contain("https GET www.update-host.example/downloads/ChartvizerOffice.zip"), "the update comes over https")
             Assert.That(AddinHost.Closed, Has.Count.EqualTo(1), "the download form")
             ' Opening the zip afterwards (Process.Start) is all that may fail: Mono cannot open files or links.
             Assert.That(Bugs(t0).Select(Function(f) File.ReadAllText(f)), Has.All.Contain("StartWithShellExecuteEx"))
@@ -292,10 +293,12 @@ Public Class ExportMailTests
                 Assert.That(alert, [Is].Not.Null, "update alert shown")
                 alert.Close()
             End Using
-            File.WriteAllText(served, CvO.CvO_CheckCurrentVersion())
-            Using pane As New ChartPane()
-                Assert.That(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text = "Chartvizer Office Update"), [Is].False, "same version: no alert")
-            End Using
+            For Each older In {CvO.CvO_CheckCurrentVersion(), "0.9.10.0"}
+                File.WriteAllText(served, older)
+                Using pane As New ChartPane()
+                    Assert.That(Application.OpenForms.Cast(Of Form).Any(Function(f) f.Text = "Chartvizer Office Update"), [Is].False, older & ": no alert")
+                End Using
+            Next
         Finally
             If before Is Nothing Then File.Delete(served) Else File.WriteAllText(served, before)
         End Try

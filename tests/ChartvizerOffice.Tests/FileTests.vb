@@ -41,6 +41,8 @@ Public Class FileTests
             pane.TChart1.Series(1).Color = System.Drawing.Color.Red
             AddinHost.Answering({file}, AddressOf m.AdxRibbonButton107.PerformClick)
             Assert.That(IO.File.Exists(file), "template written")
+            pane.TChart1.Header.Text = "Abgebrochen"
+            AddinHost.Answering({}, AddressOf m.AdxRibbonButton107.PerformClick)
             CvO.CvO_NewChart()
             pane.TChart1.Header.Text = ""
             AddinHost.Answering({file}, AddressOf m.AdxRibbonButton105.PerformClick)
@@ -175,7 +177,9 @@ Public Class FileTests
             Dim before = Values(pane)
             GetType(ChartPane).GetMethod("Timer1_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pane, {Nothing, EventArgs.Empty})
             Dim undo = m.AdxRibbonDropDown1.Items
-            Assert.That(undo.Count, [Is].EqualTo(1), "one snapshot offered")
+            Threading.Thread.Sleep(1100)
+            GetType(ChartPane).GetMethod("Timer1_Tick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pane, {Nothing, EventArgs.Empty})
+            Assert.That(undo.Count, [Is].EqualTo(1), "one snapshot offered, the unchanged chart's second one dropped")
             Assert.That(IO.File.Exists(undo(0).Id))
             Dim third As New Styles.Bar(pane.TChart1.Chart) With {.Title = "Neu"}
             third.Add(1.0, 7.0)

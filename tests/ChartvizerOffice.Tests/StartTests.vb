@@ -14,7 +14,7 @@ Public Class StartTests
     End Sub
 
     ' SheetSelectionChange remembers one block; a workbook under ...\Users\<name>\App... is stored with a
-    ' %username% placeholder; a selection of two blocks is refused with a box and the last source kept.
+    ' %username% placeholder, one elsewhere with its path; a selection of two blocks is refused with a box and the last source kept.
     <Test>
     Public Sub SelectionReachesAddin()
         Dim dir = Path.Combine(Path.GetTempPath(), "hstart-" & Guid.NewGuid().ToString("N"), "Users", "tester", "AppData")
@@ -38,6 +38,9 @@ Public Class StartTests
             wb.Close(False)
             before.Activate()
         End Try
+        Dim sheet = CType(before.ActiveSheet, Microsoft.Office.Interop.Excel.Worksheet)
+        sheet.Range("B2:C3").Select()
+        Assert.That(AddinHost.Chart.ImportPathString, [Is].EqualTo(before.Path & "\" & before.Name & "\Sheet:" & sheet.Name & "\Range:$B$2:$C$3"), "any other folder is stored as it is")
     End Sub
 
     ' A second start reads the licence file of the first: the same day leaves it as it is; days since
