@@ -662,9 +662,9 @@ Public Class ChartPane
                         dr.Item(i & "yval") = ChartPane.TChart1.Series(i).YValues(j)
                         dt.Rows.Add(dr)
                     ElseIf dt.Columns.Count > 2 Then
-                        ' A later series with exactly as many points as there are rows writes into
-                        ' the existing rows at the same index.
-                        If ChartPane.TChart1.Series(i).Count = dt.Rows.Count Then
+                        ' A later series with no more points than there are rows writes into the
+                        ' existing rows at the same index.
+                        If ChartPane.TChart1.Series(i).Count <= dt.Rows.Count Then
                             dt.Rows.Item(j).Item(i & "xval") = ChartPane.TChart1.Series(i).XValues(j)
                             dt.Rows.Item(j).Item(i & "yval") = ChartPane.TChart1.Series(i).YValues(j)
                             dt.AcceptChanges()

@@ -193,16 +193,18 @@ Partial Module CvO
                                 inp = My.Resources.CvO_Strings_en.DigiScaleTxt
                             End If
                             newscale = InputBox(inp, "Chartvizer: " & Axis, "")
-                            Double.TryParse(newscale, result)
-                            ch.TChart1.Axes(a).Maximum = result
+                            If Double.TryParse(newscale, result) Then
+                                ch.TChart1.Axes(a).Maximum = result
+                            End If
                             If Thread.CurrentThread.CurrentCulture.ToString.Contains("de") Then
                                 inp = My.Resources.CvO_Strings.DigiScaleTxt3
                             Else
                                 inp = My.Resources.CvO_Strings_en.DigiScaleTxt3
                             End If
                             newscale = InputBox(inp, "Chartvizer: " & Axis, "")
-                            Double.TryParse(newscale, result)
-                            ch.TChart1.Axes(a).Minimum = result
+                            If Double.TryParse(newscale, result) Then
+                                ch.TChart1.Axes(a).Minimum = result
+                            End If
                         Case Else
                             If ch.TChart1.Axes(a).Automatic = False Then
                                 ch.TChart1.Axes(a).Automatic = True

@@ -797,6 +797,13 @@ Partial Module CvO
                                     ElseIf MeineForm.CvO_SeriesKomplexFuntion_RunValue1 = "MinMaxFirstLastNull" Then
                                         Function31.Method = Functions.DownSamplingMethod.MinMaxFirstLastNull
                                     End If
+                                    ' The displayed point count and the tolerance apply when they are numbers.
+                                    If IsNumeric(MeineForm.CvO_SeriesKomplexFuntion_RunValue2) Then
+                                        Function31.DisplayedPointCount = MeineForm.CvO_SeriesKomplexFuntion_RunValue2
+                                    End If
+                                    If IsNumeric(MeineForm.CvO_SeriesKomplexFuntion_RunValue3) Then
+                                        Function31.Tolerance = MeineForm.CvO_SeriesKomplexFuntion_RunValue3
+                                    End If
 
 
 
@@ -998,7 +1005,7 @@ Partial Module CvO
                                     Dim ChartDaten4() As Double
                                     Dim ChartDaten5(CP.TChart1.Series.Item(ComboBoxZähler1).Count) As Double
 
-                                    If MeineForm.CvO_SeriesKomplexFuntion_RunValue1 = "y(x)=a+b*Ln[x]" Then
+                                    If MeineForm.CvO_SeriesKomplexFuntion_RunValue1 = "y(x)=a*Exp[b*x]" Then
 
                                         For innen = 0 To CP.TChart1.Series.Item(ComboBoxZähler1).Count - 1
                                             ChartDaten2(innen) = CP.TChart1.Series.Item(ComboBoxZähler1).notMandatory(innen)

@@ -50,9 +50,15 @@ Partial Module CvO
                         Dim CvO_ExcelWorkbook As Microsoft.Office.Interop.Excel.Workbooks
                         CvO_ExcelWorkbook = ExcelApp.Workbooks
                         XlSheet = ExcelApp.ActiveWorkbook.Sheets.Add
-                        ' Excel sheet names must be unique in a workbook, so a second run on the
-                        ' same workbook fails here and the Catch logs it.
-                        XlSheet.Name = "Chartvizer_Office_Data"
+                        ' Excel sheet names must be unique in a workbook, so a later run on the
+                        ' same workbook numbers its sheet: "Chartvizer_Office_Data_2" and on.
+                        Dim XlName As String = "Chartvizer_Office_Data"
+                        Dim XlCount As Integer = 1
+                        While ExcelApp.ActiveWorkbook.Sheets.Cast(Of Object).Any(Function(o) String.Equals(o.Name, XlName, StringComparison.OrdinalIgnoreCase))
+                            XlCount = XlCount + 1
+                            XlName = "Chartvizer_Office_Data_" & XlCount
+                        End While
+                        XlSheet.Name = XlName
                         ' Item(row, column) is relative to A1 and may reach past column B, so each
                         ' further value list goes one column to the right. For example, two series
                         ' with two value lists each fill columns A to D.

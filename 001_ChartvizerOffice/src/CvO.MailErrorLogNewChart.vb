@@ -236,9 +236,8 @@ Imports Steema.TeeChart.Tools
                 Dim NewChart As Steema.TeeChart.TChart
                 NewChart = taskpane.TChart1
 
-                ' The prompt appears only with two or more series. With one series, 1 - 1 = 0 is
-                ' not above 0, so the chart is cleared without asking.
-                If NewChart.Series.Count - 1 > 0 Then
+                ' The prompt appears as soon as the chart holds a series.
+                If NewChart.Series.Count > 0 Then
                     Dim result As DialogResult = MessageBox.Show(My.Resources.CvO_Strings.CvO_SaveBeforeOpen, "ObnoTia", MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
                     Select Case result
                         Case Windows.Forms.DialogResult.Yes

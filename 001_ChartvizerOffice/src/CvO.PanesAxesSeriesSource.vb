@@ -328,51 +328,54 @@ Partial Module CvO
                                 Dim AbfragePos As DialogResult = MessageBox.Show(My.Resources.CvO_Strings.AskForCustomLocation, "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                                 Select Case AbfragePos
                                     Case DialogResult.Yes
-                                        ' InputBox returns a string that is converted to Integer
-                                        ' on assignment. An empty answer, Cancel or non-numeric
-                                        ' text throws, the outer Catch logs it, and the new axis
-                                        ' stays in the chart with only the settings made up to
-                                        ' that point.
-                                        Dim AbfPos As Integer = InputBox(My.Resources.CvO_Strings.AskForAxesPosInProz, My.Resources.CvO_Strings.NewAxes, "")
+                                        ' An empty answer, Cancel or non-numeric text leaves the
+                                        ' position as it is, here and in the prompts below.
+                                        Dim AbfPos As String = InputBox(My.Resources.CvO_Strings.AskForAxesPosInProz, My.Resources.CvO_Strings.NewAxes, "")
                                         ' Only a value above 100 triggers one more prompt, and
                                         ' that second answer is used as entered. Values below zero
                                         ' are not prompted again.
-                                        If AbfPos > 100 Then
+                                        If Val(AbfPos) > 100 Then
                                             AbfPos = InputBox(My.Resources.CvO_Strings.AskForAxesPosInProzDef, My.Resources.CvO_Strings.NewAxes, "")
                                         End If
                                         ' PositionUnits is set to Percent so RelativePosition is
                                         ' read as a percentage; for example, 50 places the axis
                                         ' halfway across the chart.
-                                        newY.PositionUnits = Steema.TeeChart.PositionUnits.Percent
-                                        newY.RelativePosition = AbfPos
+                                        If IsNumeric(AbfPos) Then
+                                            newY.PositionUnits = Steema.TeeChart.PositionUnits.Percent
+                                            newY.RelativePosition = AbfPos
+                                        End If
                                     Case DialogResult.No
 
                                 End Select
                                 Dim Anfang As DialogResult = MessageBox.Show(My.Resources.CvO_Strings.AskForAxesStart, "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                                 Select Case Anfang
                                     Case DialogResult.Yes
-                                        Dim AbfAnfang As Integer = InputBox(My.Resources.CvO_Strings.AskForAxesPosInProz, My.Resources.CvO_Strings.NewAxes, "")
-                                        If AbfAnfang > 100 Then
+                                        Dim AbfAnfang As String = InputBox(My.Resources.CvO_Strings.AskForAxesPosInProz, My.Resources.CvO_Strings.NewAxes, "")
+                                        If Val(AbfAnfang) > 100 Then
                                             AbfAnfang = InputBox(My.Resources.CvO_Strings.AskForAxesPosInProzDef, My.Resources.CvO_Strings.NewAxes, "")
                                         End If
                                         ' StartEndPositionUnits is shared by StartPosition and
                                         ' EndPosition. For example, start 20 and end 80 limit the
                                         ' axis to the middle 60 percent of its length.
-                                        newY.StartEndPositionUnits = Steema.TeeChart.PositionUnits.Percent
-                                        newY.StartPosition = AbfAnfang
+                                        If IsNumeric(AbfAnfang) Then
+                                            newY.StartEndPositionUnits = Steema.TeeChart.PositionUnits.Percent
+                                            newY.StartPosition = AbfAnfang
+                                        End If
                                     Case DialogResult.No
                                 End Select
                                 Dim Ende As DialogResult = MessageBox.Show(My.Resources.CvO_Strings.AskForAxesEnd, "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                                 Select Case Ende
                                     Case DialogResult.Yes
-                                        Dim AbfEnde As Integer = InputBox(My.Resources.CvO_Strings.AskForAxesEndProz, My.Resources.CvO_Strings.NewAxes, "")
-                                        If AbfEnde > 100 Then
+                                        Dim AbfEnde As String = InputBox(My.Resources.CvO_Strings.AskForAxesEndProz, My.Resources.CvO_Strings.NewAxes, "")
+                                        If Val(AbfEnde) > 100 Then
                                             AbfEnde = InputBox(My.Resources.CvO_Strings.AskForAxesEndProzDef, My.Resources.CvO_Strings.NewAxes, "")
                                         End If
                                         ' Setting the shared unit again keeps the end in percent
                                         ' even when no custom start was entered.
-                                        newY.StartEndPositionUnits = Steema.TeeChart.PositionUnits.Percent
-                                        newY.EndPosition = AbfEnde
+                                        If IsNumeric(AbfEnde) Then
+                                            newY.StartEndPositionUnits = Steema.TeeChart.PositionUnits.Percent
+                                            newY.EndPosition = AbfEnde
+                                        End If
                                     Case DialogResult.No
                                 End Select
                             Case DialogResult.No
@@ -426,38 +429,43 @@ Partial Module CvO
                                 Dim AbfragePos As DialogResult = MessageBox.Show("Möchten Sie die Position festlegen? ", "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                                 Select Case AbfragePos
                                     Case DialogResult.Yes
-                                        ' Same conversion rule as the vertical case: empty or
-                                        ' non-numeric input throws and is logged, leaving the axis
-                                        ' partly configured.
-                                        Dim AbfPos As Integer = InputBox("Geben Sie die Position der Achse in Prozent an:", "Neue Achse", "")
-                                        If AbfPos > 100 Then
+                                        ' Same rule as the vertical case: an answer that is no
+                                        ' number leaves the position as it is.
+                                        Dim AbfPos As String = InputBox("Geben Sie die Position der Achse in Prozent an:", "Neue Achse", "")
+                                        If Val(AbfPos) > 100 Then
                                             AbfPos = InputBox("Geben Sie die Position der Achse in Prozent an; MAXIMAL 100", "Neue Achse", "")
                                         End If
-                                        newX.PositionUnits = Steema.TeeChart.PositionUnits.Percent
-                                        newX.RelativePosition = AbfPos
+                                        If IsNumeric(AbfPos) Then
+                                            newX.PositionUnits = Steema.TeeChart.PositionUnits.Percent
+                                            newX.RelativePosition = AbfPos
+                                        End If
                                     Case DialogResult.No
 
                                 End Select
                                 Dim AbfrageAnfang As DialogResult = MessageBox.Show("Möchten Sie den Anfang festlegen? ", "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                                 Select Case AbfrageAnfang
                                     Case DialogResult.Yes
-                                        Dim Durchschnitt As Integer = InputBox("Geben Sie den Anfang der Achse in Prozent an:", "Neue Achse", "")
-                                        If Durchschnitt > 100 Then
+                                        Dim Durchschnitt As String = InputBox("Geben Sie den Anfang der Achse in Prozent an:", "Neue Achse", "")
+                                        If Val(Durchschnitt) > 100 Then
                                             Durchschnitt = InputBox("Geben Sie den Anfang der Achse in Prozent an; MAXIMAL 100", "Neue Achse", "")
                                         End If
-                                        newX.StartEndPositionUnits = Steema.TeeChart.PositionUnits.Percent
-                                        newX.StartPosition = Durchschnitt
+                                        If IsNumeric(Durchschnitt) Then
+                                            newX.StartEndPositionUnits = Steema.TeeChart.PositionUnits.Percent
+                                            newX.StartPosition = Durchschnitt
+                                        End If
                                     Case DialogResult.No
                                 End Select
                                 Dim abfragedesEndes As DialogResult = MessageBox.Show("Möchten Sie das Ende festlegen? ", "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                                 Select Case abfragedesEndes
                                     Case DialogResult.Yes
-                                        Dim Durchschnitt As Integer = InputBox("Geben Sie das Ende der Achse in Prozent an:", "Neue Achse", "")
-                                        If Durchschnitt > 100 Then
+                                        Dim Durchschnitt As String = InputBox("Geben Sie das Ende der Achse in Prozent an:", "Neue Achse", "")
+                                        If Val(Durchschnitt) > 100 Then
                                             Durchschnitt = InputBox("Geben Sie das Ende der Achse in Prozent an; MAXIMAL 100", "Neue Achse", "")
                                         End If
-                                        newX.StartEndPositionUnits = Steema.TeeChart.PositionUnits.Percent
-                                        newX.EndPosition = Durchschnitt
+                                        If IsNumeric(Durchschnitt) Then
+                                            newX.StartEndPositionUnits = Steema.TeeChart.PositionUnits.Percent
+                                            newX.EndPosition = Durchschnitt
+                                        End If
                                     Case DialogResult.No
                                 End Select
                             Case DialogResult.No
@@ -511,37 +519,43 @@ Partial Module CvO
                                 Dim AbfragePos As DialogResult = MessageBox.Show("Möchten Sie die Position festlegen? ", "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                                 Select Case AbfragePos
                                     Case DialogResult.Yes
-                                        ' Same conversion rule as above: empty or non-numeric
-                                        ' input throws and is logged.
-                                        Dim AbfPos As Integer = InputBox("Geben Sie die Position der Achse in Prozent an:", "Neue Achse", "")
-                                        If AbfPos > 100 Then
+                                        ' Same rule as above: an answer that is no number leaves
+                                        ' the position as it is.
+                                        Dim AbfPos As String = InputBox("Geben Sie die Position der Achse in Prozent an:", "Neue Achse", "")
+                                        If Val(AbfPos) > 100 Then
                                             AbfPos = InputBox("Geben Sie die Position der Achse in Prozent an; MAXIMAL 100", "Neue Achse", "")
                                         End If
-                                        newY.PositionUnits = Steema.TeeChart.PositionUnits.Percent
-                                        newY.RelativePosition = AbfPos
+                                        If IsNumeric(AbfPos) Then
+                                            newY.PositionUnits = Steema.TeeChart.PositionUnits.Percent
+                                            newY.RelativePosition = AbfPos
+                                        End If
                                     Case DialogResult.No
 
                                 End Select
                                 Dim AbfrageAnfang As DialogResult = MessageBox.Show("Möchten Sie den Anfang festlegen? ", "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                                 Select Case AbfrageAnfang
                                     Case DialogResult.Yes
-                                        Dim Durchschnitt As Integer = InputBox("Geben Sie den Anfang der Achse in Prozent an:", "Neue Achse", "")
-                                        If Durchschnitt > 100 Then
+                                        Dim Durchschnitt As String = InputBox("Geben Sie den Anfang der Achse in Prozent an:", "Neue Achse", "")
+                                        If Val(Durchschnitt) > 100 Then
                                             Durchschnitt = InputBox("Geben Sie den Anfang der Achse in Prozent an; MAXIMAL 100", "Neue Achse", "")
                                         End If
-                                        newY.StartEndPositionUnits = Steema.TeeChart.PositionUnits.Percent
-                                        newY.StartPosition = Durchschnitt
+                                        If IsNumeric(Durchschnitt) Then
+                                            newY.StartEndPositionUnits = Steema.TeeChart.PositionUnits.Percent
+                                            newY.StartPosition = Durchschnitt
+                                        End If
                                     Case DialogResult.No
                                 End Select
                                 Dim abfragedesEndes As DialogResult = MessageBox.Show("Möchten Sie das Ende festlegen? ", "Chartvizer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                                 Select Case abfragedesEndes
                                     Case DialogResult.Yes
-                                        Dim Durchschnitt As Integer = InputBox("Geben Sie das Ende der Achse in Prozent an:", "Neue Achse", "")
-                                        If Durchschnitt > 100 Then
+                                        Dim Durchschnitt As String = InputBox("Geben Sie das Ende der Achse in Prozent an:", "Neue Achse", "")
+                                        If Val(Durchschnitt) > 100 Then
                                             Durchschnitt = InputBox("Geben Sie das Ende der Achse in Prozent an; MAXIMAL 100", "Neue Achse", "")
                                         End If
-                                        newY.StartEndPositionUnits = Steema.TeeChart.PositionUnits.Percent
-                                        newY.EndPosition = Durchschnitt
+                                        If IsNumeric(Durchschnitt) Then
+                                            newY.StartEndPositionUnits = Steema.TeeChart.PositionUnits.Percent
+                                            newY.EndPosition = Durchschnitt
+                                        End If
                                     Case DialogResult.No
                                 End Select
                             Case DialogResult.No

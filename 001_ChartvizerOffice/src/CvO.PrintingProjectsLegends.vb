@@ -241,9 +241,8 @@ Partial Module CvO
             view.Tag = obj.ToString
 
             With view.TChart1
-                ' Count - 1 > 0 means two or more series. With zero or one series the file is
-                ' loaded without offering to save.
-                If .Series.Count - 1 > 0 Then
+                ' With no series the file is loaded without offering to save.
+                If .Series.Count > 0 Then
 
                     Dim result1 = MessageBox.Show(My.Resources.CvO_Strings.CvO_SaveBeforeOpen, Application.ProductName, MessageBoxButtons.YesNo, MessageBoxIcon.Warning)
 

@@ -42,11 +42,11 @@ Public NotInheritable Class CvO_DownloadUpdate
     End Sub
 
 
-    Private Sub ApplyUpdate()
+    Private Async Sub ApplyUpdate()
         Try
             Dim request As System.Net.WebRequest = System.Net.WebRequest.Create("https://www.update-host.example/downloads/ChartvizerOffice.zip")
             Dim sTmpZip As String = CvO.CvO_AppPath("tmp") & "\ChartvizerOffice.zip"
-            Using Response As System.Net.WebResponse = request.GetResponse
+            Using Response As System.Net.WebResponse = Await request.GetResponseAsync
             Using ResponseStream As System.IO.Stream = Response.GetResponseStream
             Me.RadWaitingBar1.WaitingStyle = Telerik.WinControls.Enumerations.WaitingBarStyles.FadingRing
             Me.RadWaitingBar1.StartWaiting()
@@ -56,7 +56,7 @@ Public NotInheritable Class CvO_DownloadUpdate
             End If
             Dim Writer As New System.IO.FileStream(sTmpZip, System.IO.FileMode.Create)
             Try
-                ResponseStream.CopyTo(Writer)
+                Await ResponseStream.CopyToAsync(Writer)
                 Writer.Flush()
             Finally
                 Writer.Close()

@@ -156,6 +156,17 @@ Public Class AxesGalleryTests
         CvO.CvO_ScrollAxis(bottom, bottom)
         Assert.That(TChart.Tools.OfType(Of Tools.AxisScroll), [Is].Empty, "a second scroll call switches scrolling off")
         Assert.That(TChart.Tools.Count, [Is].EqualTo(tools - 2), "with its note, leaving the break")
+
+        ' Every question answered Yes: title, colour (its first box), then position left empty, start and end
+        AddinHost.Answer = DialogResult.Yes
+        Try
+            AddinHost.Answering({"Temperatur", "0", "", "20", "80"}, Sub() m.AdxRibbonButton16.PerformClick())
+        Finally
+            AddinHost.Answer = DialogResult.No
+        End Try
+        With TChart.Axes.Custom(TChart.Axes.Custom.Count - 1)
+            Assert.That({ .RelativePosition, .StartPosition, .EndPosition}, [Is].EqualTo({0.0, 20.0, 80.0}), "an empty position leaves it and the questions go on")
+        End With
         ResetAxes()
     End Sub
 

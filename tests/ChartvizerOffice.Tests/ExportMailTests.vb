@@ -270,6 +270,12 @@ Public Class ExportMailTests
             Dim tmp = CvO.CvO_AppPath("tmp")
             Dim t0 = DateTime.UtcNow
             M.AdxRibbonButton204.PerformClick()
+            ' The download goes on while the form is shown; it ends with the failed opening of the zip.
+            For k = 1 To 100
+                If Bugs(t0).Length > 0 Then Exit For
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Next
             Assert.That(File.ReadAllText(Path.Combine(tmp, "version.txt")).Trim(), [Is].EqualTo("99.0.0.0"))
             Assert.That(File.ReadAllBytes(Path.Combine(tmp, "ChartvizerOffice.zip")), [Is].EqualTo(payload))
             Assert.That(File.ReadAllText(Path.Combine(Srv, "servers.log")), Does.Contain("https GET www.update-host.example/downloads/ChartvizerOffice.zip"), "the update comes over https")

@@ -133,8 +133,14 @@ Public Class FileTests
         CvO.CvO_NewChart()
         pick("Messreihe")
         Dim key = group("Messreihe").MenuItems(0).Key
-        GetType(EigenePane).GetMethod("OutBar1_ItemDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
+        Dim open = Sub() GetType(EigenePane).GetMethod("OutBar1_ItemDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).
             Invoke(eigene, {eigene.OutBar1, New sevSoft.OutBar.ItemClickEventArgs(key, MouseButtons.Left)})
+        open()
+        Assert.That(Values(pane), [Is].EqualTo(before))
+        pane.TChart1.Series.Remove(pane.TChart1.Series(1))
+        Dim asked = AddinHost.Closed.Count
+        open()
+        Assert.That(AddinHost.Closed.Count, [Is].EqualTo(asked + 1), "one series: asks to save first")
         Assert.That(Values(pane), [Is].EqualTo(before))
 
         Dim outbox = Environment.GetEnvironmentVariable("CVO_OUTBOX")

@@ -173,6 +173,8 @@ Public Class FunctionTests
         Dialog(m.AdxRibbonButton144, {"A"}, "Max")
         Assert.That(Last(pane).XValues.Value, [Is].EqualTo(New Double() {1, 3}), "the highest of each 2 points")
         Assert.That(Last(pane).YValues.Value, [Is].EqualTo(New Double() {2, 6}))
+        Dialog(m.AdxRibbonButton144, {"A"}, "Max", "", "4")
+        Assert.That(Last(pane).YValues.Value, [Is].EqualTo(New Double() {6}), "the highest of each 4 points, the tolerance given")
 
         Dialog(m.AdxRibbonButton145, {"A"}, "Ja", "2")
         Dim g = Last(pane)

@@ -152,12 +152,11 @@ Public Class SeriesTests
         Dim ws = AddinHost.Sheet({"X", "A", "B"}, {1, 10, 20}, {2, 11, 21})
         Dim d = OpenFromGraphenPane(ws, "A1:C3")
         CreateLine(d, "0", "1")
-        CreateLine(d, "0", "2")
         d.RadButton5.PerformClick()
-        Assert.That(Workplace.ChartListBox1.Items.Count, [Is].EqualTo(2))
+        Assert.That(Workplace.ChartListBox1.Items.Count, [Is].EqualTo(1))
         Dim asked = AddinHost.Closed.Count
         AddinHost.Module1.AdxRibbonButton194.PerformClick()
-        Assert.That(AddinHost.Closed.Count, [Is].EqualTo(asked + 1), "asks to save first")
+        Assert.That(AddinHost.Closed.Count, [Is].EqualTo(asked + 1), "one series: asks to save first")
         Assert.That(TChart.Series.Count, [Is].EqualTo(0))
         Assert.That(Workplace.ChartListBox1.Items.Count, [Is].EqualTo(0))
     End Sub
@@ -184,6 +183,9 @@ Public Class SeriesTests
             Assert.That(all.Range("D1").Value, [Is].EqualTo("Y_Value_B"))
             Assert.That({all.Range("B2").Value, all.Range("B3").Value, all.Range("B4").Value}, [Is].EqualTo({10, 11, 12}))
             Assert.That({all.Range("D2").Value, all.Range("D4").Value, all.Range("A4").Value}, [Is].EqualTo({20, 22, 3}))
+            AddinHost.Module1.AdxRibbonButton191.PerformClick()
+            Dim again = CType(AddinHost.Xl.ActiveWorkbook.Worksheets("Chartvizer_Office_Data_2"), Excel.Worksheet)
+            Assert.That({again.Range("A1").Value, again.Range("D4").Value}, [Is].EqualTo({"X_Value_A", 22}), "a second export gets its own sheet")
 
             Workplace.ChartListBox1.SelectedIndex = 1
             AddinHost.Module1.AdxRibbonButton192.PerformClick()
